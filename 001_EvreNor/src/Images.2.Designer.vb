@@ -1,0 +1,54 @@
+Partial Class Images
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Shadow As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Line_ToolRight As System.Windows.Forms.Button
+    Friend WithEvents Timer_Counters As System.Windows.Forms.Timer
+    Friend WithEvents Button_Bigger As System.Windows.Forms.Button
+    Friend WithEvents Button_Smaller As System.Windows.Forms.Button
+    Friend WithEvents Limits_Caption As System.Windows.Forms.Button
+    Friend WithEvents Button_SaveSize As System.Windows.Forms.Button
+    Friend WithEvents Buttons2 As System.Windows.Forms.Panel
+    Friend WithEvents Frame2Top As System.Windows.Forms.Button
+    Friend WithEvents Frame2Left As System.Windows.Forms.Button
+    Friend WithEvents Frame2Right As System.Windows.Forms.Button
+    Friend WithEvents Frame2Bottom As System.Windows.Forms.Button
+    Friend WithEvents Button_Start1 As System.Windows.Forms.Button
+    Friend WithEvents Button_Start2 As System.Windows.Forms.Button
+    Friend WithEvents Timer_Animation As System.Windows.Forms.Timer
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToLeftList As System.Windows.Forms.ListBox
+    Friend WithEvents InstructionsList As System.Windows.Forms.ListBox
+    Friend WithEvents Instructions_Shadow As System.Windows.Forms.Button
+    Friend WithEvents Timer_Counter As System.Windows.Forms.Timer
+    Friend WithEvents SoundPlayer2 As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents Buttons1 As System.Windows.Forms.Panel
+    Friend WithEvents Button_Teacher As System.Windows.Forms.Button
+    Friend WithEvents Button_Reception As System.Windows.Forms.Button
+    Friend WithEvents Button_Quit As System.Windows.Forms.Button
+    Friend WithEvents Button_Open As System.Windows.Forms.Button
+    Friend WithEvents Button_New As System.Windows.Forms.Button
+    Friend WithEvents Button_Volume As System.Windows.Forms.Button
+    Friend WithEvents Button_Documents As System.Windows.Forms.Button
+    Friend WithEvents Button_Help As System.Windows.Forms.Button
+    Friend WithEvents Frame1Top As System.Windows.Forms.Button
+    Friend WithEvents Frame1Right As System.Windows.Forms.Button
+    Friend WithEvents Frame1Left As System.Windows.Forms.Button
+    Friend WithEvents Frame1Bottom As System.Windows.Forms.Button
+    Friend WithEvents Timer_RedLight As System.Windows.Forms.Timer
+    Friend WithEvents FrontDoor As System.Windows.Forms.Button
+    Friend WithEvents Timer_Restart As System.Windows.Forms.Timer
+    Friend WithEvents Label_Image As System.Windows.Forms.Label
+    Friend WithEvents Label_Observation As System.Windows.Forms.Label
+    Friend WithEvents Label_Recording As System.Windows.Forms.Label
+    Friend WithEvents Label_Writing As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Help As System.Windows.Forms.TextBox
+    Friend WithEvents Timer_RunSoundPlayer As System.Windows.Forms.Timer
+    Friend WithEvents Button_DisplayPage As System.Windows.Forms.Button
+    Friend WithEvents Panel_OnWebPage As System.Windows.Forms.Panel
+    Friend WithEvents Label_Record As System.Windows.Forms.Label
+    Friend WithEvents Label_Record_Shadow As System.Windows.Forms.Button
+    Friend WithEvents TimeDisplay As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,59 @@
+Partial Class Images
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimeDisplay_Shadow As System.Windows.Forms.Button
+    Friend WithEvents LightOn As System.Windows.Forms.Button
+    Friend WithEvents LightOff As System.Windows.Forms.Button
+    Friend WithEvents UserControls_Instructions As System.Windows.Forms.Label
+    Friend WithEvents UserControls_Shadow As System.Windows.Forms.Button
+    Friend WithEvents TimeLeft As System.Windows.Forms.Panel
+    Friend WithEvents TimeLeft_Seconds As System.Windows.Forms.Label
+    Friend WithEvents TimeLeft_Phase As System.Windows.Forms.Label
+    Friend WithEvents CounterDisplay As System.Windows.Forms.Label
+    Friend WithEvents TimeLeft_Base As System.Windows.Forms.Label
+    Friend WithEvents TimeLeft_Shadow As System.Windows.Forms.Button
+    Friend WithEvents Button_Volume3 As System.Windows.Forms.Button
+    Friend WithEvents Label_Test As System.Windows.Forms.Label
+    Friend WithEvents Button_PlayerShadow As System.Windows.Forms.Button
+    Friend WithEvents UserControls As System.Windows.Forms.Panel
+    Friend WithEvents Button_Next As System.Windows.Forms.Button
+    Friend WithEvents Button_Pause As System.Windows.Forms.Button
+    Friend WithEvents Button_Record As System.Windows.Forms.Button
+    Friend WithEvents Panel_Player As System.Windows.Forms.Panel
+    Friend WithEvents Arrow_Button As System.Windows.Forms.Button
+    Friend WithEvents Recording_Instructions As System.Windows.Forms.Label
+    Friend WithEvents SoundPlayer As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents RecordingInstructions_Shadow As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker_PlayRecord As System.ComponentModel.BackgroundWorker
+
+    Friend WithEvents Timer_Loading As System.Windows.Forms.Timer
+    Friend WithEvents Label_ShowMessage As System.Windows.Forms.Label
+    Friend WithEvents Label_ShowMessage_Shadow As System.Windows.Forms.Button
+    Friend WithEvents block10 As System.Windows.Forms.Button
+    Friend WithEvents block9 As System.Windows.Forms.Button
+    Friend WithEvents block8 As System.Windows.Forms.Button
+    Friend WithEvents block7 As System.Windows.Forms.Button
+    Friend WithEvents block6 As System.Windows.Forms.Button
+    Friend WithEvents block5 As System.Windows.Forms.Button
+    Friend WithEvents block4 As System.Windows.Forms.Button
+    Friend WithEvents block3 As System.Windows.Forms.Button
+    Friend WithEvents block2 As System.Windows.Forms.Button
+    Friend WithEvents block1 As System.Windows.Forms.Button
+    Friend WithEvents Panel_RoundShape As System.Windows.Forms.Panel
+    Friend WithEvents Label_Branelio As System.Windows.Forms.Label
+    Friend WithEvents Label_System As System.Windows.Forms.Label
+    Friend WithEvents Speech As System.Windows.Forms.Button
+    Friend WithEvents Button_Animation As System.Windows.Forms.Button
+    Friend WithEvents DoorsAndTextDisplay As System.Windows.Forms.Panel
+    Friend WithEvents Button_Volume2 As System.Windows.Forms.Button
+    Friend WithEvents DoorCoverRight As System.Windows.Forms.Button
+    Friend WithEvents RightDoor As System.Windows.Forms.Button
+    Friend WithEvents DoorCoverLeft As System.Windows.Forms.Button
+    Friend WithEvents LeftDoor As System.Windows.Forms.Button
+    Friend WithEvents PhaseDisplay As System.Windows.Forms.Label
+    Friend WithEvents FramePiece As System.Windows.Forms.Button
+    Friend WithEvents Instructions As System.Windows.Forms.Label
+    Friend WithEvents Group1 As System.Windows.Forms.Panel
+    Friend WithEvents wri1 As System.Windows.Forms.TextBox
+    Friend WithEvents rec1 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,490 @@
+Partial Public Class Exploitation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents LeftRight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RightLeft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Counter_1 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_Limited_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Unlimited_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Unlimited_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Limited_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Counter_2 As System.Windows.Forms.Label
+    Friend WithEvents Button_CounterDown_2 As System.Windows.Forms.Button
+    Friend WithEvents Button_CounterUp_2 As System.Windows.Forms.Button
+    Friend WithEvents Label_Record As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_Unlimited_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Limited_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Counter_3 As System.Windows.Forms.Label
+    Friend WithEvents Timer_Counters As System.Windows.Forms.Timer
+    Friend WithEvents CurrentPhase As System.Windows.Forms.Label
+    Friend WithEvents PhaseDown As System.Windows.Forms.Button
+    Friend WithEvents PhaseUp As System.Windows.Forms.Button
+    Friend WithEvents Button_Delete As System.Windows.Forms.Button
+    Friend WithEvents Shadow As System.Windows.Forms.Button
+    Friend WithEvents Timer_SetText As System.Windows.Forms.Timer
+    Friend WithEvents Timer_SetFocus As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorker_PlayRecord As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker_DeleteFile As System.ComponentModel.BackgroundWorker
+    Friend WithEvents LightOn As System.Windows.Forms.Button
+    Friend WithEvents LightOff As System.Windows.Forms.Button
+
+    ''' <summary>
+    ''' Captured on mouse-down so that the held counter, its direction and its starting text are
+    ''' known while Timer_Counters runs. Every mouse-up calls EndChangeCounter.
+    ''' </summary>
+    Dim ThisLabel As Label
+    Dim Increment As Boolean
+    Dim CounterValue As String
+
+    ''' <summary>
+    ''' ControlDown is set when Ctrl goes down and cleared on any key-up. MyFont keeps the box font
+    ''' as it was when Ctrl was pressed.
+    ''' </summary>
+    Dim ControlDown As Boolean
+    Dim MyFont As Font
+
+#Region "Buttons"
+
+    Private Sub Button_CounterUp_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_1.MouseDown
+        ' This compares the enum name, so only the left button starts the timer. Right and middle
+        ' clicks pass the button's name to DisplayNewTime instead. sender.Name is resolved late,
+        ' at run time.
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_1.Text
+            ThisLabel = Counter_1
+            Increment = True
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterUp_1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_1.MouseUp
+        EndChangeCounter()
+    End Sub
+    Private Sub Button_CounterUp_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_2.MouseDown
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_2.Text
+            ThisLabel = Counter_2
+            Increment = True
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterUp_2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_2.MouseUp
+        EndChangeCounter()
+    End Sub
+    Private Sub Button_CounterUp_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_3.MouseDown
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_3.Text
+            ThisLabel = Counter_3
+            Increment = True
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterUp_3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterUp_3.MouseUp
+        EndChangeCounter()
+    End Sub
+    Private Sub Button_CounterDown_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_1.MouseDown
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_1.Text
+            ThisLabel = Counter_1
+            Increment = False
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterDown_1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_1.MouseUp
+        EndChangeCounter()
+    End Sub
+    Private Sub Button_CounterDown_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_2.MouseDown
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_2.Text
+            ThisLabel = Counter_2
+            Increment = False
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterDown_2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_2.MouseUp
+        EndChangeCounter()
+    End Sub
+    Private Sub Button_CounterDown_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_3.MouseDown
+        If e.Button.ToString = "Left" Then
+            CounterValue = Counter_3.Text
+            ThisLabel = Counter_3
+            Increment = False
+            Timer_Counters.Enabled = True
+        Else
+            DisplayNewTime(sender.Name)
+        End If
+    End Sub
+    Private Sub Button_CounterDown_3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_CounterDown_3.MouseUp
+        EndChangeCounter()
+    End Sub
+
+#End Region
+
+#Region "MenuTools"
+
+    'Copier ------------------------------------------------------------------------------------------------------------
+    Private Sub Copier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Copier.Click
+        ' SelectedRtf keeps the selection's formatting on the clipboard.
+        Dim rdf_data As Object = RichTextBox1.SelectedRtf
+
+        Clipboard.SetDataObject(New DataObject(DataFormats.Rtf, rdf_data))
+    End Sub
+    'Couper ------------------------------------------------------------------------------------------------------------
+    Private Sub Cutter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cutter.Click
+        Dim rdf_data As Object = RichTextBox1.SelectedText
+
+        Clipboard.SetDataObject(New DataObject(DataFormats.Rtf, rdf_data))
+        RichTextBox1.SelectedText = ""
+    End Sub
+    'Supprimer ---------------------------------------------------------------------------------------------------------
+    Private Sub Deleter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Deleter.Click
+        RichTextBox1.SelectedText = ""
+    End Sub
+    'Coller ------------------------------------------------------------------------------------------------------------
+    Private Sub Paster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Paster.Click
+        ' Focus is given to the box first, then the clipboard content is pasted at its caret.
+        RichTextBox1.Focus()
+        RichTextBox1.Paste()
+    End Sub
+    'Tout Sélectionner -------------------------------------------------------------------------------------------------
+    Private Sub SelectAllText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllText.Click
+        RichTextBox1.SelectAll()
+    End Sub
+    'Choose complete text language--------------------------------------------------------------------------------------
+    Private Sub CompleteText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompleteText.Click
+        ' Cancelling the dialog leaves the font unchanged.
+        If FontDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            RichTextBox1.Font = FontDialog1.Font
+        End If ' Test if We have a font
+    End Sub
+    'Choose only selection text language--------------------------------------------------------------------------------
+    Private Sub SelectionOnly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionOnly.Click
+        If FontDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            RichTextBox1.SelectionFont = FontDialog1.Font
+        End If ' Test if We have a font
+    End Sub
+
+    ''' <summary>
+    ''' While Teacher_Console is visible, no question is asked and R2L is forced to 1. Otherwise the
+    ''' questions are asked only when R2L is above 0; an R2L of 0 stays 0.
+    ''' </summary>
+    Private Sub LeftRight_Click(sender As System.Object, e As System.EventArgs) Handles LeftRight.Click
+        If Teacher_Console.Visible = False Then
+            If R2L > 0 Then
+                Dim RepStr As String
+                ' The Spanish prompt opens with "¿" and orders the same three texts differently.
+                If DefaultLanguage = "ESPAÑOL" Then
+                    RepStr = ShowRequest("¿" & GetText(9) & " " & GetText(593) & " " & GetText(59) & GetText(492), GetText(9), GetText(59), "")
+                Else
+                    RepStr = ShowRequest(GetText(59) & " " & GetText(593) & " " & GetText(9) & GetText(492), GetText(9), GetText(59), "")
+                End If
+                ' Only the GetText(59) answer leads to the second question. Any other answer,
+                ' including closing the prompt, sets R2L to 0.
+                If RepStr = GetText(59) Then
+                    RepStr = ShowRequest(GetText(492, 1), GetText(190), GetText(180), GetText(334))
+                    If RepStr = GetText(190) Then
+                        R2L = 2
+                    ElseIf RepStr = GetText(180) Then
+                        R2L = 1
+                    Else
+                        R2L = 0
+                    End If
+                Else
+                    R2L = 0
+                End If
+            End If
+        Else
+            R2L = 1
+        End If
+        ' Both 1 and 2 give right-to-left in the box; only 0 gives left-to-right. The two menu
+        ' checks always end up opposite each other.
+        If R2L > 0 Then
+            RichTextBox1.RightToLeft = RightToLeft.Yes
+            LeftRight.Checked = False
+            RightLeft.Checked = True
+        Else
+            RichTextBox1.RightToLeft = RightToLeft.No
+            LeftRight.Checked = True
+            RightLeft.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Here the question is asked every time, whatever R2L held before. An answer other than
+    ''' GetText(190) or GetText(180) sets R2L to 0, which switches the box back to left-to-right.
+    ''' </summary>
+    Private Sub RightLeft_Click(sender As System.Object, e As System.EventArgs) Handles RightLeft.Click
+        If Teacher_Console.Visible = False Then
+            Dim RepStr As String
+            RepStr = ShowRequest(GetText(492, 1), GetText(190), GetText(180), GetText(334))
+            If RepStr = GetText(190) Then
+                R2L = 2
+            ElseIf RepStr = GetText(180) Then
+                R2L = 1
+            Else
+                R2L = 0
+            End If
+            If R2L > 0 Then
+                RichTextBox1.RightToLeft = RightToLeft.Yes
+                RightLeft.Checked = True
+                LeftRight.Checked = False
+            End If
+        Else
+            'need to be forced from LeftRight, not possible here
+            R2L = 1
+        End If
+        If R2L > 0 Then
+            RichTextBox1.RightToLeft = RightToLeft.Yes
+            RightLeft.Checked = True
+            LeftRight.Checked = False
+        Else
+            RichTextBox1.RightToLeft = RightToLeft.No
+            RightLeft.Checked = False
+            LeftRight.Checked = True
+        End If
+    End Sub
+
+#End Region
+
+    Private Sub OpenDefaultPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDefaultPage.Click
+        SaveText()
+        ShowLanguageTools()
+    End Sub
+    ''' <summary>
+    ''' While LightOn is visible, the form only ends the recording and beeps. SaveText is not called
+    ''' and Images is not restored on that path.
+    ''' </summary>
+    Private Sub Exploitation_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        ' Clearing the URL stops whatever the shared sound player was playing.
+        Images.SoundPlayer.URL = Nothing
+        If WebTool.Visible Then WebTool.Close()
+        Images.Button_DisplayPage.Hide()
+        If Keyboards.Visible Then
+            Keyboards.Close()
+        End If
+        If Me.LightOn.Visible Then
+            EndRecord()
+            Beep()
+        Else
+            ' Close_Resize runs before the text is saved and Images is reshown.
+            If Images.Button_Bigger.Visible Then Images.Close_Resize()
+            SaveText()
+            Images.PictureBox1.Visible = False
+            Images.Shadow.Visible = False
+            Images.Buttons1.Show()
+            Images.Panel_OnWebPage.Hide()
+            Images.Buttons2.Show()
+            Images.Update()
+            Cursor.Current = System.Windows.Forms.Cursors.Default
+            Images.Cursor = System.Windows.Forms.Cursors.Default
+        End If
+    End Sub
+
+    Private Sub Exploitation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If e.KeyValue = Keys.ControlKey Then
+            MyFont = RichTextBox1.Font
+            ControlDown = True
+        End If
+        ' ControlDown is cleared after Ctrl+V, so another V needs Ctrl to be reported down again.
+        ' The follow-up work is left to Timer_SetText rather than done in this handler.
+        If e.KeyCode = Keys.V And ControlDown Then
+            ControlDown = False
+            Timer_SetText.Enabled = True
+        End If
+    End Sub
+
+    Private Sub Exploitation_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        ControlDown = False
+    End Sub
+
+    ''' <summary>
+    ''' Button_Delete is disabled when Images.Total is 1.
+    ''' </summary>
+    Private Sub Exploitation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The light buttons are made square, based on their height.
+        LightOn.Width = LightOn.Height
+        LightOff.Width = LightOff.Height
+        If Images.Total = 1 Then
+            Button_Delete.Enabled = False
+        Else
+            Button_Delete.Enabled = True
+        End If
+
+        ' The form is placed at a scaled offset from Images. The second argument of ScaleUp
+        ' differs between the horizontal and the vertical offset.
+        Me.Left = Images.Left + ScaleUp(500, False)
+        Me.Top = Images.Top + ScaleUp(34, True)
+
+        SetButtons()
+
+        If R2L > 0 Then
+            RichTextBox1.RightToLeft = RightToLeft.Yes
+        Else
+            RichTextBox1.RightToLeft = RightToLeft.No
+        End If
+        ' The caret is put at the end of the text, and CharPos records that position.
+        RichTextBox1.SelectionStart = RichTextBox1.TextLength
+        CharPos = RichTextBox1.SelectionStart
+    End Sub
+
+#Region "RecordControled"
+
+    ''' <summary>
+    ''' Pdetails columns 3, 4 and 5 hold the obs, rec and wri limits. The row is Nombre - 1
+    ''' (zero-based), while Change_Field_Text takes Nombre itself. A limit is stored as the number
+    ''' 30 and shown as "00:30"; unlimited is stored and shown as "xxxx". The array and the field
+    ''' must be changed together.
+    ''' </summary>
+    Private Sub CheckBox_Limited_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Limited_1.Click
+        ShowEnabled(1)
+        CheckBox_Limited_1.Checked = True
+        CheckBox_Unlimited_1.Checked = False
+        Counter_1.Text = "00:30"
+        Images.Pdetails(Images.Nombre - 1, 3) = 30
+        Images.Change_Field_Text(Images.Nombre, "obs", "00:30")
+    End Sub
+    Private Sub CheckBox_Unlimited_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Unlimited_1.Click
+        ShowDisabled(1)
+        CheckBox_Unlimited_1.Checked = True
+        CheckBox_Limited_1.Checked = False
+        Counter_1.Text = "xxxx"
+        Images.Pdetails(Images.Nombre - 1, 3) = "xxxx"
+        Images.Change_Field_Text(Images.Nombre, "obs", "xxxx")
+    End Sub
+    Private Sub CheckBox_Limited_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Limited_2.Click
+        ShowEnabled(2)
+        CheckBox_Limited_2.Checked = True
+        CheckBox_Unlimited_2.Checked = False
+        Counter_2.Text = "00:30"
+        Images.Pdetails(Images.Nombre - 1, 4) = 30
+        Images.Change_Field_Text(Images.Nombre, "rec", "00:30")
+    End Sub
+    Private Sub CheckBox_Unlimited_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Unlimited_2.Click
+        ShowDisabled(2)
+        CheckBox_Unlimited_2.Checked = True
+        CheckBox_Limited_2.Checked = False
+        Counter_2.Text = "xxxx"
+        Images.Pdetails(Images.Nombre - 1, 4) = "xxxx"
+        Images.Change_Field_Text(Images.Nombre, "rec", "xxxx")
+    End Sub
+    Private Sub CheckBox_Limited_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Limited_3.Click
+        ShowEnabled(3)
+        CheckBox_Limited_3.Checked = True
+        CheckBox_Unlimited_3.Checked = False
+        Counter_3.Text = "00:30"
+        Images.Pdetails(Images.Nombre - 1, 5) = 30
+        Images.Change_Field_Text(Images.Nombre, "wri", "00:30")
+    End Sub
+    Private Sub CheckBox_Unlimited_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Unlimited_3.Click
+        ShowDisabled(3)
+        CheckBox_Unlimited_3.Checked = True
+        CheckBox_Limited_3.Checked = False
+        Counter_3.Text = "xxxx"
+        Images.Pdetails(Images.Nombre - 1, 5) = "xxxx"
+        Images.Change_Field_Text(Images.Nombre, "wri", "xxxx")
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' An empty writing counter means the writing phase is off. "= Nothing" on a String is also
+    ''' true for "". Only the GetText(190) answer turns writing on; any other answer leaves every
+    ''' control unchanged.
+    ''' </summary>
+    Private Sub Label_Record_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_Record.Click
+        If Counter_3.Text = Nothing Then
+            Dim RepStr As String = ShowRequest(GetText(167), GetText(190), GetText(180), "")
+            If RepStr = GetText(190) Then
+                WritingActivation()
+            Else
+                Exit Sub
+            End If
+        End If
+        PhaseDown.BackgroundImage = My.Resources.PictureDown2
+        PhaseUp.BackgroundImage = My.Resources.PictureUp1
+        PhaseUp.Enabled = True
+        PhaseDown.Enabled = False
+        ' Column 6 receives the box text only when the phase label already shows GetText(188). The
+        ' text is stored before DisplayText(1) runs.
+        If CurrentPhase.Text = GetText(188) Then Images.Pdetails(Images.Nombre - 1, 6) = RichTextBox1.Text
+        Images.DisplayText(1)
+        CurrentPhase.Text = GetText(188)
+        RecordingActivation()
+    End Sub
+    ''' <summary>
+    ''' Toggles recording by reading the label's current text. EnableRecord sets it to GetText(101,
+    ''' 0, True) and DisableRecord sets it to GetText(6, 0, True), so the next click takes the other
+    ''' branch.
+    ''' </summary>
+    Private Sub RecordingActivation()
+        If Label_Record.Text = GetText(101, 0, True) Then
+            Images.Pdetails(Images.Nombre - 1, 4) = Nothing
+            DisableRecord()
+        Else
+            ' Because column 4 is set to "xxxx" just before, EnableRecord takes its non-numeric
+            ' branch here. The counter then shows "xxxx" even though CheckBox_Limited_2 becomes
+            ' checked.
+            Images.Pdetails(Images.Nombre - 1, 4) = "xxxx"
+            EnableRecord()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Column 4 holds one of three states: a number of seconds (limited), "xxxx" (unlimited), or
+    ''' Nothing (recording off). Counter_2 and the "rec" field follow the same three states.
+    ''' </summary>
+    Sub DisableRecord()
+        ShowDisabled(2)
+        Label_Record.Text = GetText(6, 0, True)
+        CheckBox_Limited_2.Enabled = False
+        CheckBox_Unlimited_2.Enabled = False
+        Button_CounterUp_2.Enabled = False
+        Button_CounterDown_2.Enabled = False
+        CheckBox_Limited_2.Cursor = Cursors.Default
+        CheckBox_Unlimited_2.Cursor = Cursors.Default
+        Button_CounterUp_2.Cursor = Cursors.Default
+        Button_CounterDown_2.Cursor = Cursors.Default
+        Counter_2.Enabled = False
+        ' Nothing, not "xxxx", marks recording as switched off.
+        Counter_2.Text = Nothing
+        Images.Change_Field_Text(Images.Nombre, "rec", Nothing)
+    End Sub
+    Sub EnableRecord()
+        ' This label text is what RecordingActivation tests on the next click.
+        Label_Record.Text = GetText(101, 0, True)
+        CheckBox_Limited_2.Enabled = True
+        CheckBox_Unlimited_2.Enabled = True
+        CheckBox_Limited_2.Checked = True
+        CheckBox_Unlimited_2.Checked = False
+        Button_CounterUp_2.Enabled = True
+        Button_CounterDown_2.Enabled = True
+        CheckBox_Limited_2.Cursor = Cursors.Hand
+        CheckBox_Unlimited_2.Cursor = Cursors.Hand
+        Button_CounterUp_2.Cursor = Cursors.Hand
+        Button_CounterDown_2.Cursor = Cursors.Hand
+        Counter_2.Enabled = True
+        ' A numeric value is converted by SecondsToMinSec for both the label and the field.
+        ' Anything else, such as "xxxx", is treated as unlimited.
+        If IsNumeric(Images.Pdetails(Images.Nombre - 1, 4)) Then
+            Counter_2.Text = SecondsToMinSec(Images.Pdetails(Images.Nombre - 1, 4))
+            Images.Change_Field_Text(Images.Nombre, "rec", SecondsToMinSec(Images.Pdetails(Images.Nombre - 1, 4)))
+            ShowEnabled(2)
+        Else
+            Counter_2.Text = "xxxx"
+            Images.Change_Field_Text(Images.Nombre, "rec", "xxxx")
+            ShowDisabled(2)
+        End If
+    End Sub
+
+End Class

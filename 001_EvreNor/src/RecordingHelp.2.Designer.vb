@@ -1,0 +1,71 @@
+Partial Class RecordingHelp
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel_Help As System.Windows.Forms.Panel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button_Next1 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next1 As System.Windows.Forms.Label
+    Friend WithEvents Label_Next2 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next3 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next3 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next4 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next4 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next5 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next5 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next6 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next6 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next7 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label_Next10 As System.Windows.Forms.Label
+    Friend WithEvents Button_Next10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Label_Next11 As System.Windows.Forms.Label
+
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Timer_Position As System.Windows.Forms.Timer
+
+    Friend WithEvents Button_Back1 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back2 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back2 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back1 As System.Windows.Forms.Label
+    Friend WithEvents Label_Back4 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back4 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back3 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back3 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back9 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back9 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back8 As System.Windows.Forms.Label
+    Friend WithEvents Label_Back6 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back6 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back5 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back5 As System.Windows.Forms.Button
+    Friend WithEvents Label_Back10 As System.Windows.Forms.Label
+    Friend WithEvents Button_Back10 As System.Windows.Forms.Button
+    Friend WithEvents Button_Next11 As System.Windows.Forms.Button
+    Friend WithEvents Button_XPNext1 As System.Windows.Forms.Button
+    Friend WithEvents Button_XP2 As System.Windows.Forms.Button
+    Friend WithEvents Label_XPNext1 As System.Windows.Forms.Label
+    Friend WithEvents Button_XPBack1 As System.Windows.Forms.Button
+    Friend WithEvents Label_XP2 As System.Windows.Forms.Label
+    Friend WithEvents Button_XPNext2 As System.Windows.Forms.Button
+    Friend WithEvents Label_XPNext2 As System.Windows.Forms.Label
+    Friend WithEvents Label_XPBack1 As System.Windows.Forms.Label
+    Friend WithEvents Button_XP3 As System.Windows.Forms.Button
+    Friend WithEvents Button_XPBack2 As System.Windows.Forms.Button
+    Friend WithEvents Label_XPBack2 As System.Windows.Forms.Label
+End Class
