@@ -225,7 +225,7 @@ Buildclean:
                         Else
                             .InitialDirectory = OpenPersoFolder
                         End If
-                        If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                             FileName = .FileName
                             ' NewFileName holds the chosen source path until LoadPlayer clears it.
                             NewFileName = FileName

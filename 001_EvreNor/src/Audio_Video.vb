@@ -8,6 +8,14 @@ Imports System.Drawing.Text
 
 Partial Public Class Audio_Video
     Inherits System.Windows.Forms.Form
+    Dim StopPlayer As Boolean
+    Dim MyTitle As String
+    Dim StartTime As Long
+    Dim MediaButtonState(3) As Boolean
+    Dim TriggersDone(99) As Boolean
+    Dim MyCountDown As Integer = -5000
+    Dim ClosedDoorSize As Integer
+    Dim Acounter As Byte
 #Region "Windows Form Designer generated code "
     ''' <summary>
     ''' Declared WithEvents so any Handles clause naming these fields stays bound when a new

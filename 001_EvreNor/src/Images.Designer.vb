@@ -1,5 +1,23 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Images
     Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -2850,4 +2868,18 @@ Partial Class Images
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents obs1 As System.Windows.Forms.TextBox
+    Friend WithEvents nom1 As System.Windows.Forms.TextBox
+    Friend WithEvents number1 As System.Windows.Forms.TextBox
+    Friend WithEvents nom2 As System.Windows.Forms.TextBox
+    Friend WithEvents wri2 As System.Windows.Forms.TextBox
+    Friend WithEvents number2 As System.Windows.Forms.TextBox
+    Friend WithEvents rec2 As System.Windows.Forms.TextBox
+    Friend WithEvents obs2 As System.Windows.Forms.TextBox
+    Friend WithEvents nom3 As System.Windows.Forms.TextBox
+    Friend WithEvents wri3 As System.Windows.Forms.TextBox
+    Friend WithEvents obs3 As System.Windows.Forms.TextBox
+    Friend WithEvents number3 As System.Windows.Forms.TextBox
+    Friend WithEvents rec3 As System.Windows.Forms.TextBox
+    Friend WithEvents nom4 As System.Windows.Forms.TextBox
 End Class

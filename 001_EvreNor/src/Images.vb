@@ -2,6 +2,10 @@ Option Explicit On
 
 Partial Public Class Images
     Inherits System.Windows.Forms.Form
+    Dim Exercise As Boolean
+    Dim CountDown As Integer
+    Dim PhaseOver As Boolean
+    Dim TheWidth As Integer
 
     ''' <summary>
     ''' Each control taking part in dragging must have a name ending in its group number, with a

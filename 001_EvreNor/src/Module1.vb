@@ -72,6 +72,11 @@ Module Module1
     Public PercentDone As Byte
     Public R2L As Byte
     Public SubjectTotal As Byte
+    Public Enum ExerciseType
+        IsImage = 1
+        IsAudio = 2
+        IsVideo = 3
+    End Enum
     Public lbtVector As Byte() = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
     'Random Class
     Private objRandom As Random = New Random(System.DateTime.Now.Ticks Mod Integer.MaxValue)
@@ -1205,7 +1210,7 @@ exitdo:
         End If
     End Sub
 
-    Public Function ScaleUp(ByVal Dimension As Integer, ByVal IsHeight As Boolean) As Integer
+    Public Function ScaleUp(ByVal Dimension As Integer, Optional ByVal IsHeight As Boolean = False) As Integer
         If Not IsHeight Then Dimension = Dimension * ScaleW Else Dimension = Dimension * ScaleH
         Return Dimension
     End Function

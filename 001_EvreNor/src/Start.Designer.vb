@@ -1,5 +1,23 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Start
     Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+
 
     'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
@@ -801,4 +819,48 @@ Partial Class Start
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Label_Branelio As System.Windows.Forms.Label
+    Friend WithEvents Label_System As System.Windows.Forms.Label
+    Friend WithEvents Speech As System.Windows.Forms.Button
+    Friend WithEvents SpeechLines As System.Windows.Forms.ListBox
+    Friend WithEvents Timer_Animation As System.Windows.Forms.Timer
+    Friend WithEvents FrontDoor As System.Windows.Forms.Button
+    Friend WithEvents Button_AddSubject As System.Windows.Forms.Button
+    Friend WithEvents Button_Help As System.Windows.Forms.Button
+    Friend WithEvents TextBox_Help As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_UserName As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Language As System.Windows.Forms.Button
+    Friend WithEvents Panel_Splash_Shadow As System.Windows.Forms.Button
+    Friend WithEvents Panel_Splash As System.Windows.Forms.Panel
+    Friend WithEvents Label_School As System.Windows.Forms.Label
+    Friend WithEvents Label_Distribution As System.Windows.Forms.Label
+    Friend WithEvents Label_UserName As System.Windows.Forms.Label
+    Friend WithEvents Label_Title As System.Windows.Forms.Label
+    Friend WithEvents TextBox_ExportHelp As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox_Spare As System.Windows.Forms.ListBox
+    Friend WithEvents Timer_Progress As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialog3 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents block10 As System.Windows.Forms.Button
+    Friend WithEvents block9 As System.Windows.Forms.Button
+    Friend WithEvents block8 As System.Windows.Forms.Button
+    Friend WithEvents block7 As System.Windows.Forms.Button
+    Friend WithEvents block6 As System.Windows.Forms.Button
+    Friend WithEvents block5 As System.Windows.Forms.Button
+    Friend WithEvents block4 As System.Windows.Forms.Button
+    Friend WithEvents block3 As System.Windows.Forms.Button
+    Friend WithEvents block2 As System.Windows.Forms.Button
+    Friend WithEvents block1 As System.Windows.Forms.Button
+    Friend WithEvents Button_Quit As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Timer_CodesOpen As System.Windows.Forms.Timer
+    Friend WithEvents OpenFileDialog4 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Panel_RoundShape As System.Windows.Forms.Panel
+    Friend WithEvents Button_Animation As System.Windows.Forms.Button
+    Friend WithEvents TextBox_Help2 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel_Backdrop As System.Windows.Forms.Panel
+    Friend WithEvents Process_Updater As System.Diagnostics.Process
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

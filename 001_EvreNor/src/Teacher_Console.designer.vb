@@ -1,5 +1,7 @@
 Partial Class Teacher_Console
     Inherits System.Windows.Forms.Form
+    Public ExercisesToMark As Byte
+    Public ShowGradeNo As Byte
 
     Friend WithEvents FrontDoor As System.Windows.Forms.Button
     Friend WithEvents SoundPlayer As AxWMPLib.AxWindowsMediaPlayer

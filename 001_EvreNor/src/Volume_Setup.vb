@@ -2,6 +2,12 @@ Imports System.Xml
 
 Partial Public Class Volume_Setup
     Inherits System.Windows.Forms.Form
+    Public AllowClose As Boolean
+    Public Quitting As Boolean
+    Public HelpClosed As Boolean
+    Public VolWindow As ManagedWinapi.Windows.SystemWindow
+    Private VolDoc As XmlDocument
+    Private WaveIn As NAudio.Wave.WaveIn
 
     Friend WithEvents ListBox_Mixers As System.Windows.Forms.ListBox
     Friend WithEvents ListBox_DestLines As System.Windows.Forms.ListBox

@@ -15,6 +15,7 @@ Public Class Start_Form
     Inherits System.Windows.Forms.Form
     Dim ProgDataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
     Dim objIniFile As New Module1.IniFile(ProgDataFolder & "\branelio\branelio.ini")
+    Dim IsXP As Boolean
     Private Declare Function FindWindow Lib "User32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
