@@ -23,14 +23,14 @@ Namespace AxWMPLib
         Private StartPosition As Double
         Private Playing As Boolean
         Private Paused As Boolean
-        Public ReadOnly Ctlcontrols As Controls
+        Public ReadOnly Ctlcontrols As PlayerControls
         Public ReadOnly settings As New PlayerSettings
         Public ReadOnly currentMedia As New Media
         Public Property stretchToFit As Boolean
         Public Property OcxState As Object
 
         Public Sub New()
-            Ctlcontrols = New Controls(Me)
+            Ctlcontrols = New PlayerControls(Me)
             BackColor = Drawing.Color.Black
         End Sub
 
@@ -52,7 +52,7 @@ Namespace AxWMPLib
 
         Public ReadOnly Property playState As WMPLib.WMPPlayState
             Get
-                If Playing AndAlso Position() >= currentMedia.duration Then DoStop()
+                CheckEnd()
                 If Playing Then Return WMPLib.WMPPlayState.wmppsPlaying
                 If Paused Then Return WMPLib.WMPPlayState.wmppsPaused
                 Return WMPLib.WMPPlayState.wmppsStopped
@@ -63,6 +63,11 @@ Namespace AxWMPLib
             Return StartPosition + Clock.Elapsed.TotalSeconds
         End Function
 
+        ' At the end of the media the player stops and goes back to the start.
+        Private Sub CheckEnd()
+            If Playing AndAlso Position() >= currentMedia.duration Then DoStop()
+        End Sub
+
         Private Sub DoStop()
             Clock.Reset()
             StartPosition = 0
@@ -70,7 +75,7 @@ Namespace AxWMPLib
             Paused = False
         End Sub
 
-        Public Class Controls
+        Public Class PlayerControls
             Private ReadOnly Owner As AxWindowsMediaPlayer
             Friend Sub New(ByVal Player As AxWindowsMediaPlayer)
                 Owner = Player
@@ -93,8 +98,8 @@ Namespace AxWMPLib
             End Sub
             Public Property currentPosition As Double
                 Get
-                    Dim p As Double = Owner.Position()
-                    Return Math.Min(p, Owner.currentMedia.duration)
+                    Owner.CheckEnd()
+                    Return Math.Min(Owner.Position(), Owner.currentMedia.duration)
                 End Get
                 Set(ByVal value As Double)
                     Owner.StartPosition = Math.Max(0, value)
@@ -124,6 +129,14 @@ Namespace AxWMPLib
                                 duration = WavLength(Stream)
                             Case ".mp3"
                                 duration = Mp3Length(Stream)
+                            Case ".aif", ".aiff"
+                                duration = AiffLength(Stream)
+                            Case ".mp4", ".m4a", ".m4v", ".mov"
+                                duration = Mp4Length(Stream)
+                            Case Else ' AVI, ASF (wmv, wma) and FLV give it in their first bytes
+                                Dim Head(65535) As Byte
+                                ReDim Preserve Head(Stream.Read(Head, 0, Head.Length) - 1)
+                                duration = HeadLength(Head)
                         End Select
                     End Using
                     attributeCount = 5
@@ -151,6 +164,80 @@ Namespace AxWMPLib
                         Stream.Position += Size + (Size And 1)
                     End If
                 Loop
+                Return 0
+            End Function
+
+            Private Shared Function BigEndian(ByVal Bytes As Byte(), ByVal At As Integer, ByVal Count As Integer) As Double
+                Dim Value As Double
+                For i As Integer = At To At + Count - 1
+                    Value = Value * 256 + Bytes(i)
+                Next
+                Return Value
+            End Function
+
+            ' AIFF: the COMM chunk's sample frames over its rate (an 80-bit float).
+            Private Shared Function AiffLength(ByVal Stream As Stream) As Double
+                Dim Chunk(7) As Byte
+                Stream.Position = 12
+                Do While Stream.Read(Chunk, 0, 8) = 8
+                    Dim Size As Long = CLng(BigEndian(Chunk, 4, 4))
+                    If System.Text.Encoding.ASCII.GetString(Chunk, 0, 4) = "COMM" Then
+                        Dim Comm(17) As Byte
+                        Stream.Read(Comm, 0, 18)
+                        Dim Rate As Double = BigEndian(Comm, 10, 8) * 2 ^ ((BigEndian(Comm, 8, 2) And &H7FFF) - 16383 - 63)
+                        Return If(Rate > 0, BigEndian(Comm, 2, 4) / Rate, 0)
+                    End If
+                    Stream.Position += Size + (Size And 1)
+                Loop
+                Return 0
+            End Function
+
+            ' MP4/MOV: the movie header (mvhd) in the moov box, its duration over its time scale.
+            Private Shared Function Mp4Length(ByVal Stream As Stream) As Double
+                Dim Box(15) As Byte
+                Do While Stream.Read(Box, 0, 8) = 8
+                    Dim Start As Long = Stream.Position - 8
+                    Dim Size As Long = CLng(BigEndian(Box, 0, 4))
+                    If Size = 1 AndAlso Stream.Read(Box, 8, 8) = 8 Then Size = CLng(BigEndian(Box, 8, 8))
+                    If Size = 0 Then Size = Stream.Length - Start
+                    Dim Kind As String = System.Text.Encoding.ASCII.GetString(Box, 4, 4)
+                    If Kind = "mvhd" Then
+                        Dim Header(31) As Byte
+                        Stream.Read(Header, 0, 32)
+                        If Header(0) = 1 Then Return BigEndian(Header, 24, 8) / BigEndian(Header, 20, 4)
+                        Return BigEndian(Header, 16, 4) / BigEndian(Header, 12, 4)
+                    End If
+                    If Kind <> "moov" Then Stream.Position = Start + Size
+                    If Size < 8 Then Exit Do
+                Loop
+                Return 0
+            End Function
+
+            Private Shared Function Find(ByVal Head As Byte(), ByVal Mark As Byte()) As Integer
+                For i As Integer = 0 To Head.Length - Mark.Length
+                    Dim j As Integer = 0
+                    Do While j < Mark.Length AndAlso Head(i + j) = Mark(j)
+                        j += 1
+                    Loop
+                    If j = Mark.Length Then Return i
+                Next
+                Return -1
+            End Function
+
+            ' AVI: main header (avih) frames times the frame time; ASF: file properties play duration
+            ' less preroll; FLV: onMetaData's duration.
+            Private Shared Function HeadLength(ByVal Head As Byte()) As Double
+                Dim At As Integer = Find(Head, System.Text.Encoding.ASCII.GetBytes("avih"))
+                If At >= 0 AndAlso At + 32 <= Head.Length Then Return BitConverter.ToInt32(Head, At + 8) * CDbl(BitConverter.ToInt32(Head, At + 24)) / 1000000.0
+                At = Find(Head, {&HA1, &HDC, &HAB, &H8C, &H47, &HA9, &HCF, &H11, &H8E, &HE4, &H0, &HC0, &HC, &H20, &H53, &H65})
+                If At >= 0 AndAlso At + 88 <= Head.Length Then Return BitConverter.ToInt64(Head, At + 64) / 10000000.0 - BitConverter.ToInt64(Head, At + 80) / 1000.0
+                At = Find(Head, System.Text.Encoding.ASCII.GetBytes("duration"))
+                If At >= 0 AndAlso At + 17 <= Head.Length AndAlso Head(0) = &H46 AndAlso Head(At + 8) = 0 Then
+                    Dim Number(7) As Byte
+                    Array.Copy(Head, At + 9, Number, 0, 8)
+                    Array.Reverse(Number)
+                    Return BitConverter.ToDouble(Number, 0)
+                End If
                 Return 0
             End Function
 
