@@ -536,13 +536,15 @@ Partial Public Class Audio_Video
             End If
             ' SoundPlayer is switched to the default clip before the recording below is deleted.
             SoundPlayer.URL = Application.StartupPath & "\defaultA.mp3"
-            ' Recordings are named after the ObjectList index of the removed entry, so the fifth
-            ' entry's recording is r4.mp3. The read-only flag is cleared first because File.Delete
-            ' fails on read-only files.
-            If File.Exists(FilesHome & "r" & LastAction & ".mp3") Then
-                File.SetAttributes(FilesHome & "r" & LastAction & ".mp3", FileAttributes.Normal)
-                File.Delete(FilesHome & "r" & LastAction & ".mp3")
-            End If
+            ' Recordings are named after their trigger, so those of the one or two triggers just
+            ' removed go with them. The read-only flag is cleared first because File.Delete fails
+            ' on read-only files.
+            For Count = TriggerTotal + 1 To TriggerTotal + 2
+                If File.Exists(FilesHome & "r" & Count & ".mp3") Then
+                    File.SetAttributes(FilesHome & "r" & Count & ".mp3", FileAttributes.Normal)
+                    File.Delete(FilesHome & "r" & Count & ".mp3")
+                End If
+            Next
             ' With no triggers left the empty lesson is saved and MoveObjects stays open. Of its
             ' three buttons, only the length button is left usable.
             If TriggerTotal = 0 Then

@@ -29,17 +29,16 @@ Partial Public Class Audio_Video
             ' files being deleted is the one it has loaded.
             SoundPlayer.URL = Application.StartupPath & "\defaultA.mp3"
 
-            ' Every pass clears slots 1 to 5, but r1.mp3 to r5.mp3 are the same five names each
-            ' time; the File.Exists check makes the repeats do nothing.
+            ' Every pass clears slots 1 to 5 and the trigger's recording r<n>.mp3.
             For IndexTrigger As Integer = 1 To TriggerTotal
                 For Triggers As Integer = 1 To 5
                     SetTrigger(IndexTrigger, Triggers, Nothing)
-                    If System.IO.File.Exists(FilesHome & "r" & Triggers & ".mp3") Then
-                        ' File.Delete refuses read-only files, so the attribute is reset first.
-                        IO.File.SetAttributes(FilesHome & "r" & Triggers & ".mp3", IO.FileAttributes.Normal)
-                        IO.File.Delete(FilesHome & "r" & Triggers & ".mp3")
-                    End If
                 Next
+                If System.IO.File.Exists(FilesHome & "r" & IndexTrigger & ".mp3") Then
+                    ' File.Delete refuses read-only files, so the attribute is reset first.
+                    IO.File.SetAttributes(FilesHome & "r" & IndexTrigger & ".mp3", IO.FileAttributes.Normal)
+                    IO.File.Delete(FilesHome & "r" & IndexTrigger & ".mp3")
+                End If
             Next
 
             ObjectList.Items.Clear()
@@ -207,8 +206,9 @@ Partial Public Class Audio_Video
             Else
                 MediaLength = TotalLength
             End If
-
-        Else
+        End If
+        ' A length still unknown is read by Timer_Media, which then shows the panel itself.
+        If MediaLength > 0 Then
             SetGapType()
 
             StartPos = 0
@@ -512,10 +512,8 @@ Partial Public Class Audio_Video
     ''' </summary>
     Private Sub BackgroundWorkerCopyFile_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerCopyFile.DoWork
 
-        ' Set UIOption to AllDialogs to show a progress dialog while copying.
-        Dim ShowDialog = FileIO.UIOption.AllDialogs
         Try
-            My.Computer.FileSystem.CopyFile(NewFileName, MediaHome, ShowDialog)
+            My.Computer.FileSystem.CopyFile(NewFileName, MediaHome)
         Catch ex As Exception
             MsgBox("Error: The file was not copied.")
             ' Directory.Delete without the recursive flag removes the folder only when it is

@@ -433,6 +433,8 @@ If Not GetMediaLength Then
     End If
     Timer_PlayerLoading.Stop()
     Timer_EndLoad.Stop()
+    ' Leaving a test gives the editor back its objects and player buttons.
+    If Test Then ShowAll() : Button_Play.Show() : Button_Pause.Show() : Button_GoStart.Show() : Button_GoEnd.Show() : Button_ChangePos.Enabled = True
     Test = False
     Started = False
     EndProgress2()

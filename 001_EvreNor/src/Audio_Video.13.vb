@@ -187,7 +187,7 @@ Partial Public Class Audio_Video
             Sleep(500)
             Button_PauseRecord.Enabled = True
             LightOn.Show()
-            RecStart = Environment.TickCount
+            RecStart = Environment.TickCount : PauseLength = 0
             StartRecord()
         Else
             ' Clearing the URL before StartPlayer with FromStart False reloads the exercise.
@@ -285,7 +285,7 @@ Partial Public Class Audio_Video
         Button_Replay.Hide()
     End Sub
 
-    Private Sub Audio_Video_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Audio_Video_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         Me.Refresh()
 
     End Sub

@@ -36,7 +36,7 @@ Partial Public Class Audio_Video
                     Sleep(500)
                     Button_PauseRecord.Enabled = True
                     LightOn.Show()
-                    RecStart = Environment.TickCount
+                    RecStart = Environment.TickCount : PauseLength = 0
                     StartRecord()
                 ElseIf ActionCode = 0 Then
                     FromStart = False
@@ -210,7 +210,7 @@ Partial Public Class Audio_Video
         SoundPlayer.Ctlcontrols.play()
     End Sub
 
-    Private Sub RichTextBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RichTextBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.GotFocus
         Button_Base.Focus()
     End Sub
 

@@ -314,7 +314,7 @@ Buildclean:
         ShowButtonHide(False)
         ' A link (anything containing "//") is given to the player as is. A local file's path is
         ' the exercise folder plus name plus extension, e.g. "...\Lesson\" & "Lesson" & ".mp3".
-        If InStr(MediaHome, "//") > 0 Then
+        If InStr(TheExtension, "//") > 0 Then
             MediaHome = TheExtension
         Else
             MediaHome = FilesHome & TheName & TheExtension
@@ -332,6 +332,7 @@ Buildclean:
 
         ExName = TheName
         TriggerTotal = 0
+        ReDim Triggers(255, 4)
         StartPos = 0
         MediaLength = 0
         UseLanguage = False

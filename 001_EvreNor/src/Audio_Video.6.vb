@@ -44,6 +44,7 @@ Partial Public Class Audio_Video
         ' non-empty lines only.
         TCount = -1
         TempString = ""
+        ReDim Triggers(255, 4)
 
         'Split the content from 1 string to a string array
         TheLines = ContentsOfFile.Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries)
@@ -146,10 +147,10 @@ Partial Public Class Audio_Video
                 Else
                     AllowGoEnd = True
                     IsYT = False
-                    ' For a local file the second comma item is split on backslashes and only the
+                    ' For a local file the last comma item is split on backslashes and only the
                     ' 2nd and 3rd parts are kept, so it needs at least three parts;
                     ' "a\Unit1\clip.mp3" becomes "Unit1\clip.mp3".
-                    MediaHome = LineItems(1)
+                    MediaHome = LineItems(LineItems.Length - 1)
                     TempSplit = MediaHome.Split("\")
                     MediaHome = (TempSplit(1).Trim & "\" & TempSplit(2).Trim)
 
@@ -869,7 +870,7 @@ Partial Public Class Audio_Video
         Sleep(500)
         Button_PauseRecord.Enabled = True
         LightOn.Show()                                               'Show the light turned on
-        RecStart = Environment.TickCount            ' Time record started to get length
+        RecStart = Environment.TickCount : PauseLength = 0   ' Time record started to get length
         StartRecord()
     End Sub
 

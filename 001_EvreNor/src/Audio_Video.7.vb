@@ -26,7 +26,7 @@ Partial Public Class Audio_Video
         Label_WritingTimeSeconds.Text = "(" & GetText(237, 0, False) & ")"
         ' Positions are set after the texts change, so they use the label's current width.
         Writing_Counter.Left = Label_WritingTime.Left + Label_WritingTime.Width
-        Label_Seconds.Left = Label_WritingTime.Left + Label_WritingTime.Width + Writing_Counter.Left
+        Label_WritingTimeSeconds.Left = Writing_Counter.Left + Writing_Counter.Width
 
         Label_WritingTime.Show()
         Writing_Counter.Show()

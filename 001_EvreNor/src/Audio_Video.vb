@@ -12,7 +12,7 @@ Partial Public Class Audio_Video
     Dim MyTitle As String
     Dim StartTime As Long
     Dim MediaButtonState(3) As Boolean
-    Dim TriggersDone(99) As Boolean
+    Dim TriggersDone(255) As Boolean
     Dim MyCountDown As Integer = -5000
     Dim ClosedDoorSize As Integer
     Dim Acounter As Byte
