@@ -581,7 +581,7 @@ Partial Public Class Audio_Video
                         End If
                     End If
                     ' Stopped is checked only once the marker maps to a time after zero.
-                    Dim PosInTime As Long = TimeFromPosition(ScaleUp(Marker.Left))
+                    Dim PosInTime As Long = TimeFromPosition(Marker.Left)
                     If PosInTime > 0 Then
                         Started = True
                         If Stopped = True Then

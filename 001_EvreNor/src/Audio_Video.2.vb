@@ -134,12 +134,17 @@ Partial Public Class Audio_Video
 
         Panel_RoundShape.Width = Start.Panel_RoundShape.Width : Panel_RoundShape.Height = Start.Panel_RoundShape.Height
         Panel_RoundShape.Left = Start.Panel_RoundShape.Left : Panel_RoundShape.Top = Start.Panel_RoundShape.Top
+        ' Mono stacks the controls made before the form (the browser) under all the others, and the
+        ' ones shown later under those: raising each in turn from the back gives the designed order.
+        For Each Item As Control In Controls.Cast(Of Control).Reverse.ToList : Item.BringToFront() : Next
 
         SetButtons()
     End Sub
 
     Private Sub Audio_Video_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Transitioning = False
+        ' Mono raises Shown inside Show(), so the switch is ended once the form that called Show
+        ' has closed.
+        BeginInvoke(New MethodInvoker(Sub() Transitioning = False))
 
         MyCountDown = -5000
         ' ASPlayerRun keeps Timer_RunSoundPlayer from being started again on later showings.

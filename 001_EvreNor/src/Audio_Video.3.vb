@@ -55,7 +55,7 @@ Partial Public Class Audio_Video
         ElseIf ReplyNo = 2 Then
             ' The marker was moved to the recording's end above, so MSecs is taken again from it
             ' before the next task is placed.
-            MSecs = TimeFromPosition(ScaleUp(Marker.Left, False))
+            MSecs = TimeFromPosition(Marker.Left)
             Button_ChangePos.Left = Marker.Left - ScaleUp(30, False)
             RecordingDetails("R" & ObjectName)
         ElseIf ReplyNo = 3 Then
@@ -206,7 +206,7 @@ Partial Public Class Audio_Video
     Private Sub WritingDetails(ByVal TheName As String)
         If ActionCode > 1 And ActionCode <> 3 Then Counter += 1 : TriggerNo = Counter : Marker.Left += ScaleUp(10, False)
         If ActionCode <> 3 Then SetTrigger(TriggerNo, 1, MSecs) _
-        Else Counter += 1 : TriggerNo = Counter : SetTrigger(TriggerNo, 1, TimeFromPosition(ScaleUp(Marker.Left, False)))
+        Else Counter += 1 : TriggerNo = Counter : SetTrigger(TriggerNo, 1, TimeFromPosition(Marker.Left))
         SetTrigger(TriggerNo, 2, 5)
         Dim ObjectName = "e" & TriggerNo, ObjectText As String = GetText(106, 0, False)
         ' Needs at least 5 characters. English keeps 4 and appends "e".

@@ -383,7 +383,7 @@ Partial Public Class Audio_Video
                     End If
 
                     Dim MyTime As Long
-                    MyTime = TimeFromPosition(ScaleUp(Marker.Left, False))
+                    MyTime = TimeFromPosition(Marker.Left)
                     If MyTime > 0 Then Started = True
 
                     Cursor = Cursors.Default
@@ -591,7 +591,7 @@ Partial Public Class Audio_Video
         StartMarker.Hide()
 
         Dim NewPosition As Integer
-        NewPosition = ScaleUp(Marker.Left, False)
+        NewPosition = Marker.Left
         MSecs = TimeFromPosition(NewPosition)
 
         ' A position outside StartPos..EndPos returns to the start instead of seeking.

@@ -237,10 +237,10 @@ Buildclean:
                             Dim Name1 As String = Ext1.Substring(0, Ext1.Length - 4)
                             Dim Ct As Integer = Name1.Length - 1
                             Dim Iteration As Byte
-                            ' Walks back from the end to the last backslash, counting characters.
+                            ' Walks back from the end to the last path separator, counting characters.
                             ' For "C:\m\song", Ct stops at index 3 and Iteration reaches 4, so
                             ' Substring(4, 4) gives "song".
-                            Do Until Name1(Ct) = "\"
+                            Do Until Name1(Ct) = Path.DirectorySeparatorChar
                                 Ct = Ct - 1
                                 Iteration = Iteration + 1
                             Loop

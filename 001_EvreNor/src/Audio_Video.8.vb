@@ -33,7 +33,7 @@ Partial Public Class Audio_Video
         ' Shift comes from time, not pixels. If StartTime is 12000 and Unit is 500, NewPos is
         ' 11500, and Shift is the pixel distance between the two positions that PositionFromTime
         ' gives.
-        Dim StartTime As Integer = TimeFromPosition(ScaleUp(ObjectSelected.Left, False)) 'Initial time position
+        Dim StartTime As Integer = TimeFromPosition(ObjectSelected.Left) 'Initial time position
         Dim NewPos As Integer = StartTime - Unit 'New time position
         Dim NewD As Integer = PositionFromTime(NewPos) 'New position from time
         Dim Shift As Integer 'Shift
@@ -237,19 +237,19 @@ Partial Public Class Audio_Video
     Private Sub UpdateTriggers(Optional ByVal ObjectToRight As Boolean = False, Optional ByVal ObjectToLeft As Boolean = False, Optional ByVal IsBack As Boolean = False)
 
         If IsBack = False Then
-            SetTrigger(TriggerNo, 1, TimeFromPosition(ScaleUp(ObjectSelected.Left, False))) 'Sets new time point for selected object
+            SetTrigger(TriggerNo, 1, TimeFromPosition(ObjectSelected.Left)) 'Sets new time point for selected object
         Else
-            SetTrigger(TriggerNo, 1, TimeFromPosition(ScaleUp(ObjectSelected.Left, False) + ScaleUp(ObjectSelected.Width, False))) 'Sets new time point for selected object
+            SetTrigger(TriggerNo, 1, TimeFromPosition(ObjectSelected.Left + ObjectSelected.Width)) 'Sets new time point for selected object
         End If
 
         If ObjectToRight = True Then
             If IsBack = True Then
-                SetTrigger(TriggerNo, 1, TimeFromPosition(ScaleUp(Object2.left, False))) 'Sets new time point for Object2
+                SetTrigger(TriggerNo, 1, TimeFromPosition(Object2.left)) 'Sets new time point for Object2
             Else
-                SetTrigger(TriggerNo + 1, 1, TimeFromPosition(ScaleUp(Object2.left, False)))
+                SetTrigger(TriggerNo + 1, 1, TimeFromPosition(Object2.left))
             End If
         ElseIf ObjectToLeft = True Then
-            SetTrigger(TriggerNo - 1, 1, TimeFromPosition(ScaleUp(Object2.left, False)))
+            SetTrigger(TriggerNo - 1, 1, TimeFromPosition(Object2.left))
         End If
 
     End Sub
@@ -260,29 +260,27 @@ Partial Public Class Audio_Video
         Sleep(10)
         ' Times are in milliseconds and are shown in seconds with one decimal, using the current
         ' culture. For example, 12340 becomes "12.3".
-        Dim position1 As String = CDbl(TimeFromPosition(ScaleUp(ObjectSelected.Left, False)) / 1000).ToString("N1")
+        Dim position1 As String = CDbl(TimeFromPosition(ObjectSelected.Left) / 1000).ToString("N1")
         MoveObjects.Time_DisplayMR.Text = position1 + " " & GetText(237, , False)
         MoveObjects.Time_DisplayMR.Update()
     End Sub
     Private Sub Update_Time_DisplayFO()
         Sleep(10)
-        Dim position2 As String = CDbl(TimeFromPosition(ScaleUp(ObjectSelected.Left, False)) / 1000).ToString("N1")
+        Dim position2 As String = CDbl(TimeFromPosition(ObjectSelected.Left) / 1000).ToString("N1")
         MoveObjects.Time_DisplayFO.Text = position2 + " " & GetText(237, , False)
         MoveObjects.Time_DisplayFO.Update()
     End Sub
 
     Private Sub Update_Front_Time_Display()
         Sleep(10)
-        Dim Temps3 As String = CDbl(TimeFromPosition(ScaleUp(ObjectSelected.Left, False)) / 1000).ToString("N1")
+        Dim Temps3 As String = CDbl(TimeFromPosition(ObjectSelected.Left) / 1000).ToString("N1")
         MoveObjects.Time_DisplayZF.Text = Temps3 + " " & GetText(237, , False)
         MoveObjects.Time_DisplayZF.Update()
     End Sub
 
     Private Sub Update_Back_Time_Display()
         Sleep(10)
-        ' Both edges are converted through ScaleUp(..., False) before they are added, so the sum
-        ' is the unscaled position of the right edge.
-        Dim back As Integer = (ScaleUp(ObjectSelected.Left, False) + ScaleUp(ObjectSelected.Width, False))
+        Dim back As Integer = ObjectSelected.Left + ObjectSelected.Width
         Dim Temps3 As String = CDbl(TimeFromPosition(back) / 1000).ToString("N1")
         MoveObjects.Time_DisplayZB.Text = Temps3 + " " & GetText(237, , False)
         MoveObjects.Time_DisplayZB.Update()

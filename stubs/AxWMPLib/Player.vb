@@ -10,6 +10,7 @@ Namespace WMPLib
         wmppsStopped = 1
         wmppsPaused = 2
         wmppsPlaying = 3
+        wmppsTransitioning = 9
     End Enum
 End Namespace
 
@@ -23,6 +24,7 @@ Namespace AxWMPLib
         Private StartPosition As Double
         Private Playing As Boolean
         Private Paused As Boolean
+        Private OpenedAt As Date
         Public ReadOnly Ctlcontrols As PlayerControls
         Public ReadOnly settings As New PlayerSettings
         Public ReadOnly currentMedia As New Media
@@ -53,6 +55,7 @@ Namespace AxWMPLib
         Public ReadOnly Property playState As WMPLib.WMPPlayState
             Get
                 CheckEnd()
+                If Playing AndAlso (Now - OpenedAt).TotalMilliseconds < 250 Then Return WMPLib.WMPPlayState.wmppsTransitioning
                 If Playing Then Return WMPLib.WMPPlayState.wmppsPlaying
                 If Paused Then Return WMPLib.WMPPlayState.wmppsPaused
                 Return WMPLib.WMPPlayState.wmppsStopped
@@ -82,6 +85,9 @@ Namespace AxWMPLib
             End Sub
             Public Sub play()
                 If String.IsNullOrEmpty(Owner.MyUrl) Then Exit Sub
+                ' Like the player, the media is opened at play when it was not there as the URL was set,
+                ' and the player takes a moment to start.
+                If Owner.currentMedia.attributeCount = 0 Then Owner.currentMedia.Load(Owner.MyUrl) : Owner.OpenedAt = Now
                 If Owner.Position() >= Owner.currentMedia.duration Then Owner.DoStop()
                 Owner.Playing = True
                 Owner.Paused = False
