@@ -1,0 +1,12 @@
+' The texts the program reads from MDCP.xml through Module1.GetText.
+Public Class TextsTests
+
+    <Fact>
+    Public Sub GetTextGivesTheEnglishTextAndItsSecondItem()
+        DefaultLanguage = "ENGLISH"
+        LoadXML()
+        Assert.Equal("&Yes", GetText(190))
+        Assert.Equal("Full screen", GetText(1))
+        Assert.Equal("Go on to the next step.", GetText(1, 1))
+    End Sub
+End Class
