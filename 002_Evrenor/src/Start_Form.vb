@@ -37,7 +37,8 @@ Public Class Start_Form
         ' In VB a string equals Nothing when it is empty, so an empty DefaultLanguage entry is
         ' treated the same as a missing one.
         If IniValue = Nothing Then
-            DefaultLanguage = CultureInfo.CurrentCulture.ToString()
+            ' Padded, so that a short or empty culture name (the invariant culture) is read too.
+            DefaultLanguage = CultureInfo.CurrentCulture.ToString().PadRight(5)
             ' The region is read from positions 3 and 4 of a name such as "en-GB". Other regions
             ' fall through to the two-letter language test, and any language not listed here
             ' becomes ENGLISH_US.
@@ -269,7 +270,7 @@ Public Class Start_Form
 
         Dim test As String
         ' FILE Branelio.ini  --------------------------
-        test = Application.StartupPath & "\Branelio.ini"
+        test = objIniFile.FileName
         If System.IO.File.Exists(test) = True Then
             objIniFile.WriteString("Settings", "Registered", Nothing)
         End If
