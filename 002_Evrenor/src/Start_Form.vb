@@ -61,6 +61,8 @@ Public Class Start_Form
             ' exactly, otherwise every text falls back to English.
             DefaultLanguage = IniValue
         End If
+        ' The messages (ShowRequest) take their texts from the main program's MDCP.xml.
+        LoadXML()
         SetText()
 
         Dim line() As String
