@@ -263,7 +263,7 @@ Public Class Start_Form
         If Result = Nothing Then Register()
         myProcessstartinfo = New ProcessStartInfo()
         myProcess = New Process()
-        myProcess.StartInfo.FileName = Application.StartupPath & "\EvreNor.exe"
+        myProcess.StartInfo.FileName = Path.Combine(Application.StartupPath, "EvreNor.exe")
         myProcess.Start()
 
     End Sub
