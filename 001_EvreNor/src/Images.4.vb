@@ -249,6 +249,17 @@ Partial Public Class Images
         Update()
     End Sub
 
+    Private Sub BackgroundWorker_PlayRecord_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker_PlayRecord.DoWork
+        ' TaskNo 2 converts the take to an MP3 with the same base name; 1 plays it back.
+        If TaskNo = 2 Then ConvertToMP3(saverep & Temp & ".wav", saverep & Temp & ".mp3") Else PlayRecord()
+    End Sub
+
+    Private Sub BackgroundWorker_PlayRecord_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_PlayRecord.RunWorkerCompleted
+        ' After a short take the student may record again; a converted one is played by Timer_Loading.
+        If TaskNo = 1 Then Application.UseWaitCursor = False Else Timer_Loading.Start()
+        TaskNo = 0
+    End Sub
+
     Private Sub ClearAll()
         ' Assumes Pdetails has been allocated with bounds of at least (9, 8).
         For x1 As Integer = 0 To 9

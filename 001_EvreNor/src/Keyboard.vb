@@ -487,4 +487,42 @@ Partial Public Class Exploitation
         End If
     End Sub
 
+#Region "Teacher's prompt"
+
+    ''' <summary>
+    ''' The prompt of the item and phase shown, named as the run plays it (Images.5.vb:167).
+    ''' </summary>
+    Public Function PromptFile() As String
+        Dim Phase As Byte = 1
+        If CurrentPhase.Text = GetText(119) Then Phase = 2
+        If CurrentPhase.Text = GetText(106) Then Phase = 3
+        Return FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
+    End Function
+
+    ' Started after EndRecord: the take is played back, then kept as the prompt or recorded again.
+    Private Sub BackgroundWorker_PlayRecord_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker_PlayRecord.DoWork
+        PlayRecord()
+    End Sub
+    Private Sub BackgroundWorker_PlayRecord_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_PlayRecord.RunWorkerCompleted
+        Application.UseWaitCursor = False
+        If ShowRequest(GetText(132), GetText(190), GetText(180), "") = GetText(180) Then
+            ShowRequest(GetText(72), "&OK", "", "")
+            LightOn.Show() : LightOff.Hide()
+            StartRecord()
+        Else
+            ConvertToMP3(saverep & Temp & ".wav", PromptFile())
+            Button_PlayRecording.Enabled = True
+        End If
+    End Sub
+
+    ' Started with the prompt file as argument, once the player has let it go.
+    Private Sub BackgroundWorker_DeleteFile_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker_DeleteFile.DoWork
+        If IO.File.Exists(e.Argument) Then
+            IO.File.SetAttributes(e.Argument, IO.FileAttributes.Normal)
+            IO.File.Delete(e.Argument)
+        End If
+    End Sub
+
+#End Region
+
 End Class

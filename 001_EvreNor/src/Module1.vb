@@ -678,6 +678,14 @@ exitdo:
         _Conversion.Start()
     End Sub
 
+    Private Sub _Conversion_Progress(ByVal e As LameProgress) Handles _Conversion.Progress
+        PercentDone = e.PercentDone
+    End Sub
+
+    Private Sub _Conversion_Done() Handles _Conversion.Done
+        PercentDone = 100
+    End Sub
+
     Public Function RandomNumber(ByVal MaxNumber As Integer, Optional ByVal MinNumber As Integer = 0) As Integer
         'This function borrowed from Microsoft's Optimizer
         ' by default, set the lower bound to 0.

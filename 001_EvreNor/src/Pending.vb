@@ -1,15 +1,6 @@
 ' Declarations whose behaviour a later issue writes; each throws NotImplementedException naming its issue.
 Imports System.Xml
 
-Public Class Conversion
-    Public InFile As String
-    Public OutFile As String
-    Public Options As String
-    Public Sub Start()
-        Throw New NotImplementedException("[recording]")
-    End Sub
-End Class
-
 Module Pending
     Public Sub ShowVideo()
         Throw New NotImplementedException("[console]")

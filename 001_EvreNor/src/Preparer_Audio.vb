@@ -202,8 +202,8 @@ Public Class LameProgress
 
     Public ReadOnly Property PlayCPU() As Single
         Get
-            ' The group text is converted implicitly to Single using the current culture.
-            Return _m.Groups(8).Value
+            ' lame writes a point as the decimal separator, whatever the culture.
+            Return Single.Parse(_m.Groups(8).Value, Globalization.CultureInfo.InvariantCulture)
         End Get
     End Property
 
