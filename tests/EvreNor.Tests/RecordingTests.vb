@@ -1,38 +1,69 @@
 Imports System.Globalization
 Imports System.Threading
 
-' A recorded take turned into an MP3 by the LAME encoder, as the editors do it.
+' A recorded take played back and turned into an MP3 by the LAME encoder, as the editors do it.
 Public Class RecordingTests
+
+    Private Shared Sub NewTake(ByVal Length As Integer)
+        saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
+        Directory.CreateDirectory(saverep)
+        StartRecord()
+        Sleep(Length)
+        EndRecord()
+    End Sub
 
     <Fact>
     Public Sub ATakeIsConvertedToMP3WithItsProgress()
-        Dim Dir As String = Path.Combine(Path.GetTempPath(), "rec-" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(Dir)
-        Dim Wav As String = Path.Combine(Dir, "take.wav")
-        Using w As New NAudio.Wave.WaveFileWriter(Wav, New NAudio.Wave.WaveFormat(44100, 16, 1))
-            w.Write(New Byte(88200 * 3 - 1) {}, 0, 88200 * 3)
-        End Using
+        NewTake(1000)
         ' lame writes "510.00x", which must read the same where the comma is the separator.
         Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-FR")
         Dim Seen As New List(Of Single)
         Dim Seeing As Conversion.ProgressEventHandler = Sub(p) Seen.Add(p.PlayCPU)
         AddHandler _Conversion.Progress, Seeing
         Try
-            ConvertToMP3(Wav, Path.Combine(Dir, "take.mp3"))
+            ConvertToMP3(saverep & Temp & ".wav", saverep & "r1.mp3")
         Finally
             RemoveHandler _Conversion.Progress, Seeing
             Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         End Try
         Assert.Equal(100, PercentDone)
-        Assert.True(New FileInfo(Path.Combine(Dir, "take.mp3")).Length > 1000)
+        Assert.True(New FileInfo(saverep & "r1.mp3").Length > 1000)
         Assert.True(Seen.Count > 0 AndAlso Seen.Max() > 1 AndAlso Seen.Max() < 100000)
     End Sub
 
     <Fact>
     Public Sub AFailedConversionStillEndsAt100()
-        Dim Mp3 As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".mp3")
+        Dim Mp3 As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString & ".mp3")
         ConvertToMP3(Mp3 & ".wav", Mp3)
         Assert.Equal(100, PercentDone)
         Assert.False(File.Exists(Mp3))
+    End Sub
+
+    ' Images' record button: a short take is played back (returns without a sound card), a long
+    ' one is converted and left to Timer_Loading.
+    <Fact>
+    Public Sub ImagesPlaysAShortTakeBackAndConvertsALongOne()
+        LoadXML() : DefaultLanguage = "ENGLISH"
+        NewTake(0)
+        ' The default instance, the one GetText looks at.
+        Dim Form As Images = GetType(Images).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing).Images
+        Form.Show()
+        ' As the recording phase leaves it: the record button shown and enabled.
+        Dim c As Control = Form.Button_Record
+        Do While c IsNot Nothing : c.Show() : c = c.Parent : Loop
+        Form.Button_Record.Enabled = True
+        Form.Button_Record.PerformClick()
+        Form.Button_Record.PerformClick()
+        Dim Until As Integer = Environment.TickCount + 10000
+        Do While Application.UseWaitCursor And Environment.TickCount < Until : Application.DoEvents() : Loop
+        Assert.False(Application.UseWaitCursor)
+        Form.Button_Record.PerformClick()
+        RecStart -= 9000
+        Form.Button_Record.PerformClick()
+        Do While Not Form.Timer_Loading.Enabled And Environment.TickCount < Until : Application.DoEvents() : Loop
+        Assert.True(Form.Timer_Loading.Enabled)
+        Assert.Equal(100, PercentDone)
+        Assert.True(File.Exists(saverep & Temp & ".mp3"))
+        Form.Dispose()
     End Sub
 End Class
