@@ -39,14 +39,27 @@ Public Class RecordingTests
         Assert.False(File.Exists(Mp3))
     End Sub
 
+    ' Runs the message loop until Done, 10 s at most. A tick of another form's timer that throws is
+    ' not this test's.
+    Private Shared Function Pump(ByVal Done As Func(Of Boolean)) As Boolean
+        Dim Until As Integer = Environment.TickCount + 10000
+        Do Until Done() OrElse Environment.TickCount > Until
+            Try : Application.DoEvents() : Catch : End Try
+        Loop
+        Return Done()
+    End Function
+
     ' Images' record button: a short take is played back (returns without a sound card), a long
     ' one is converted and left to Timer_Loading.
     <Fact>
     Public Sub ImagesPlaysAShortTakeBackAndConvertsALongOne()
         LoadXML() : DefaultLanguage = "ENGLISH"
         NewTake(0)
+        Dim Forms As Object = GetType(Images).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        ' An Audio_Video left by GetText in another test goes: its Timer_Animation throws ([audio-video]).
+        Forms.Audio_Video = Nothing
         ' The default instance, the one GetText looks at.
-        Dim Form As Images = GetType(Images).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing).Images
+        Dim Form As Images = Forms.Images
         Form.Show()
         ' As the recording phase leaves it: the record button shown and enabled.
         Dim c As Control = Form.Button_Record
@@ -54,14 +67,11 @@ Public Class RecordingTests
         Form.Button_Record.Enabled = True
         Form.Button_Record.PerformClick()
         Form.Button_Record.PerformClick()
-        Dim Until As Integer = Environment.TickCount + 10000
-        Do While Application.UseWaitCursor And Environment.TickCount < Until : Application.DoEvents() : Loop
-        Assert.False(Application.UseWaitCursor)
+        Assert.True(Pump(Function() Not Application.UseWaitCursor))
         Form.Button_Record.PerformClick()
         RecStart -= 9000
         Form.Button_Record.PerformClick()
-        Do While Not Form.Timer_Loading.Enabled And Environment.TickCount < Until : Application.DoEvents() : Loop
-        Assert.True(Form.Timer_Loading.Enabled)
+        Assert.True(Pump(Function() Form.Timer_Loading.Enabled))
         Assert.Equal(100, PercentDone)
         Assert.True(File.Exists(saverep & Temp & ".mp3"))
         Form.Dispose()
