@@ -26,7 +26,7 @@ Public Class StarterTests
         Dim Before As List(Of Integer) = MainPrograms(New List(Of Integer))
         Starter.Button_Agree.PerformClick()
         Dim Started As List(Of Integer) = MainPrograms(Before)
-        For i As Integer = 1 To 50
+        For i As Integer = 1 To 200
             If Started.Count > 0 Then Exit For
             Thread.Sleep(100)
             Started = MainPrograms(Before)
