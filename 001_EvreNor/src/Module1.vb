@@ -189,7 +189,7 @@ Module Module1
     Public Sub ShowLanguageTools()
         Dim Ini As New IniFile(ProgDataFolder & "\branelio\branelio.ini")
         LangTool.Text = GetText(507)
-        LangTool.WebBrowser1.Url = New System.Uri(Ini.GetString("Internet", "Site", Nothing))
+        LangTool.WebBrowser1.Url = New System.Uri(Ini.GetString("Internet", "Site", "https://www.lexilogos.com/keyboard/index.htm"))
         LangTool.Show()
 
     End Sub

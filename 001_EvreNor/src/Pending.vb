@@ -178,36 +178,6 @@ Public Class Help
     End Sub
 End Class
 
-Public Class WebTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public AllowClose As Boolean
-    Public FileToPlay As String
-    Public IsLimited As Boolean
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class LangTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class Keyboards
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Panel_D As Panel
-    Friend WithEvents Panel_E As Panel
-    Friend WithEvents Panel_F As Panel
-    Friend WithEvents Panel_I As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
 Public Class Volume_Controls
     Inherits System.Windows.Forms.Form
     Friend WithEvents VolPic As Panel

@@ -1,0 +1,3 @@
+Public Class LangTool
+
+End Class
