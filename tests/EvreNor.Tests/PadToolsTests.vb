@@ -17,6 +17,8 @@ Public Class PadToolsTests
     <Fact>
     Public Sub ChangedDefaultPageIsTheOneTheLanguageToolsOpen()
         Dim Folder As String = ProgDataFolder
+        DefaultLanguage = "ENGLISH"
+        LoadXML()
         ProgDataFolder = Path.Combine(Path.GetTempPath(), "padtools")
         Directory.CreateDirectory(ProgDataFolder & "\branelio")
         ' ShowAsk's dialog is answered with the new page.
