@@ -1,15 +1,6 @@
 ' Declarations whose behaviour a later issue writes; each throws NotImplementedException naming its issue.
 Imports System.Xml
 
-Public Class Conversion
-    Public InFile As String
-    Public OutFile As String
-    Public Options As String
-    Public Sub Start()
-        Throw New NotImplementedException("[recording]")
-    End Sub
-End Class
-
 Module Pending
     Public Sub ShowVideo()
         Throw New NotImplementedException("[console]")
@@ -175,36 +166,6 @@ Public Class Help
     Friend WithEvents Button_Student As Button
     Public Sub New()
         Throw New NotImplementedException("[start]")
-    End Sub
-End Class
-
-Public Class WebTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public AllowClose As Boolean
-    Public FileToPlay As String
-    Public IsLimited As Boolean
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class LangTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class Keyboards
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Panel_D As Panel
-    Friend WithEvents Panel_E As Panel
-    Friend WithEvents Panel_F As Panel
-    Friend WithEvents Panel_I As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
     End Sub
 End Class
 
