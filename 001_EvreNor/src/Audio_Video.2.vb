@@ -82,7 +82,7 @@ Partial Public Class Audio_Video
     End Sub
 
     Private Sub Audio_Video_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyValue = Keys.ControlKey And Not Test Then
+        If e.KeyCode = Keys.ControlKey And Not Test Then
             StopPlayer = True
         End If
         ' Escape toggles modes: in test mode it returns to the start, otherwise it opens the test.

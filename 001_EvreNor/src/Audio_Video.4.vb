@@ -828,6 +828,9 @@ Partial Public Class Audio_Video
         Button_Hide.Hide()
 
         Started = True
+        ' Under Mono the keys stay with a disabled button, or with no form after a dialog: the form
+        ' takes them, for Ctrl and Esc.
+        Focus()
 
     End Sub
 
