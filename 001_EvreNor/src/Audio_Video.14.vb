@@ -417,6 +417,7 @@ Partial Public Class Audio_Video
             If MSecs > StartPos + MediaLength - 500 Then
                 PausePlayer()
                 Timer_Media2.Stop()
+                ActionCode = 0
                 Action1C()
                 Exit Sub
             End If

@@ -164,6 +164,7 @@ Partial Public Class Audio_Video
         If ActionCode = 1 AndAlso MSecs > StartPos + MediaLength - 500 Then 'Could generate an error
             PausePlayer()
             Timer_Media.Stop()
+            ActionCode = 0
             Action1C()
             Exit Sub
         End If
