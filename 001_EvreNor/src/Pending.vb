@@ -67,18 +67,6 @@ Partial Public Class Teacher_Console
     End Sub
 End Class
 
-Partial Public Class Volume_Setup
-    Public Function GetVolText(ByVal LineNo As Integer, Optional ByVal ItemNo As Integer = 0, Optional ByVal IsDefaultLanguage As Boolean = False) As String
-        Throw New NotImplementedException("[audio-setup]")
-    End Function
-    Public Sub SwitchTabs()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-    Public Sub AbortInstall()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-End Class
-
 Partial Public Class Images
     Public Function RemovePrefix(ByVal Text As String) As String
         Throw New NotImplementedException("[images]")
@@ -205,17 +193,6 @@ Public Class Keyboards
     Friend WithEvents Panel_I As Panel
     Public Sub New()
         Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class Volume_Controls
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents VolPic As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-    Public Sub ShowWin7Record()
-        Throw New NotImplementedException("[audio-setup]")
     End Sub
 End Class
 

@@ -76,7 +76,7 @@ Partial Public Class RecordingHelp
             CurProcess = New Point
             CurProcess.X = ScaLeft
             CurProcess.Y = ScaTop
-            Volume_Setup.VolWindow.Location = CurProcess
+            If Volume_Setup.VolWindow IsNot Nothing Then Volume_Setup.VolWindow.Location = CurProcess
 
             Volume_Setup.ListBox_Mixers.Show()
             Volume_Setup.ListBox_DestLines.Show()
@@ -127,7 +127,7 @@ Partial Public Class RecordingHelp
         CurProcess.Y = ScaTop
 
         Volume_Setup.Button_Quit.Hide()
-        Volume_Setup.VolWindow.Location = CurProcess
+        If Volume_Setup.VolWindow IsNot Nothing Then Volume_Setup.VolWindow.Location = CurProcess
 
 
         Volume_Setup.Label_RecordingInstructions.Show()
@@ -158,10 +158,10 @@ Partial Public Class RecordingHelp
     End Sub
 
 
-    Private Sub Button_XPNext7_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_XPNext7_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_XPNext7.MouseClick
         XPNext()
     End Sub
-    Private Sub Button_XRNext7_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_XRNext7_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_XRNext7.MouseClick
         XRNext()
     End Sub
 
