@@ -171,14 +171,31 @@ Partial Public Class Volume_Setup
         ' The wizard takes the main window's place; Timer_CloseStart then minimises the main window.
         Left = Start.Left
         Top = Start.Top
-        ' Texts 0 to 22 of audio.xml, in this order.
-        Dim Texts() As Control = {Me, Label_Instructions, Label_Earphones, Label_LineIn, Label_Microphone, Label_PlugOrder, Label_FrontPhones, Label_DualInput, Button_Quit, LinkLabel_Video, Button_Skip, Button_RunSound, Label_Instructions2, Label_RecordingInstructions, Label_DeviceToSelect, Button_Select, Label_Primary, Label_Test_Instruction, CheckBox1, CheckBox_Test, Label_Mute, Button_Record, Button_Play}
-        For i As Integer = 0 To Texts.Length - 1
-            Texts(i).Text = GetVolText(i, 0, False)
-        Next
-        Button_Continue.Text = GetVolText(32, 0, False) 'Suite
-        Button_Fail.Text = GetVolText(33, 0, False) 'Echec
-        Button_Examples.Text = GetVolText(49, 0, False) 'Exemples
+        Text = GetVolText(0, 0, False)
+        Label_Instructions.Text = GetVolText(25, 0, False)
+        Label_Instructions2.Text = GetVolText(2, 0, False)
+        Label_Test_Instruction.Text = GetVolText(3, 0, False)
+        CheckBox1.Text = GetVolText(4, 0, False)
+        CheckBox_Test.Text = GetVolText(4, 0, False)
+        Label_Mute.Text = GetVolText(5, 0, False)
+        Label_Primary.Text = GetVolText(6, 0, False)
+        Button_Select.Text = GetVolText(9, 0, False)
+        Label_DeviceToSelect.Text = GetVolText(10, 0, False)
+        Button_Record.Text = GetVolText(12, 0, False)
+        Button_Play.Text = GetVolText(13, 0, False)
+        Button_Examples.Text = GetVolText(14, 0, False)
+        Button_Quit.Text = GetVolText(15, 0, False)
+        Button_RunSound.Text = GetVolText(16, 0, False)
+        Button_Skip.Text = GetVolText(17, 0, False)
+        LinkLabel_Video.Text = GetVolText(18, 0, False)
+        Label_Earphones.Text = GetVolText(19, 0, False)
+        Label_LineIn.Text = GetVolText(20, 0, False)
+        Label_Microphone.Text = GetVolText(21, 0, False)
+        Label_PlugOrder.Text = GetVolText(22, 0, False)
+        Label_FrontPhones.Text = GetVolText(23, 0, False)
+        Label_DualInput.Text = GetVolText(24, 0, False)
+        Button_Continue.Text = GetVolText(32, 0, False)
+        Button_Fail.Text = GetVolText(33, 0, False)
         TrackBar1.Enabled = True
         Label1.Enabled = True
 
@@ -188,6 +205,7 @@ Partial Public Class Volume_Setup
             Dim Card As String = CardName(NAudio.Wave.WaveIn.GetCapabilities(n).ProductName)
             If Not ListBox_Mixers.Items.Contains(Card) Then ListBox_Mixers.Items.Add(Card)
         Next
+        If ListBox_Mixers.Items.Count = 0 Then Label_DeviceToSelect.Text = GetVolText(28, 0, False)
         Timer_CloseStart.Start()
         Timer_SetControls.Start()
     End Sub
@@ -207,7 +225,7 @@ Partial Public Class Volume_Setup
         If Stage = 1 Then
             ' Speakers: the volume control and 'Muet' below move the Windows ones, opened opposite.
             Panel_Inputs.Hide()
-            Label_Instructions.Text = GetVolText(23, 0, False)
+            Label_Instructions.Text = GetVolText(1, 0, False)
             Channel = 0
             Button_RunSound.Show()
             If WinVerNo = 5 Then
@@ -250,7 +268,7 @@ Partial Public Class Volume_Setup
             Dim Ini As New IniFile(ProgDataFolder & "\branelio\MWA_Vol.ini")
             Ini.WriteString("Volume", "InputVol", dmm_GetVolume(Channel))
             Ini.WriteString("Volume", "DeviceMic", ListBox_DestLines.Text)
-            Ini.WriteString("Volume", "VolWindowName", GetVolText(31, 0, False))
+            Ini.WriteString("Volume", "VolWindowName", GetVolText(36, 0, False))
             VolumeDoneMic = True
             AllowClose = True
             Close()
@@ -339,6 +357,7 @@ Partial Public Class Volume_Setup
             ' Not heard: another device is chosen.
             Stage = 2
             ShowTest(False)
+            Label_DeviceToSelect.Text = GetVolText(35, 0, False)
         Else
             ' No device found: the help is shown again from its first page.
             RecordingHelp.Pos = 0
@@ -357,38 +376,34 @@ Partial Public Class Volume_Setup
         For Each Ctrl As Control In {LightOff, Button_Record, Button_Play, TrackBar1, Label1, CheckBox1, Label_Primary, Button_RunSound}
             Ctrl.Visible = Testing
         Next
+        Label_Test.Visible = Testing
+        Label_Test.Text = GetVolText(11, 0, False)
         LightOn.Hide()
-        Label_Test.Hide()
         Button_Continue.Hide()
         Button_Play.Enabled = False
-        Label_RecordingInstructions.Text = GetVolText(If(Testing, 24, 13), 0, False)
-        Button_Fail.Text = GetVolText(If(Testing, 29, 33), 0, False)
         Button_Fail.Top = If(Testing, Button_Record.Bottom + 15, Button_Examples.Top)
     End Sub
 
     Private Sub Button_Record_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Record.Click
-        Label_Test.Show()
+        ' A first click records, the second stops.
         If LightOn.Visible = False Then
             StartRecord()
-            LightOff.Hide()
-            LightOn.Show()
-            Button_Record.Text = GetVolText(25, 0, False) 'Stop
-            Button_Play.Enabled = False
-            Label_Test.Text = GetVolText(26, 0, False)
+            Label_Test.Text = GetVolText(29, 0, False)
         Else
             EndRecord()
-            LightOn.Hide()
-            LightOff.Show()
-            Button_Record.Text = GetVolText(21, 0, False)
-            Button_Play.Enabled = True
-            Label_Test.Text = GetVolText(27, 0, False)
+            Label_Test.Text = GetVolText(11, 0, False)
         End If
+        LightOn.Visible = Not LightOn.Visible
+        LightOff.Visible = Not LightOn.Visible
+        Button_Play.Enabled = LightOff.Visible
     End Sub
 
     Private Sub Button_Play_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Play.Click
+        Label_Test.Text = GetVolText(30, 0, False)
+        Label_Test.Refresh()
         PlayRecord()
         ' Heard: 'Suite' keeps the device. Not heard: Button_Fail goes back to the choice.
-        Label_Test.Text = GetVolText(28, 0, False)
+        Label_Test.Text = GetVolText(31, 0, False)
         Button_Continue.Show()
     End Sub
 
@@ -438,7 +453,7 @@ Partial Public Class Volume_Setup
     ''' Closing before the end asks first, and leaves MWA_Vol.ini as it was.
     ''' </summary>
     Public Sub AbortInstall()
-        If ShowRequest(GetVolText(30, 0, False), GetText(190, 0, False), GetText(180, 0, False), "", False, 0) = GetText(190, 0, False) Then
+        If ShowRequest(GetVolText(26, 0, False), GetText(190, 0, False), GetText(180, 0, False), "", False, 0) = GetText(190, 0, False) Then
             AllowClose = True
             Close()
         End If
