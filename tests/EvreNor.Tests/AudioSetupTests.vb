@@ -13,6 +13,13 @@ Public Class AudioSetupTests
         saverep = ProgDataFolder & "\"
         WinVerNo = 6
         DefaultLanguage = "ENGLISH"
+        ' Any question (ShowRequest) is answered by closing it, and noted.
+        Dim Asked As Boolean
+        Dim Guard As New Timer With {.Interval = 3000, .Enabled = True}
+        AddHandler Guard.Tick, Sub()
+                                   Asked = Asked Or Dialogue.Visible
+                                   Dialogue.Close()
+                               End Sub
         Dim Wizard As Volume_Setup = Forms.Volume_Setup
         Wizard.Show()
         ' The end of the help shows the choice of a device.
@@ -32,14 +39,8 @@ Public Class AudioSetupTests
         Assert.Equal("70", Ini.GetString("Volume", "InputVol", Nothing))
         Assert.Equal(Mic, Ini.GetString("Volume", "DeviceMic", Nothing))
 
-        ' The next start: the mixer has lost the level, and CheckInput sets it again without a question.
+        ' The next start: the mixer has lost the level, and CheckInput sets it again.
         dmm_SetVolume(Volume_Controls.DeviceChannel(Mic), 0)
-        Dim Asked As Boolean
-        Dim Guard As New Timer With {.Interval = 3000, .Enabled = True}
-        AddHandler Guard.Tick, Sub()
-                                   Asked = Asked Or Dialogue.Visible
-                                   Dialogue.Close()
-                               End Sub
         GetType(Start).GetMethod("CheckInput", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.Start, Nothing)
         Guard.Dispose()
         Assert.False(Asked)
