@@ -196,6 +196,8 @@ Partial Public Class Volume_Setup
         Label_DualInput.Text = GetVolText(24, 0, False)
         Button_Continue.Text = GetVolText(32, 0, False)
         Button_Fail.Text = GetVolText(33, 0, False)
+        ' The designer's instructions for the choice of a device, shown again when another is chosen.
+        Label_RecordingInstructions.Tag = Label_RecordingInstructions.Text
         TrackBar1.Enabled = True
         Label1.Enabled = True
 
@@ -376,8 +378,8 @@ Partial Public Class Volume_Setup
         For Each Ctrl As Control In {LightOff, Button_Record, Button_Play, TrackBar1, Label1, CheckBox1, Label_Primary, Button_RunSound}
             Ctrl.Visible = Testing
         Next
-        Label_Test.Visible = Testing
-        Label_Test.Text = GetVolText(11, 0, False)
+        Label_RecordingInstructions.Text = If(Testing, GetVolText(11, 0, False), Label_RecordingInstructions.Tag)
+        Label_Test.Hide()
         LightOn.Hide()
         Button_Continue.Hide()
         Button_Play.Enabled = False
@@ -386,20 +388,17 @@ Partial Public Class Volume_Setup
 
     Private Sub Button_Record_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Record.Click
         ' A first click records, the second stops.
-        If LightOn.Visible = False Then
-            StartRecord()
-            Label_Test.Text = GetVolText(29, 0, False)
-        Else
-            EndRecord()
-            Label_Test.Text = GetVolText(11, 0, False)
-        End If
+        If LightOn.Visible = False Then StartRecord() Else EndRecord()
+        Label_Test.Text = GetVolText(29, 0, False)
         LightOn.Visible = Not LightOn.Visible
+        Label_Test.Visible = LightOn.Visible
         LightOff.Visible = Not LightOn.Visible
         Button_Play.Enabled = LightOff.Visible
     End Sub
 
     Private Sub Button_Play_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Play.Click
         Label_Test.Text = GetVolText(30, 0, False)
+        Label_Test.Show()
         Label_Test.Refresh()
         PlayRecord()
         ' Heard: 'Suite' keeps the device. Not heard: Button_Fail goes back to the choice.
