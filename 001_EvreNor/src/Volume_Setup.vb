@@ -449,12 +449,13 @@ Partial Public Class Volume_Setup
     End Sub
 
     ''' <summary>
-    ''' Closing before the end asks first, and leaves MWA_Vol.ini as it was.
+    ''' Closing before the end asks first, and leaves MWA_Vol.ini as it was. The close asked for is
+    ''' being cancelled (FormClosing), so the form closes once that is over.
     ''' </summary>
     Public Sub AbortInstall()
         If ShowRequest(GetVolText(26, 0, False), GetText(190, 0, False), GetText(180, 0, False), "", False, 0) = GetText(190, 0, False) Then
             AllowClose = True
-            Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         End If
     End Sub
 
