@@ -1,15 +1,6 @@
 ' Declarations whose behaviour a later issue writes; each throws NotImplementedException naming its issue.
 Imports System.Xml
 
-Public Class Conversion
-    Public InFile As String
-    Public OutFile As String
-    Public Options As String
-    Public Sub Start()
-        Throw New NotImplementedException("[recording]")
-    End Sub
-End Class
-
 Module Pending
     Public Sub ShowVideo()
         Throw New NotImplementedException("[console]")
@@ -166,6 +157,7 @@ Public Class Help
     End Sub
 End Class
 
+<<<<<<< HEAD
 Public Class WebTool
     Inherits System.Windows.Forms.Form
     Friend WithEvents WebBrowser1 As WebBrowser
@@ -193,6 +185,16 @@ Public Class Keyboards
     Friend WithEvents Panel_I As Panel
     Public Sub New()
         Throw New NotImplementedException("[pad-tools]")
+=======
+Public Class Volume_Controls
+    Inherits System.Windows.Forms.Form
+    Friend WithEvents VolPic As Panel
+    Public Sub New()
+        Throw New NotImplementedException("[audio-setup]")
+    End Sub
+    Public Sub ShowWin7Record()
+        Throw New NotImplementedException("[audio-setup]")
+>>>>>>> main
     End Sub
 End Class
 
