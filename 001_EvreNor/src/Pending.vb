@@ -157,47 +157,6 @@ Public Class Help
     End Sub
 End Class
 
-<<<<<<< HEAD
-Public Class WebTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public AllowClose As Boolean
-    Public FileToPlay As String
-    Public IsLimited As Boolean
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class LangTool
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents WebBrowser1 As WebBrowser
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-    End Sub
-End Class
-
-Public Class Keyboards
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Panel_D As Panel
-    Friend WithEvents Panel_E As Panel
-    Friend WithEvents Panel_F As Panel
-    Friend WithEvents Panel_I As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[pad-tools]")
-=======
-Public Class Volume_Controls
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents VolPic As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-    Public Sub ShowWin7Record()
-        Throw New NotImplementedException("[audio-setup]")
->>>>>>> main
-    End Sub
-End Class
-
 Public Class ShowActions
     Inherits System.Windows.Forms.Form
     Friend WithEvents Label2, Label3, Label4, Label5, Label6, Label7 As Label
