@@ -122,6 +122,7 @@ Partial Class Examples
         Me.Label_Description.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label_Description.Font = New System.Drawing.Font("Georgia", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_Description.Location = New System.Drawing.Point(381, 144)
+        Me.Label_Description.UseCompatibleTextRendering = True
         Me.Label_Description.Name = "Label_Description"
         Me.Label_Description.Size = New System.Drawing.Size(199, 38)
         Me.Label_Description.TabIndex = 121
@@ -136,6 +137,7 @@ Partial Class Examples
         Me.Label_SpecialCase.Font = New System.Drawing.Font("Georgia", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_SpecialCase.Location = New System.Drawing.Point(384, 218)
         Me.Label_SpecialCase.MaximumSize = New System.Drawing.Size(199, 10000)
+        Me.Label_SpecialCase.UseCompatibleTextRendering = True
         Me.Label_SpecialCase.Name = "Label_SpecialCase"
         Me.Label_SpecialCase.Size = New System.Drawing.Size(196, 146)
         Me.Label_SpecialCase.TabIndex = 123

@@ -507,6 +507,7 @@ Partial Class RecordingHelp
         Me.Label11.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label11.Location = New System.Drawing.Point(6650, 28)
         Me.Label11.MaximumSize = New System.Drawing.Size(233, 10000)
+        Me.Label11.UseCompatibleTextRendering = True
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(229, 78)
         Me.Label11.TabIndex = 59
@@ -557,6 +558,7 @@ Partial Class RecordingHelp
         Me.Label10.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.Location = New System.Drawing.Point(5945, 15)
         Me.Label10.MaximumSize = New System.Drawing.Size(350, 10000)
+        Me.Label10.UseCompatibleTextRendering = True
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(349, 154)
         Me.Label10.TabIndex = 54
@@ -606,6 +608,7 @@ Partial Class RecordingHelp
         Me.Label9.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label9.Location = New System.Drawing.Point(5341, 28)
         Me.Label9.MaximumSize = New System.Drawing.Size(320, 10000)
+        Me.Label9.UseCompatibleTextRendering = True
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(315, 135)
         Me.Label9.TabIndex = 49
@@ -655,6 +658,7 @@ Partial Class RecordingHelp
         Me.Label8.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label8.Location = New System.Drawing.Point(4711, 28)
         Me.Label8.MaximumSize = New System.Drawing.Size(312, 10000)
+        Me.Label8.UseCompatibleTextRendering = True
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(312, 116)
         Me.Label8.TabIndex = 44
@@ -704,6 +708,7 @@ Partial Class RecordingHelp
         Me.Label7.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label7.Location = New System.Drawing.Point(4136, 28)
         Me.Label7.MaximumSize = New System.Drawing.Size(182, 10000)
+        Me.Label7.UseCompatibleTextRendering = True
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(148, 40)
         Me.Label7.TabIndex = 39
@@ -753,6 +758,7 @@ Partial Class RecordingHelp
         Me.Label6.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label6.Location = New System.Drawing.Point(3504, 28)
         Me.Label6.MaximumSize = New System.Drawing.Size(174, 10000)
+        Me.Label6.UseCompatibleTextRendering = True
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(142, 21)
         Me.Label6.TabIndex = 34
@@ -802,6 +808,7 @@ Partial Class RecordingHelp
         Me.Label5.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.Location = New System.Drawing.Point(2886, 28)
         Me.Label5.MaximumSize = New System.Drawing.Size(190, 10000)
+        Me.Label5.UseCompatibleTextRendering = True
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(154, 21)
         Me.Label5.TabIndex = 29
@@ -851,6 +858,7 @@ Partial Class RecordingHelp
         Me.Label4.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.Location = New System.Drawing.Point(2200, 28)
         Me.Label4.MaximumSize = New System.Drawing.Size(283, 10000)
+        Me.Label4.UseCompatibleTextRendering = True
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(282, 78)
         Me.Label4.TabIndex = 24
@@ -901,6 +909,7 @@ Partial Class RecordingHelp
         Me.Label3.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.Location = New System.Drawing.Point(1562, 28)
         Me.Label3.MaximumSize = New System.Drawing.Size(244, 10000)
+        Me.Label3.UseCompatibleTextRendering = True
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(242, 59)
         Me.Label3.TabIndex = 19
@@ -974,6 +983,7 @@ Partial Class RecordingHelp
         Me.Label2.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label2.Location = New System.Drawing.Point(914, 28)
         Me.Label2.MaximumSize = New System.Drawing.Size(300, 10000)
+        Me.Label2.UseCompatibleTextRendering = True
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(286, 97)
         Me.Label2.TabIndex = 3
@@ -1000,6 +1010,7 @@ Partial Class RecordingHelp
         Me.Label1.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.Location = New System.Drawing.Point(248, 28)
         Me.Label1.MaximumSize = New System.Drawing.Size(329, 10000)
+        Me.Label1.UseCompatibleTextRendering = True
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(327, 40)
         Me.Label1.TabIndex = 1
@@ -1041,6 +1052,7 @@ Partial Class RecordingHelp
         Me.Label_XP2.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP2.Location = New System.Drawing.Point(1033, 36)
         Me.Label_XP2.MaximumSize = New System.Drawing.Size(189, 10000)
+        Me.Label_XP2.UseCompatibleTextRendering = True
         Me.Label_XP2.Name = "Label_XP2"
         Me.Label_XP2.Size = New System.Drawing.Size(189, 135)
         Me.Label_XP2.TabIndex = 63
@@ -1086,6 +1098,7 @@ Partial Class RecordingHelp
         Me.Label_XP3.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP3.Location = New System.Drawing.Point(1576, 36)
         Me.Label_XP3.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XP3.UseCompatibleTextRendering = True
         Me.Label_XP3.Name = "Label_XP3"
         Me.Label_XP3.Size = New System.Drawing.Size(250, 116)
         Me.Label_XP3.TabIndex = 87
@@ -1119,6 +1132,7 @@ Partial Class RecordingHelp
         Me.Label_XP4.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP4.Location = New System.Drawing.Point(2215, 36)
         Me.Label_XP4.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XP4.UseCompatibleTextRendering = True
         Me.Label_XP4.Name = "Label_XP4"
         Me.Label_XP4.Size = New System.Drawing.Size(242, 135)
         Me.Label_XP4.TabIndex = 93
@@ -1162,6 +1176,7 @@ Partial Class RecordingHelp
         Me.Label_XP5.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP5.Location = New System.Drawing.Point(2929, 28)
         Me.Label_XP5.MaximumSize = New System.Drawing.Size(220, 10000)
+        Me.Label_XP5.UseCompatibleTextRendering = True
         Me.Label_XP5.Name = "Label_XP5"
         Me.Label_XP5.Size = New System.Drawing.Size(220, 154)
         Me.Label_XP5.TabIndex = 101
@@ -1195,6 +1210,7 @@ Partial Class RecordingHelp
         Me.Label_XP6.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP6.Location = New System.Drawing.Point(3559, 0)
         Me.Label_XP6.MaximumSize = New System.Drawing.Size(220, 10000)
+        Me.Label_XP6.UseCompatibleTextRendering = True
         Me.Label_XP6.Name = "Label_XP6"
         Me.Label_XP6.Size = New System.Drawing.Size(220, 154)
         Me.Label_XP6.TabIndex = 107
@@ -1218,6 +1234,7 @@ Partial Class RecordingHelp
         Me.Label_XP7.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP7.Location = New System.Drawing.Point(4119, 9)
         Me.Label_XP7.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XP7.UseCompatibleTextRendering = True
         Me.Label_XP7.Name = "Label_XP7"
         Me.Label_XP7.Size = New System.Drawing.Size(236, 97)
         Me.Label_XP7.TabIndex = 111
@@ -1301,6 +1318,7 @@ Partial Class RecordingHelp
         Me.Label_XP1.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XP1.Location = New System.Drawing.Point(404, 36)
         Me.Label_XP1.MaximumSize = New System.Drawing.Size(189, 10000)
+        Me.Label_XP1.UseCompatibleTextRendering = True
         Me.Label_XP1.Name = "Label_XP1"
         Me.Label_XP1.Size = New System.Drawing.Size(186, 40)
         Me.Label_XP1.TabIndex = 117
@@ -1626,6 +1644,7 @@ Partial Class RecordingHelp
         Me.Label_XR1.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR1.Location = New System.Drawing.Point(364, 36)
         Me.Label_XR1.MaximumSize = New System.Drawing.Size(189, 10000)
+        Me.Label_XR1.UseCompatibleTextRendering = True
         Me.Label_XR1.Name = "Label_XR1"
         Me.Label_XR1.Size = New System.Drawing.Size(186, 59)
         Me.Label_XR1.TabIndex = 116
@@ -1674,6 +1693,7 @@ Partial Class RecordingHelp
         Me.Label_XR7.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR7.Location = New System.Drawing.Point(4124, 29)
         Me.Label_XR7.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XR7.UseCompatibleTextRendering = True
         Me.Label_XR7.Name = "Label_XR7"
         Me.Label_XR7.Size = New System.Drawing.Size(236, 97)
         Me.Label_XR7.TabIndex = 111
@@ -1723,6 +1743,7 @@ Partial Class RecordingHelp
         Me.Label_XR6.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR6.Location = New System.Drawing.Point(3479, 15)
         Me.Label_XR6.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XR6.UseCompatibleTextRendering = True
         Me.Label_XR6.Name = "Label_XR6"
         Me.Label_XR6.Size = New System.Drawing.Size(249, 135)
         Me.Label_XR6.TabIndex = 107
@@ -1794,6 +1815,7 @@ Partial Class RecordingHelp
         Me.Label_XR5.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR5.Location = New System.Drawing.Point(2836, 28)
         Me.Label_XR5.MaximumSize = New System.Drawing.Size(300, 10000)
+        Me.Label_XR5.UseCompatibleTextRendering = True
         Me.Label_XR5.Name = "Label_XR5"
         Me.Label_XR5.Size = New System.Drawing.Size(299, 135)
         Me.Label_XR5.TabIndex = 101
@@ -1888,6 +1910,7 @@ Partial Class RecordingHelp
         Me.Label_XR4.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR4.Location = New System.Drawing.Point(2215, 36)
         Me.Label_XR4.MaximumSize = New System.Drawing.Size(250, 10000)
+        Me.Label_XR4.UseCompatibleTextRendering = True
         Me.Label_XR4.Name = "Label_XR4"
         Me.Label_XR4.Size = New System.Drawing.Size(243, 135)
         Me.Label_XR4.TabIndex = 93
@@ -1959,6 +1982,7 @@ Partial Class RecordingHelp
         Me.Label_XR3.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR3.Location = New System.Drawing.Point(1554, 9)
         Me.Label_XR3.MaximumSize = New System.Drawing.Size(300, 10000)
+        Me.Label_XR3.UseCompatibleTextRendering = True
         Me.Label_XR3.Name = "Label_XR3"
         Me.Label_XR3.Size = New System.Drawing.Size(296, 173)
         Me.Label_XR3.TabIndex = 87
@@ -2040,6 +2064,7 @@ Partial Class RecordingHelp
         Me.Label_XR2.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_XR2.Location = New System.Drawing.Point(969, 36)
         Me.Label_XR2.MaximumSize = New System.Drawing.Size(189, 10000)
+        Me.Label_XR2.UseCompatibleTextRendering = True
         Me.Label_XR2.Name = "Label_XR2"
         Me.Label_XR2.Size = New System.Drawing.Size(166, 97)
         Me.Label_XR2.TabIndex = 63

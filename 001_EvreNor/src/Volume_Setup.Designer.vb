@@ -185,6 +185,7 @@ Partial Class Volume_Setup
         Me.Label_RecordingInstructions.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_RecordingInstructions.Location = New System.Drawing.Point(452, 4)
         Me.Label_RecordingInstructions.MaximumSize = New System.Drawing.Size(545, 10000)
+        Me.Label_RecordingInstructions.UseCompatibleTextRendering = True
         Me.Label_RecordingInstructions.Name = "Label_RecordingInstructions"
         Me.Label_RecordingInstructions.Size = New System.Drawing.Size(544, 268)
         Me.Label_RecordingInstructions.TabIndex = 18
@@ -297,6 +298,7 @@ Partial Class Volume_Setup
         Me.Label_Instructions.Font = New System.Drawing.Font("Times New Roman", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_Instructions.Location = New System.Drawing.Point(6, 5)
         Me.Label_Instructions.MaximumSize = New System.Drawing.Size(320, 10000)
+        Me.Label_Instructions.UseCompatibleTextRendering = True
         Me.Label_Instructions.Name = "Label_Instructions"
         Me.Label_Instructions.Size = New System.Drawing.Size(320, 107)
         Me.Label_Instructions.TabIndex = 114
@@ -384,6 +386,7 @@ Partial Class Volume_Setup
         Me.Label_FrontPhones.AutoSize = True
         Me.Label_FrontPhones.Location = New System.Drawing.Point(23, 248)
         Me.Label_FrontPhones.MaximumSize = New System.Drawing.Size(375, 1000)
+        Me.Label_FrontPhones.UseCompatibleTextRendering = True
         Me.Label_FrontPhones.Name = "Label_FrontPhones"
         Me.Label_FrontPhones.Size = New System.Drawing.Size(374, 13)
         Me.Label_FrontPhones.TabIndex = 8
@@ -394,6 +397,7 @@ Partial Class Volume_Setup
         Me.Label_DualInput.AutoSize = True
         Me.Label_DualInput.Location = New System.Drawing.Point(192, 280)
         Me.Label_DualInput.MaximumSize = New System.Drawing.Size(181, 10000)
+        Me.Label_DualInput.UseCompatibleTextRendering = True
         Me.Label_DualInput.Name = "Label_DualInput"
         Me.Label_DualInput.Size = New System.Drawing.Size(181, 91)
         Me.Label_DualInput.TabIndex = 7
@@ -527,6 +531,7 @@ Partial Class Volume_Setup
         Me.Label_Instructions2.Font = New System.Drawing.Font("Times New Roman", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_Instructions2.Location = New System.Drawing.Point(18, 338)
         Me.Label_Instructions2.MaximumSize = New System.Drawing.Size(320, 10000)
+        Me.Label_Instructions2.UseCompatibleTextRendering = True
         Me.Label_Instructions2.Name = "Label_Instructions2"
         Me.Label_Instructions2.Size = New System.Drawing.Size(316, 65)
         Me.Label_Instructions2.TabIndex = 129
@@ -603,6 +608,7 @@ Partial Class Volume_Setup
         Me.Label_DeviceToSelect.ForeColor = System.Drawing.Color.DarkRed
         Me.Label_DeviceToSelect.Location = New System.Drawing.Point(21, 128)
         Me.Label_DeviceToSelect.MaximumSize = New System.Drawing.Size(440, 10000)
+        Me.Label_DeviceToSelect.UseCompatibleTextRendering = True
         Me.Label_DeviceToSelect.Name = "Label_DeviceToSelect"
         Me.Label_DeviceToSelect.Size = New System.Drawing.Size(331, 21)
         Me.Label_DeviceToSelect.TabIndex = 136
