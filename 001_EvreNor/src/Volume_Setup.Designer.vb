@@ -120,6 +120,7 @@ Partial Class Volume_Setup
         Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label1.Enabled = False
         Me.Label1.Location = New System.Drawing.Point(331, 254)
+        Me.Label1.UseCompatibleTextRendering = True
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(15, 15)
         Me.Label1.TabIndex = 7
@@ -157,6 +158,7 @@ Partial Class Volume_Setup
         Me.Label_Mute.AutoSize = True
         Me.Label_Mute.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label_Mute.Location = New System.Drawing.Point(332, 234)
+        Me.Label_Mute.UseCompatibleTextRendering = True
         Me.Label_Mute.Name = "Label_Mute"
         Me.Label_Mute.Size = New System.Drawing.Size(40, 15)
         Me.Label_Mute.TabIndex = 16
