@@ -229,7 +229,6 @@ Partial Public Class Volume_Setup
             Panel_Inputs.Hide()
             Label_Instructions.Text = GetVolText(1, 0, False)
             Channel = 0
-            Button_RunSound.Show()
             If WinVerNo = 5 Then
                 ' XP: the help first shows the Windows playback controls; its last page (XPNext) shows the wizard's.
                 Process_Win7Playback.StartInfo.FileName = "sndvol32.exe"
@@ -240,6 +239,7 @@ Partial Public Class Volume_Setup
                 For Each Ctrl As Control In PlayControls
                     Ctrl.Show()
                 Next
+                Button_RunSound.Show()
             End If
             Process_Win7Playback.Start()
             Timer_VolWindow.Start()
