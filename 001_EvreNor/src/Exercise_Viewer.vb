@@ -44,7 +44,7 @@ Public Class Exercise_Viewer
         Coloured = Item.SubItems(1).Text
         ' These marks stop the click before the console lists are cleared or any folder is
         ' created.
-        If Coloured = "00" Or Coloured = "(F-)" Or Coloured = "(G)" Or Coloured = "(6)" Then
+        If Coloured = "00" Or Coloured = "(F)" Or Coloured = "(E)" Or Coloured = "(6)" Then
             ShowRequest(GetText(267), "", "", "", False)
             Exit Sub
         End If
@@ -147,12 +147,12 @@ Public Class Exercise_Viewer
                         ListView_Exercises.Update()
 
                         Sb = New Text.StringBuilder
-                        Sb.AppendLine(Probe(0).Trim)
+                        Sb.Append(Probe(0).Trim & vbCrLf)
                         For Counter2 = 0 To Teacher_Console.ListBox_Spare.Items.Count - 1
                             ' Entries equal to Nothing, which includes empty strings, are skipped
                             ' so blank lines from the split are not written back.
                             If Not Teacher_Console.ListBox_Spare.Items(Counter2) = Nothing Then
-                                Sb.AppendLine(CStr(Teacher_Console.ListBox_Spare.Items(Counter2)))
+                                Sb.Append(Teacher_Console.ListBox_Spare.Items(Counter2) & vbCrLf)
                             End If
                         Next
                         WriteThisFile(O, Sb.ToString, False)

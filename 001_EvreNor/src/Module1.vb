@@ -1421,7 +1421,7 @@ exitdo:
             MarkValue = Marks.Split(",")
             If MarkValue.Length > 1 Then
                 Found2 = MarkValue(1).Trim
-                If Found2 = "00" Or Found2 = "(F-)" Or Found2 = "(G)" Or Found2 = "(6)" Then
+                If Found2 = "00" Or Found2 = "(F)" Or Found2 = "(E)" Or Found2 = "(6)" Then
                     Found2 = 0
                 Else
                     If GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then

@@ -41,20 +41,11 @@ Partial Public Class Teacher_Console
     Public Sub SetButtons1()
         Throw New NotImplementedException("[console]")
     End Sub
-    Public Sub SetButtons2()
-        Throw New NotImplementedException("[marking]")
-    End Sub
     Public Sub RewriteFile(ByVal FileName As String, ByVal Mode As Byte)
         Throw New NotImplementedException("[console]")
     End Sub
     Public Sub ChangeExerciseName(ByVal Destination As String)
         Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub HideGradeLabels()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub UpdateGradesFile()
-        Throw New NotImplementedException("[marking]")
     End Sub
 End Class
 
@@ -199,17 +190,5 @@ Public Class Images2
     Friend WithEvents SoundPlayer As AxWMPLib.AxWindowsMediaPlayer
     Public Sub New()
         Throw New NotImplementedException("[images]")
-    End Sub
-End Class
-
-Public Class Teacher_Viewer
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents RichTextBox1 As RichTextBox
-    Friend WithEvents TextBox1 As TextBox
-    Friend WithEvents StudentName As Label
-    Friend WithEvents ClassName As Label
-    Friend WithEvents PreviousStudent, NextStudent, PreviousClass, NextClass As Button
-    Public Sub New()
-        Throw New NotImplementedException("[marking]")
     End Sub
 End Class

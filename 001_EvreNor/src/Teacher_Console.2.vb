@@ -364,7 +364,7 @@ Partial Public Class Teacher_Console
                 ElseIf response <> vbNullString Then
                     ' These stored values all count as a total of 0.0 when compared with the
                     ' computed total.
-                    If response = "00" Or response = "(F-)" Or response = "(G)" Or response = "(6)" Then
+                    If response = "00" Or response = "(F)" Or response = "(E)" Or response = "(6)" Then
                         response = "0.0"
                     End If
                     If test2 <> response Then

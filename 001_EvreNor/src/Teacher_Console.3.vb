@@ -272,14 +272,20 @@ Partial Public Class Teacher_Console
         HoldResults = Nothing
         HoldExerciseList = Nothing
     End Sub
-    Private Sub ListView_Recordings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Recordings.Click
-        Dim WS As Point = ListView_Recordings.PointToClient(Cursor.Position) 'returns x and y
+    ''' <summary>
+    ''' A written task (ListView_WrittenWork) is marked as a recording is, with the text to show
+    ''' instead of the volume, and its block counted from the start of sol.hen.
+    ''' </summary>
+    Private Sub ListView_Recordings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Recordings.Click, ListView_WrittenWork.Click
+        Dim WS As Point = sender.PointToClient(Cursor.Position) 'returns x and y
         If Not IsNothing(WS) Then
-            Dim Elem As ListViewItem = ListView_Recordings.GetItemAt(WS.X, WS.Y)
-            Dim index As Integer = ListView_Recordings.SelectedIndices(0) 'index is the actual number of the selection, not the constant
+            Dim Elem As ListViewItem = sender.GetItemAt(WS.X, WS.Y)
+            Dim index As Integer = sender.SelectedIndices(0) 'index is the actual number of the selection, not the constant
             If Not IsNothing(Elem) Then
-                Button_DisplayText.Hide()
-                Button_Volume.Show()
+                TaskList = sender
+                TaskIndex = index
+                Button_DisplayText.Visible = sender Is ListView_WrittenWork
+                Button_Volume.Visible = sender Is ListView_Recordings
                 Label_Name.Text = Student
                 Dim Half = CInt(Label_Name.Width / 2)
                 ' Centers the student name on x = 465 (scaled). Its background button extends 13
@@ -287,7 +293,7 @@ Partial Public Class Teacher_Console
                 Label_Name.Left = ScaleUp(465, False) - Half
                 Button_NameBackground.Width = Label_Name.Width + ScaleUp(26, False)
                 Button_NameBackground.Left = Label_Name.Left - ScaleUp(13, False)
-                Dim ExerciseName As String = ListView_Recordings.Items(index).Text
+                Dim ExerciseName As String = sender.Items(index).Text
                 ' Only .mp3 names lose their extension; other item texts are shown unchanged.
                 If InStr(ExerciseName, ".mp3") > 0 Then
                     ExerciseName = System.IO.Path.GetFileNameWithoutExtension(ExerciseName)
@@ -306,7 +312,7 @@ Partial Public Class Teacher_Console
                         ' keeps its line feed, which is why every line read from split is trimmed.
                         Dim split() As String = Result.Split(CStr(vbCrLf))
                         Dim FivePer As Integer
-                        FivePer = ListView_WrittenWork.Items.Count * 10
+                        If sender Is ListView_Recordings Then FivePer = ListView_WrittenWork.Items.Count * 10
                         If Not index = 0 Then
                             ' Both branches give 10 * index + 9, so each recording owns a ten-line
                             ' block in sol.hen. Written-work items come first, ten lines each. For
@@ -324,18 +330,18 @@ Partial Public Class Teacher_Console
                         If Not split(index).Trim = Nothing Then
                             Dim splitMark(3) As String
                             Dim extractvar As String = ""
-                            Dim CurrentLine As String = split(index).Trim
+                            Dim TheLine As String = split(index).Trim
                             ' Drops the first two characters of the header. The rest becomes the
                             ' default mark for the "new entry" row.
-                            extractvar = CurrentLine.Substring(2, CurrentLine.Length - 2)
+                            extractvar = TheLine.Substring(2, TheLine.Length - 2)
                             ' Marks are stored with a dot and shown with TheSeparator.
                             extractvar = extractvar.Replace(".", TheSeparator)
                             ' Grade lines are "label,mark,total" and a block ends at a blank line.
                             ' A blank second line means exactly one grade line.
                             If split(index + 2).Trim = Nothing Then 'then only 1 line
                                 CurrentLineTotal = 1 'zero breaks everything
-                                CurrentLine = split(index + 1).Trim
-                                splitMark = CurrentLine.Split(",")
+                                TheLine = split(index + 1).Trim
+                                splitMark = TheLine.Split(",")
                                 Label1.Text = splitMark(0).Trim
                                 Label1.Cursor = Cursors.Default
                                 Label_Total1.Cursor = Cursors.Default
@@ -357,8 +363,8 @@ Partial Public Class Teacher_Console
                                 While Not (index = 8 Or split(index + 1).Trim = Nothing) 'the longest line possible is 5 * vbCrLf. index starts typically on 9 or 19 or some multiple of 10.
                                     index = index + 1
                                     ctrlnbr = ctrlnbr + 1
-                                    CurrentLine = split(index).Trim
-                                    splitMark = CurrentLine.Split(",")
+                                    TheLine = split(index).Trim
+                                    splitMark = TheLine.Split(",")
                                     CName = "Panel" & ctrlnbr
                                     Dim FoundControl() = Me.Controls.Find(CName, True)
                                     FoundControl(0).Visible = True
@@ -440,4 +446,312 @@ Partial Public Class Teacher_Console
             End If
         End If
     End Sub
+
+#Region "Marking"
+    ' The task being marked: its list (written work or recordings) and its place in it.
+    Dim TaskList As ListView
+    Dim TaskIndex As Integer
+
+    ''' <summary>
+    ''' The folder of the selected student on the portable drive.
+    ''' </summary>
+    Private Function StudentFolder() As String
+        Return Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & SelectedClass & "\" & Student
+    End Function
+
+    ''' <summary>
+    ''' The key of the student's encrypted totals in do.hen and sol.hen.
+    ''' </summary>
+    Private Function MarksKey() As String
+        If Student.Length > 4 Then
+            Return "X1" & Student.Substring(0, 5)
+        Else
+            Return "nunuche"
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Letter, German and US grades are counted by their place in their converter list (worst
+    ''' first), and the place turns back into the grade.
+    ''' </summary>
+    Private Function GradeToNumber(ByVal Grade As String) As Integer
+        If GradeSystem = 2 Then
+            Return LetterToNumber(Grade)
+        ElseIf GradeSystem = 4 Then
+            Return GermanToNumber(Grade)
+        Else
+            Return USToNumber(Grade)
+        End If
+    End Function
+    Private Function NumberToGrade(ByVal Number As Integer) As String
+        If GradeSystem = 2 Then
+            Return NumberToLetter(Number)
+        ElseIf GradeSystem = 4 Then
+            Return NumberToGerman(Number)
+        Else
+            Return NumberToUS(Number)
+        End If
+    End Function
+
+    ''' <summary>
+    ''' The texts of the exercise page (Overlay3) and of the marking page (Overlay4).
+    ''' </summary>
+    Public Sub SetButtons2()
+        Label_WrittenWork.Text = GetText(708, 0, False)
+        Label_Recordings.Text = GetText(708, 1, False)
+        Label_MarkTitle.Text = GetText(707, 0, False)
+        ColumnHeader1.Text = GetText(217, 0, False)
+        Exercises.Text = GetText(119, 0, False)
+        ColumnHeader2.Text = GetText(707, 1, False)
+        Marks.Text = GetText(707, 1, False)
+        Button_Back3.Text = GetText(698, 0, False)
+        Button_Back4.Text = GetText(698, 0, False)
+        Button_OpenExercises.Text = GetText(709, 0, False)
+        Button_Help3.Text = GetText(10, 0, False)
+        Button_Quit3.Text = GetText(213, 0, False)
+        Button_Quit4.Text = GetText(213, 0, False)
+        Button_Listen.Text = GetText(704, 0, False)
+        Button_DisplayText.Text = GetText(705, 0, False)
+        Button_Mark.Text = GetText(706, 0, False)
+        Button_Volume.Text = GetText(286, 0, False)
+    End Sub
+
+    ''' <summary>
+    ''' Empties and hides the ten grade rows, so the next task starts with none.
+    ''' </summary>
+    Public Sub HideGradeLabels()
+        For I = 1 To 10
+            Dim Row As Control = Controls.Find("Panel" & I, True)(0)
+            Row.Hide()
+            For Each Child As Control In Row.Controls
+                If TypeOf Child Is Label Then
+                    Child.Text = Nothing
+                    Child.Cursor = Cursors.Hand
+                End If
+                If Child.Name = "Label_Mark" & I Then Child.BackColor = Color.FromArgb(128, 191, 255)
+                Child.Show()
+            Next
+        Next
+        CurrentLine = 0
+        CurrentLineTotal = 0
+    End Sub
+
+    ''' <summary>
+    ''' The current grade row is pink and the others blue.
+    ''' </summary>
+    Private Sub ShowCurrentLine()
+        For I = 1 To CurrentLineTotal
+            If I = CurrentLine Then
+                Controls.Find("Label_Mark" & I, True)(0).BackColor = Color.FromArgb(255, 191, 255)
+            Else
+                Controls.Find("Label_Mark" & I, True)(0).BackColor = Color.FromArgb(128, 191, 255)
+            End If
+        Next
+        Button_Update.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Started when the marking page opens (ShowGradeNo 0): the written work opens in Pad, or the
+    ''' recording plays. Pad closing after a correction and Button_Mark set ShowGradeNo to the grade
+    ''' row to type first and start it again. A task never marked gets the headings of the marking
+    ''' scheme (sscheme.hen for written work, rscheme.hen for recordings, one a line) as its rows.
+    ''' </summary>
+    Private Sub Timer_Play_Display_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer_Play_Display.Tick
+        Timer_Play_Display.Stop()
+        If ShowGradeNo = 0 Then
+            If Button_DisplayText.Visible And Button_DisplayText.Enabled Then
+                Button_DisplayText.PerformClick()
+                Exit Sub
+            End If
+            Button_Listen.PerformClick()
+            ShowGradeNo = 1
+        End If
+        If CurrentLineTotal = 0 Then
+            Dim Scheme As String = ReadThisFile(ProgDataFolder & "\branelio\" & If(Button_DisplayText.Visible, "s", "r") & "scheme.hen")
+            If Scheme = Nothing Then Scheme = Label_Task.Text
+            For Each Heading As String In Scheme.Split(Chr(13))
+                If Heading.Trim <> Nothing And CurrentLineTotal < 8 Then
+                    CurrentLineTotal += 1
+                    Controls.Find("Label" & CurrentLineTotal, True)(0).Text = Heading.Trim
+                End If
+            Next
+        End If
+        ' The row after the grades shows the task's mark; the numeric systems show totals.
+        Dim IsNumber As Boolean = GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5
+        For I = 1 To CurrentLineTotal + 1
+            Dim Row As Control = Controls.Find("Panel" & I, True)(0)
+            For Each Child As Control In Row.Controls
+                If Child.Name = "Label_Total" & I Then
+                    Child.Visible = IsNumber
+                    If IsNumber And Child.Text = Nothing Then Child.Text = "/" & Choose(GradeSystem, 20, 0, 10, 0, 30)
+                ElseIf I > CurrentLineTotal Then
+                    If Child.Name = "Label" & I Then Child.Text = GetText(183, 0, False)
+                    If Child.Name = "Label_Mark" & I Then Child.Text = TaskList.Items(TaskIndex).SubItems(1).Text
+                    If TypeOf Child Is Label Then Child.Cursor = Cursors.Default Else Child.Hide()
+                End If
+            Next
+            Row.Show()
+        Next
+        Base.Height = Controls.Find("Panel" & (CurrentLineTotal + 1), True)(0).Top - ScaleUp(72, True)
+        CurrentLine = ShowGradeNo
+        ShowGradeNo = 0
+        ShowCurrentLine()
+    End Sub
+
+    Private Sub Button_Mark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Mark.Click
+        ShowGradeNo = 1
+        Timer_Play_Display.Start()
+    End Sub
+
+    Private Sub Button_Listen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Listen.Click
+        SoundPlayer.URL = StudentFolder() & "\" & SelectedExercise & "\" & Label_Task.Text & ".mp3"
+        SoundPlayer.Ctlcontrols.play()
+    End Sub
+
+    ''' <summary>
+    ''' The student's text opens in Pad to be corrected; closing Pad saves the corrections over it,
+    ''' signed, and brings the grades (EnterGrades).
+    ''' </summary>
+    Private Sub Button_DisplayText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DisplayText.Click
+        Pad.Owner = Me
+        Pad.RichTextBox1.LoadFile(StudentFolder() & "\" & SelectedExercise & "\" & Label_Task.Text)
+        Pad.Correction = True
+        Pad.EnterGrades = True
+        Pad.TaskName = Label_Task.Text
+        Pad.FileToSave = StudentFolder() & "\" & SelectedExercise & "\" & Label_Task.Text
+        Pad.NoConfirmation = True
+        Pad.Button_ClosePad.Show()
+        Pad.ShowDialog()
+    End Sub
+
+    Private Sub Button_Volume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Volume.Click
+        Volume_Controls.Owner = Me
+        Volume_Controls.BackColor = Me.BackColor
+        Volume_Controls.VolPic.BackgroundImage = My.Resources.Volume_Mauve
+        Volume_Controls.Show()
+    End Sub
+
+    Private Sub Button_Back4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Back4.Click
+        SoundPlayer.Ctlcontrols.stop()
+        Transition(2)
+    End Sub
+
+    Private Sub Button_Update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Update.Click
+        UpdateGradesFile()
+    End Sub
+
+    ''' <summary>
+    ''' A close outside a transition also closes Start (FormClosing), which ends the program.
+    ''' </summary>
+    Private Sub Button_Quit3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Quit3.Click, Button_Quit4.Click
+        Transitioning = False
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each counter moves its row's mark one step, between 0 and the row's total or along the
+    ''' grade list, and makes that row the current one.
+    ''' </summary>
+    Private Sub Button_Counter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_CounterUp1.Click, Button_CounterUp2.Click, Button_CounterUp3.Click, Button_CounterUp4.Click, Button_CounterUp5.Click, Button_CounterUp6.Click, Button_CounterUp7.Click, Button_CounterUp8.Click, Button_CounterUp9.Click, Button_CounterDown1.Click, Button_CounterDown2.Click, Button_CounterDown3.Click, Button_CounterDown4.Click, Button_CounterDown5.Click, Button_CounterDown6.Click, Button_CounterDown7.Click, Button_CounterDown8.Click, Button_CounterDown9.Click
+        Dim No As Byte = Val(sender.Name.Substring(sender.Name.Length - 1))
+        Dim Mark As Control = Controls.Find("Label_Mark" & No, True)(0)
+        Dim StepNo As Integer = If(InStr(sender.Name, "Up") > 0, 1, -1)
+        If GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then
+            Dim Value As Double = Val(Mark.Text.Replace(TheSeparator, ".")) + StepNo
+            If Value >= 0 And Value <= Val(Controls.Find("Label_Total" & No, True)(0).Text.Substring(1)) Then Mark.Text = Value Else Beep()
+        Else
+            Dim Value As Integer = GradeToNumber(Mark.Text) + StepNo
+            Dim Grades As ListBox = If(GradeSystem = 2, ListBox_ConverterLetters, If(GradeSystem = 4, ListBox_ConverterGerman, ListBox_ConverterUS))
+            If Value >= 0 And Value < Grades.Items.Count Then Mark.Text = NumberToGrade(Value) Else Beep()
+        End If
+        CurrentLine = No
+        ShowCurrentLine()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the task's grade rows into its block of sol.hen (a "r" header for written work, "e"
+    ''' for a recording, then "label,mark,total" rows), with the task's mark: the marks over their
+    ''' totals on the system's scale, or the average place of the grades. The exercise's mark, the
+    ''' average of its ExercisesToMark tasks, goes into do.hen. Line 0 of each file is its encrypted
+    ''' total, as the readers check it.
+    ''' </summary>
+    Public Sub UpdateGradesFile()
+        Dim IsNumber As Boolean = GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5
+        Dim Rows As New List(Of String)
+        Dim Sum, Totals As Double
+        Dim Count As Integer
+        For I = 1 To CurrentLineTotal
+            Dim Mark As String = Controls.Find("Label_Mark" & I, True)(0).Text.Replace(TheSeparator, ".")
+            Dim Total As String = Controls.Find("Label_Total" & I, True)(0).Text.Replace("/", "")
+            Rows.Add(Controls.Find("Label" & I, True)(0).Text & "," & Mark & "," & Total)
+            If Mark <> Nothing Then
+                Count += 1
+                If IsNumber Then
+                    Sum += Val(Mark)
+                    Totals += Val(Total)
+                Else
+                    Sum += GradeToNumber(Mark)
+                End If
+            End If
+        Next
+        If Count = 0 Then
+            Beep()
+            Exit Sub
+        End If
+        Dim TaskMark As String
+        If IsNumber Then
+            TaskMark = CStr(Math.Round(Sum / Totals * Choose(GradeSystem, 20, 0, 10, 0, 30), 1)).Replace(TheSeparator, ".")
+        Else
+            TaskMark = NumberToGrade(Sum / Count)
+        End If
+
+        Dim SolHen As String = StudentFolder() & "\" & SelectedExercise & "\sol.hen"
+        Dim Lines As New List(Of String)
+        If File.Exists(SolHen) Then
+            For Each Line As String In ReadThisFile(SolHen).Split(Chr(13))
+                Lines.Add(Line.Trim)
+            Next
+        End If
+        Dim TaskLine As Integer = TaskIndex * 10 + 9
+        If TaskList Is ListView_Recordings Then TaskLine += ListView_WrittenWork.Items.Count * 10
+        While Lines.Count < TaskLine + 10 Or Lines.Count < ExercisesToMark * 10 + 9
+            Lines.Add("")
+        End While
+        Lines(TaskLine) = If(TaskList Is ListView_Recordings, "e,", "r,") & TaskMark
+        For I = 1 To 9
+            Lines(TaskLine + I) = If(I <= Rows.Count, Rows(I - 1), "")
+        Next
+        Lines(0) = psEncrypt(CStr(GetSolHenTotal(Lines.ToArray)).Replace(TheSeparator, "."), MarksKey)
+        WriteThisFile(SolHen, Join(Lines.ToArray, vbCrLf))
+
+        Dim ExerciseMark As String
+        If IsNumber Then
+            ExerciseMark = CStr(Math.Round(GetSolHenTotal(Lines.ToArray) / ExercisesToMark, 1)).Replace(TheSeparator, ".")
+        Else
+            ExerciseMark = NumberToGrade(GetSolHenTotal(Lines.ToArray) / ExercisesToMark)
+        End If
+        ' The exercise's line in do.hen is replaced, or added after the others.
+        Dim DoHen As String = StudentFolder() & "\do.hen"
+        Dim Found As Boolean
+        ListBox_Spare.Items.Clear()
+        If File.Exists(DoHen) Then
+            For Each Line As String In ReadThisFile(DoHen).Split(Chr(13)).Skip(1)
+                If Line.Trim.Split(",")(0) = SelectedExercise Then
+                    Line = SelectedExercise & "," & ExerciseMark
+                    Found = True
+                End If
+                If Line.Trim <> Nothing Then ListBox_Spare.Items.Add(Line.Trim)
+            Next
+        End If
+        If Not Found Then ListBox_Spare.Items.Add(SelectedExercise & "," & ExerciseMark)
+        Dim DoLines() As String = ListBox_Spare.Items.Cast(Of String).ToArray
+        ListBox_Spare.Items.Clear()
+        WriteThisFile(DoHen, psEncrypt(CStr(GetDoHenTotal(DoLines)).Replace(TheSeparator, "."), MarksKey) & vbCrLf & Join(DoLines, vbCrLf) & vbCrLf)
+
+        TaskList.Items(TaskIndex).SubItems(1).Text = TaskMark.Replace(".", TheSeparator)
+        Controls.Find("Label_Mark" & (CurrentLineTotal + 1), True)(0).Text = TaskMark.Replace(".", TheSeparator)
+        Label_Mark.Text = ExerciseMark.Replace(".", TheSeparator)
+        PlayOnList()
+    End Sub
+#End Region
 End Class

@@ -165,11 +165,11 @@ Partial Public Class Teacher_Console
                             J = J + Result
 
                         ElseIf GradeSystem = 2 Then
-                            J = J + LetterToNumber(Result)
+                            J = J + LetterToNumber(Result.Trim("(", ")"))
                         ElseIf GradeSystem = 4 Then
-                            J = J + GermanToNumber(Result)
+                            J = J + GermanToNumber(Result.Trim("(", ")"))
                         Else
-                            J = J + USToNumber(Result)
+                            J = J + USToNumber(Result.Trim("(", ")"))
                         End If
 
                         ' The semicolon export gets the raw label and result, before the padding
@@ -389,8 +389,9 @@ Partial Public Class Teacher_Console
                     Dim J As Double = 0
                     Dim AA As Integer = 0
 
-                    ' Blank lines are skipped and not counted. A numeric result is added directly
-                    ' whatever the grade system.
+                    ' Blank lines are skipped and not counted. A result is added as it is in the
+                    ' numeric systems, and as its grade's place in the others; a reset mark "(F)"
+                    ' counts as its grade.
                     For c = 1 To LL.Length - 1
 
                         SVA = LL(c).Trim
@@ -398,11 +399,11 @@ Partial Public Class Teacher_Console
                         If Not SVA = Nothing Then
 
                             Dim CCC() As String = SVA.Split(",")
-                            Dim TT As String = CCC(1)
+                            Dim TT As String = CCC(1).Trim("(", ")")
                             TT = TT.Replace(".", TheSeparator)
 
                             AA = AA + 1
-                            If IsNumeric(TT) = True Then
+                            If GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then
 
                                 J = J + TT
                             Else
@@ -615,6 +616,13 @@ Partial Public Class Teacher_Console
 
     End Sub
 
+    ''' <summary>
+    ''' With no student chosen in the class list, the class's results are shown; otherwise the
+    ''' teacher chooses.
+    ''' </summary>
+    Private Sub Button_Results_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Results.Click
+        GetResults(False, Student = Nothing)
+    End Sub
 
 #End Region
 
