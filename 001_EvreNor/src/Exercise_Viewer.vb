@@ -634,6 +634,9 @@ Public Class Exercise_Viewer
         Dim LastEcho As Integer
         Dim Total As Integer
         Dim Test2 As Integer
+        ' Blocks of sol.hen go with the files in name order, as Windows lists them.
+        Array.Sort(MySoundFiles)
+        Array.Sort(EchoFiles)
 
         If File.Exists(HenFile) Then
             ' This overflows if there are more than 255 files.

@@ -274,7 +274,7 @@ Partial Public Class Teacher_Console
     End Sub
     ''' <summary>
     ''' A written task (ListView_WrittenWork) is marked as a recording is, with the text to show
-    ''' instead of the volume, and its block counted from the start of sol.hen.
+    ''' instead of the recording and its volume, and its block counted from the start of sol.hen.
     ''' </summary>
     Private Sub ListView_Recordings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Recordings.Click, ListView_WrittenWork.Click
         Dim WS As Point = sender.PointToClient(Cursor.Position) 'returns x and y
@@ -285,6 +285,7 @@ Partial Public Class Teacher_Console
                 TaskList = sender
                 TaskIndex = index
                 Button_DisplayText.Visible = sender Is ListView_WrittenWork
+                Button_Listen.Visible = sender Is ListView_Recordings
                 Button_Volume.Visible = sender Is ListView_Recordings
                 Label_Name.Text = Student
                 Dim Half = CInt(Label_Name.Width / 2)
@@ -497,22 +498,22 @@ Partial Public Class Teacher_Console
     ''' The texts of the exercise page (Overlay3) and of the marking page (Overlay4).
     ''' </summary>
     Public Sub SetButtons2()
-        Label_WrittenWork.Text = GetText(708, 0, False)
-        Label_Recordings.Text = GetText(708, 1, False)
-        Label_MarkTitle.Text = GetText(707, 0, False)
+        Label_WrittenWork.Text = GetText(709, 0, False)
+        Label_Recordings.Text = GetText(709, 1, False)
+        Label_MarkTitle.Text = GetText(708, 0, False)
         ColumnHeader1.Text = GetText(217, 0, False)
         Exercises.Text = GetText(119, 0, False)
-        ColumnHeader2.Text = GetText(707, 1, False)
-        Marks.Text = GetText(707, 1, False)
+        ColumnHeader2.Text = GetText(708, 1, False)
+        Marks.Text = GetText(708, 1, False)
         Button_Back3.Text = GetText(698, 0, False)
         Button_Back4.Text = GetText(698, 0, False)
-        Button_OpenExercises.Text = GetText(709, 0, False)
+        Button_OpenExercises.Text = GetText(710, 0, False)
         Button_Help3.Text = GetText(10, 0, False)
         Button_Quit3.Text = GetText(213, 0, False)
         Button_Quit4.Text = GetText(213, 0, False)
-        Button_Listen.Text = GetText(704, 0, False)
-        Button_DisplayText.Text = GetText(705, 0, False)
-        Button_Mark.Text = GetText(706, 0, False)
+        Button_Listen.Text = GetText(705, 0, False)
+        Button_DisplayText.Text = GetText(706, 0, False)
+        Button_Mark.Text = GetText(707, 0, False)
         Button_Volume.Text = GetText(286, 0, False)
     End Sub
 
@@ -735,7 +736,8 @@ Partial Public Class Teacher_Console
         Dim Found As Boolean
         ListBox_Spare.Items.Clear()
         If File.Exists(DoHen) Then
-            For Each Line As String In ReadThisFile(DoHen).Split(Chr(13)).Skip(1)
+            Dim Work As String = ReadThisFile(DoHen)
+            For Each Line As String In Work.Split(Chr(13)).Skip(1)
                 If Line.Trim.Split(",")(0) = SelectedExercise Then
                     Line = SelectedExercise & "," & ExerciseMark
                     Found = True

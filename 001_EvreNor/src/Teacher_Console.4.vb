@@ -331,6 +331,7 @@ Partial Public Class Teacher_Console
             ' Every subdirectory of the class folder is treated as a student. An empty class exits
             ' without any message.
             Dim MyStudents() As String = Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & SelectedClass)
+            Array.Sort(MyStudents)
 
             If MyStudents.Length = 0 Then Exit Sub
 

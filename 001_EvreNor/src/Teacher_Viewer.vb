@@ -10,8 +10,8 @@ Public Class Teacher_Viewer
     Private Sub Teacher_Viewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StudentName.Text = GetText(440, 0, False)
         ClassName.Text = GetText(437, 0, False)
-        Button_Save.Text = GetText(710, 0, False)
-        Button_Print.Text = GetText(710, 1, False)
+        Button_Save.Text = GetText(711, 0, False)
+        Button_Print.Text = GetText(711, 1, False)
     End Sub
 
     Private Sub Student_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousStudent.Click, NextStudent.Click
@@ -40,10 +40,17 @@ Public Class Teacher_Viewer
         End If
     End Sub
 
+    ''' <summary>
+    ''' With no printer installed there is nothing to print on: it only beeps.
+    ''' </summary>
     Private Sub Button_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Print.Click
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
-            PrintLine = 0
-            PrintDocument1.Print()
+            If PrintDialog1.PrinterSettings.IsValid Then
+                PrintLine = 0
+                PrintDocument1.Print()
+            Else
+                Beep()
+            End If
         End If
     End Sub
 

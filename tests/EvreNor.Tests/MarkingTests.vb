@@ -1,0 +1,139 @@
+Imports System.Reflection
+
+' Marking a student's work on the portable drive (a folder here) and the results reports.
+Public Class MarkingTests
+    Implements IDisposable
+
+    Private ReadOnly Console As Teacher_Console
+    Private ReadOnly ClassFolder As String
+
+    Public Sub New()
+        Dim Folder As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString)
+        saverep = Folder & "\perso\"
+        Drive_Name = Folder & "\usb\"
+        teacher = "Smith John"
+        language = "ENGLISH"
+        DefaultLanguage = "ENGLISH"
+        CurrentYear = "2026"
+        ScaleW = 1
+        ScaleH = 1
+        USB_OK = False
+        LoadXML()
+        Directory.CreateDirectory(saverep & "ENGLISH\Smith John")
+        ClassFolder = Drive_Name & "Branelio\Smith John\ENGLISH\2026\6A\"
+        Console = Instance(Of Teacher_Console)()
+        Console.SelectedClass = "6A"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Console.Dispose()
+        Instance(Of Audio_Video)().Dispose()
+        Instance(Of Images)().Dispose()
+    End Sub
+
+    ' The form's default instance (My.Forms), the one the program's code uses.
+    Private Shared Function Instance(Of T)() As T
+        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return Forms.GetType().GetProperty(GetType(T).Name).GetValue(Forms)
+    End Function
+
+    ' Runs Action inside the modal loop of Form's next showing.
+    Private Shared Sub WhenShown(ByVal Form As Form, ByVal Action As Action)
+        Dim Handler As EventHandler = Nothing
+        Handler = Sub()
+                      If Not Form.Visible Then Exit Sub
+                      RemoveHandler Form.VisibleChanged, Handler
+                      Form.BeginInvoke(Action)
+                  End Sub
+        AddHandler Form.VisibleChanged, Handler
+    End Sub
+
+    Private Shared Function Run(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
+        Return Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, Args)
+    End Function
+
+    ' The recording is clicked in the exercise's page, 15 typed on its grade row and Return pressed;
+    ' the exercise list and the task list then read both files with no warning.
+    <Fact>
+    Public Sub GradeTypedForATaskIsSavedAndReadBackWithoutWarning()
+        GradeSystem = 1
+        Dim Exercise As String = "Ex 1 2026-03-01 10-00-00"
+        Dim Work As String = ClassFolder & "Alice Martin\" & Exercise
+        Directory.CreateDirectory(Work)
+        File.Copy(Application.StartupPath & "\defaultA.mp3", Work & "\Take 1.mp3")
+        Dim Warnings As New List(Of String)
+        Dim Warn As EventHandler = Sub()
+                                       If Dialogue.Visible Then Warnings.Add(Dialogue.Label1.Text) : Dialogue.BeginInvoke(New Action(AddressOf Dialogue.Close))
+                                   End Sub
+        AddHandler Dialogue.VisibleChanged, Warn
+        Console.Show()
+        Console.ListBox_ClassList.Items.Add("Alice Martin")
+        Console.ListBox_ClassList.SelectedIndex = 0
+        Dim Viewer As Exercise_Viewer = Instance(Of Exercise_Viewer)()
+        WhenShown(Viewer, Sub()
+                              Cursor.Position = Viewer.ListView_Exercises.PointToScreen(Viewer.ListView_Exercises.Items(0).Bounds.Location + New Drawing.Size(5, 5))
+                              Run(Viewer, "ListView_Exercises_Click", Nothing, EventArgs.Empty)
+                          End Sub)
+        Run(Console, "ShowExercises")
+        Dim Take As ListView = Console.ListView_Recordings
+        Application.DoEvents()
+        Cursor.Position = Take.PointToScreen(Take.Items(0).Bounds.Location + New Drawing.Size(5, 5))
+        Take.Items(0).Selected = True
+        Run(Console, "ListView_Recordings_Click", Take, EventArgs.Empty)
+        While Not Console.Panel1.Visible
+            Application.DoEvents()
+        End While
+        Run(Console, "OnKeyPress", New KeyPressEventArgs("1"c))
+        Run(Console, "OnKeyPress", New KeyPressEventArgs("5"c))
+        Run(Console, "OnKeyUp", New KeyEventArgs(Keys.Return))
+
+        Assert.Equal({"e,15", "Take 1,15,20"}, File.ReadAllText(Work & "\sol.hen").Split({vbCrLf}, 0).Skip(9).Take(2))
+        Assert.Contains(vbCrLf & Exercise & ",15" & vbCrLf, File.ReadAllText(ClassFolder & "Alice Martin\do.hen"))
+        Assert.Equal("15", Console.Label_Mark.Text)
+        Dim Listed As String = Nothing
+        WhenShown(Viewer, Sub()
+                              Listed = Viewer.ListView_Exercises.Items(0).SubItems(1).Text
+                              Take.Items.Clear()
+                              Run(Viewer, "GetTasksFromFolderContents", Work)
+                              Viewer.Close()
+                          End Sub)
+        Run(Console, "ShowExercises")
+        RemoveHandler Dialogue.VisibleChanged, Warn
+        Assert.Equal({"15", "15"}, {Listed, Take.Items(0).SubItems(1).Text})
+        Assert.Empty(Warnings)
+    End Sub
+
+    ' German grades are averaged by their place in the list, numbers or not: "2" and "3" give 2+.
+    <Fact>
+    Public Sub ClassReportGivesEachStudentsAverage()
+        GradeSystem = 4
+        For Each Student In {"Alice Martin|Ex1,2|Ex2,3", "Bob|Ex1,1", "Carl"}
+            Dim Parts() As String = Student.Split("|")
+            Directory.CreateDirectory(ClassFolder & Parts(0))
+            If Parts.Length > 1 Then File.WriteAllText(ClassFolder & Parts(0) & "\do.hen", "x" & vbCrLf & String.Join(vbCrLf, Parts.Skip(1)))
+        Next
+        Dim Report As Teacher_Viewer = Instance(Of Teacher_Viewer)()
+        Dim Lines() As String = Nothing
+        WhenShown(Report, Sub()
+                              Lines = Report.RichTextBox1.Lines
+                              Report.Close()
+                          End Sub)
+        Console.GetResults(False, True)
+        Assert.Contains("Alice Martin".PadRight(56, "."c) & "2+", Lines)
+        Assert.Contains("Bob".PadRight(56, "."c) & "1", Lines)
+        Assert.Contains("Carl".PadRight(56, "."c), Lines)
+        Assert.Contains(GetText(489).PadRight(56, "."c) & "2-", Lines)
+    End Sub
+
+    <Fact>
+    Public Sub LetterAndGermanGradesMapBothWaysWorstFirst()
+        For I = 0 To Console.ListBox_ConverterLetters.Items.Count - 1
+            Assert.Equal(I, LetterToNumber(NumberToLetter(I)))
+        Next
+        For I = 0 To Console.ListBox_ConverterGerman.Items.Count - 1
+            Assert.Equal(I, GermanToNumber(NumberToGerman(I)))
+        Next
+        Assert.Equal({0, 0, 15, 13}, {LetterToNumber("F-"), GermanToNumber("6-"), LetterToNumber("A+"), GermanToNumber("1+")})
+        Assert.True(LetterToNumber("B-") < LetterToNumber("B") And LetterToNumber("B") < LetterToNumber("B+"))
+    End Sub
+End Class
