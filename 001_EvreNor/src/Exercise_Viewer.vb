@@ -291,6 +291,8 @@ Public Class Exercise_Viewer
             Top = Teacher_Console.Top + ScaleUp(40, True)
             SetText()
         End If
+        ' The list of imports is as wide as the start window, over which it opens.
+        If Panel_Imports.Visible Then Location = Start.Location
     End Sub
     Private Sub Exercise_Viewer_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Timer_Request.Enabled = True
