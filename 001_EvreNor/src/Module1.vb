@@ -476,7 +476,7 @@ exitdo:
             Dialogue.Label1.Left = Dialogue.TextBox1.Left
         End If
         Dialogue.TextBox1.Show()
-        Dialogue.Height = Dialogue.Label1.Height + ScaleUp(90, True) + Request.Button1.Height + Dialogue.TextBox1.Height
+        Dialogue.Height = Dialogue.Label1.Height + ScaleUp(90, True) + Dialogue.Button1.Height + Dialogue.TextBox1.Height
         Dialogue.TextBox1.Top = Dialogue.Label1.Bottom + ScaleUp(15, True)
         Dialogue.Button1.Top = Dialogue.TextBox1.Bottom + ScaleUp(15, True)
         Dialogue.Button2.Top = Dialogue.TextBox1.Bottom + ScaleUp(15, True)
@@ -611,7 +611,7 @@ exitdo:
         Dialogue.Button3.Left = Dialogue.Button2.Bounds.Right + ScaleUp(15, False)
         Dialogue.Label1.Left = (Dialogue.Width - Dialogue.Label1.Width) / 2
         Dialogue.Label1.Left = Dialogue.Label1.Left - ScaleUp(7, False)
-        Dialogue.Height = Dialogue.Label1.Height + ScaleUp(75, True) + Request.Button1.Height
+        Dialogue.Height = Dialogue.Label1.Height + ScaleUp(75, True) + Dialogue.Button1.Height
         Dialogue.Button1.Top = Dialogue.Label1.Bottom + ScaleUp(15, True)
         Dialogue.Button2.Top = Dialogue.Label1.Bottom + ScaleUp(15, True)
         Dialogue.Button3.Top = Dialogue.Label1.Bottom + ScaleUp(15, True)
@@ -632,6 +632,7 @@ exitdo:
             Answer = "Cancel"
         End If
         If Dialogue.CheckBox1.Checked Then
+            Dialogue.CheckBox1.Checked = False
             Dialogue.CheckBox1.Hide()
             Answer = Answer + ";" 'used for burn to CD option: (copy one exercise or multiple exercises) "=cancel;"
         End If

@@ -29,12 +29,6 @@ Partial Public Class Start
     Public Sub AddSubject()
         Throw New NotImplementedException("[console]")
     End Sub
-    Public Sub KillSetup()
-        Throw New NotImplementedException("[start]")
-    End Sub
-    Public Sub KillStarter()
-        Throw New NotImplementedException("[start]")
-    End Sub
 End Class
 
 Partial Public Class Teacher_Console
@@ -161,20 +155,6 @@ Public Class UserSelectList
     Public ListType As Byte
     Public Sub New()
         Throw New NotImplementedException("[console]")
-    End Sub
-End Class
-
-Public Class Help
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Buttons_AV2 As Panel
-    Friend WithEvents Buttons_AV5 As Panel
-    Friend WithEvents Label_Txt As Label
-    Friend WithEvents Label_Ctrl As Label
-    Friend WithEvents Label_DragAndDrop As Label
-    Friend WithEvents Button_OK As Button
-    Friend WithEvents Button_Student As Button
-    Public Sub New()
-        Throw New NotImplementedException("[start]")
     End Sub
 End Class
 

@@ -17,7 +17,7 @@ Partial Public Class Start
     Friend WithEvents Timer_DisposePanel As System.Windows.Forms.Timer
     Friend WithEvents Process_Win7Record As System.Diagnostics.Process
 
-    Private Sub Shared_MouseEnter1(sender As Object, e As EventArgs)
+    Private Sub Shared_MouseEnter1(sender As Object, e As EventArgs) Handles Button_Access.MouseEnter, Button_AddSubject.MouseEnter, Button_Help.MouseEnter, Button_Language.MouseEnter, Button_Branelio.MouseEnter, Button_Audio_Setup.MouseEnter, Button_Import_Export.MouseEnter, Button_USB.MouseEnter, Button_Quit.MouseEnter
         Instructions.Hide()
         Instructions_Shadow.Hide()
         Dim LeftPos, TopPos As Integer
@@ -91,7 +91,7 @@ Partial Public Class Start
         Instructions.Show()
         Instructions_Shadow.Show()
     End Sub
-    Private Sub Button_Audio_Setup_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Audio_Setup_Click(sender As Object, e As EventArgs) Handles Button_Audio_Setup.Click
         If Volume_Setup.Visible = False Then
             ' When a saved volume file exists and Tag is empty, the user must confirm before setup
             ' opens again. A non-empty Tag skips the question once, then is cleared.
@@ -109,14 +109,14 @@ Partial Public Class Start
         End If
 
     End Sub
-    Private Sub Start_Shown(sender As Object, e As System.EventArgs)
+    Private Sub Start_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         If FirstUse = False Then
             Timer_StartUp.Start()
         Else
             Timer_Setup.Start()
         End If
     End Sub
-    Private Sub Timer_StartUp_Tick(sender As Object, e As System.EventArgs)
+    Private Sub Timer_StartUp_Tick(sender As Object, e As System.EventArgs) Handles Timer_StartUp.Tick
         ' Disabled first so the start-up work runs only once.
         Timer_StartUp.Enabled = False
         Call KillSetup()

@@ -9,7 +9,7 @@ Partial Public Class Start
     Friend WithEvents Instructions_Shadow As System.Windows.Forms.Button
     Friend WithEvents Instructions As System.Windows.Forms.Label
 
-    Private Sub Button_Access_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Access_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Access.Click
         Instructions_Shadow.Hide()
         Instructions.Hide()
         Button_Access.Cursor = Cursors.WaitCursor
@@ -400,12 +400,12 @@ Partial Public Class Start
     ''' <summary>
     ''' Any mouse press hides the instruction overlay and its shadow together.
     ''' </summary>
-    Private Sub Shared_MouseDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Shared_MouseDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Access.MouseDown, Button_AddSubject.MouseDown, Button_Help.MouseDown, Button_Language.MouseDown, Button_Branelio.MouseDown, Button_Audio_Setup.MouseDown, Button_Import_Export.MouseDown, Button_USB.MouseDown, Button_Quit.MouseDown
         Instructions_Shadow.Hide()
         Instructions.Hide()
     End Sub
 
-    Private Sub Shared_MouseLeave1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Shared_MouseLeave1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Access.MouseLeave, Button_AddSubject.MouseLeave, Button_Help.MouseLeave, Button_Language.MouseLeave, Button_Branelio.MouseLeave, Button_Audio_Setup.MouseLeave, Button_Import_Export.MouseLeave, Button_USB.MouseLeave, Button_Quit.MouseLeave
         Instructions_Shadow.Hide()
         Instructions.Hide()
         Me.Update()
