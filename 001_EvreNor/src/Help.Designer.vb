@@ -34,9 +34,9 @@ Partial Class Help
         'Label_Txt
         '
         Me.Label_Txt.AutoSize = True
-        Me.Label_Txt.Font = New System.Drawing.Font("Times New Roman", 12.0!)
+        Me.Label_Txt.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
         Me.Label_Txt.Location = New System.Drawing.Point(15, 12)
-        Me.Label_Txt.MaximumSize = New System.Drawing.Size(420, 0)
+        Me.Label_Txt.MaximumSize = New System.Drawing.Size(460, 0)
         Me.Label_Txt.Name = "Label_Txt"
         Me.Label_Txt.Size = New System.Drawing.Size(60, 19)
         Me.Label_Txt.TabIndex = 0
@@ -66,7 +66,7 @@ Partial Class Help
         '
         Me.Button_OK.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_OK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Button_OK.Location = New System.Drawing.Point(262, 100)
+        Me.Button_OK.Location = New System.Drawing.Point(282, 100)
         Me.Button_OK.Name = "Button_OK"
         Me.Button_OK.Size = New System.Drawing.Size(75, 28)
         Me.Button_OK.TabIndex = 3
@@ -77,7 +77,7 @@ Partial Class Help
         '
         Me.Button_Student.AutoSize = True
         Me.Button_Student.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button_Student.Location = New System.Drawing.Point(360, 100)
+        Me.Button_Student.Location = New System.Drawing.Point(380, 100)
         Me.Button_Student.Name = "Button_Student"
         Me.Button_Student.Size = New System.Drawing.Size(75, 28)
         Me.Button_Student.TabIndex = 4
@@ -88,7 +88,7 @@ Partial Class Help
         '
         Me.Buttons_AV2.BackgroundImage = Global.EvreNor.My.Resources.Resources.StartButtonsI
         Me.Buttons_AV2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.Buttons_AV2.Location = New System.Drawing.Point(450, 12)
+        Me.Buttons_AV2.Location = New System.Drawing.Point(490, 12)
         Me.Buttons_AV2.Name = "Buttons_AV2"
         Me.Buttons_AV2.Size = New System.Drawing.Size(135, 60)
         Me.Buttons_AV2.TabIndex = 5
@@ -97,7 +97,7 @@ Partial Class Help
         '
         Me.Buttons_AV5.BackgroundImage = Global.EvreNor.My.Resources.Resources.StartButtons5
         Me.Buttons_AV5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.Buttons_AV5.Location = New System.Drawing.Point(450, 84)
+        Me.Buttons_AV5.Location = New System.Drawing.Point(490, 84)
         Me.Buttons_AV5.Name = "Buttons_AV5"
         Me.Buttons_AV5.Size = New System.Drawing.Size(135, 60)
         Me.Buttons_AV5.TabIndex = 6
@@ -108,7 +108,7 @@ Partial Class Help
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.LemonChiffon
-        Me.ClientSize = New System.Drawing.Size(600, 140)
+        Me.ClientSize = New System.Drawing.Size(640, 140)
         Me.Controls.Add(Me.Buttons_AV5)
         Me.Controls.Add(Me.Buttons_AV2)
         Me.Controls.Add(Me.Button_Student)

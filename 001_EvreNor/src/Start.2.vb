@@ -31,7 +31,7 @@ Partial Public Class Start
             If Button_Audio_Setup.Left <> ScaleUp(568) Then
                 ToLeft = False
                 LeftPos = sender.left + sender.width + ScaleUp(30)
-                TopPos = sender.Top + (sender.Parent.Top + ScaleUp(20, True))
+                TopPos = sender.Top + ScaleUp(20, True)
             Else
                 ToLeft = True
                 LeftPos = sender.left - ScaleUp(30)
@@ -40,7 +40,7 @@ Partial Public Class Start
         Else
             ToLeft = False
             LeftPos = sender.left + sender.width + ScaleUp(30)
-            TopPos = sender.Top + (sender.Parent.Top + ScaleUp(20, True))
+            TopPos = sender.Top + ScaleUp(20, True)
         End If
         ShowInstructions1(sender.Name, TopPos, LeftPos)
     End Sub

@@ -38,6 +38,7 @@ Partial Public Class Start
         ' The teacher's name ("Last name First name") is asked once and kept in the ini file.
         teacher = Ini.GetString("Settings", "Teacher", Nothing)
         If teacher = Nothing Then
+            Directory.CreateDirectory(ProgDataFolder & "\branelio")
             teacher = ShowAsk(GetText(698, 0, False))
             If teacher = "Cancel" Then teacher = Nothing Else Ini.WriteString("Settings", "Teacher", teacher)
         End If

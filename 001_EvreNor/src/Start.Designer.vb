@@ -339,7 +339,7 @@ Partial Class Start
         Me.Instructions.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Instructions.Location = New System.Drawing.Point(451, 389)
         Me.Instructions.MaximumSize = New System.Drawing.Size(165, 10000)
-        Me.Instructions.MinimumSize = New System.Drawing.Size(2, 23)
+        Me.Instructions.MinimumSize = New System.Drawing.Size(0, 23)
         Me.Instructions.Name = "Instructions"
         Me.Instructions.Size = New System.Drawing.Size(100, 23)
         Me.Instructions.TabIndex = 208
