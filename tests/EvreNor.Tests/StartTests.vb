@@ -7,7 +7,7 @@ Public Class StartTests
         Directory.CreateDirectory(Home & "\branelio")
         File.WriteAllText(Home & "\branelio\MWA_Vol.ini", "[Volume]")
         Dim Ini As New IniFile(Home & "\branelio\branelio.ini")
-        Ini.WriteString("Settings", "DefaultLanguage", "DEUTSCH")
+        Ini.WriteString("Settings", "DefaultLanguage", "ENGLISH")
         Ini.WriteString("Settings", "Teacher", "Muster Max")
         Dim F As New Start
         F.Show()
@@ -17,10 +17,10 @@ Public Class StartTests
     <Fact>
     Public Sub StartSetsTheStateFromTheIniAndEnablesTheButtons()
         Dim F As Start = ShowStart()
-        Assert.Equal("DEUTSCH", DefaultLanguage)
+        Assert.Equal("ENGLISH", DefaultLanguage)
         Assert.Equal("Muster Max", teacher)
         Assert.EndsWith("\", saverep)
-        Assert.Equal(GetText(213, 0, False), F.Button_Quit.Text)
+        Assert.Equal("&Quit", F.Button_Quit.Text)
         Dim Limit As Date = Date.Now.AddSeconds(10)
         Do Until F.Button_Access.Enabled Or Date.Now > Limit
             Application.DoEvents()
