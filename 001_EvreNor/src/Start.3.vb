@@ -39,7 +39,7 @@ Partial Public Class Start
         teacher = Ini.GetString("Settings", "Teacher", Nothing)
         If teacher = Nothing Then
             Directory.CreateDirectory(ProgDataFolder & "\branelio")
-            teacher = ShowAsk(GetText(698, 0, False))
+            teacher = ShowAsk(GetText(704, 0, False))
             If teacher = "Cancel" Then teacher = Nothing Else Ini.WriteString("Settings", "Teacher", teacher)
         End If
         ' month1 and grade are written once GetUSBFolder has read them from the drive.
