@@ -345,6 +345,7 @@ Partial Class Start
         Me.Instructions.TabIndex = 208
         Me.Instructions.Text = "Instructions"
         Me.Instructions.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Instructions.UseCompatibleTextRendering = True
         Me.Instructions.Visible = False
         '
         'InstructionsList1
