@@ -155,7 +155,6 @@ Partial Public Class Start
     Private Sub Button_Language_Click(sender As Object, e As System.EventArgs) Handles Button_Language.Click
         Instructions_Shadow.Hide()
         Instructions.Hide()
-        UserSelectList.ListType = 0
         UserSelectList.ListBox_UserSelect.Items.Clear()
         UserSelectList.ListBox_UserSelect.Items.AddRange({"FRANÇAIS", "ENGLISH", "ENGLISH_US", "ITALIANO", "ESPAÑOL", "DEUTSCH"})
         UserSelectList.Text = GetText(61, 0, False).Replace("&", "")

@@ -1,6 +1,9 @@
+Imports System.Reflection
+
 ' The start: the state it sets from branelio.ini, its buttons, Quit and Language.
 Public Class StartTests
 
+    ' The program's default instance of Start, which UserSelectList answers through Label_Test.
     Private Shared Function ShowStart() As Start
         Dim Home As String = Path.GetTempPath() & "start-tests"
         ProgDataFolder = Home : PersoFolder = Home
@@ -9,7 +12,8 @@ Public Class StartTests
         Dim Ini As New IniFile(Home & "\branelio\branelio.ini")
         Ini.WriteString("Settings", "DefaultLanguage", "ENGLISH")
         Ini.WriteString("Settings", "Teacher", "Muster Max")
-        Dim F As New Start
+        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim F As Start = Forms.Start
         F.Show()
         Return F
     End Function
@@ -37,5 +41,24 @@ Public Class StartTests
         F.Button_Quit.PerformClick()
         Assert.True(ShutDown And F.IsDisposed)
         ShutDown = False
+    End Sub
+
+    <Fact>
+    Public Sub LanguageWritesTheNewLanguage()
+        Dim F As Start = ShowStart()
+        Dim Picker As New Timer With {.Interval = 100}
+        AddHandler Picker.Tick, Sub()
+                                    Dim List As UserSelectList = Application.OpenForms.OfType(Of UserSelectList).FirstOrDefault
+                                    If List Is Nothing Then Exit Sub
+                                    Picker.Stop()
+                                    List.ListBox_UserSelect.SelectedItem = "ENGLISH_US"
+                                    List.Button_OK.PerformClick()
+                                End Sub
+        Picker.Start()
+        F.Button_Language.Enabled = True
+        F.Button_Language.PerformClick()
+        Assert.Equal("ENGLISH_US", New IniFile(ProgDataFolder & "\branelio\branelio.ini").GetString("Settings", "DefaultLanguage", Nothing))
+        Assert.Equal("&Grades, Exercises", F.Button_Access.Text)
+        F.Close()
     End Sub
 End Class
