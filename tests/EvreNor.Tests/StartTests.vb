@@ -52,7 +52,7 @@ Public Class StartTests
                                     If List Is Nothing Then Exit Sub
                                     Picker.Stop()
                                     List.ListBox_UserSelect.SelectedItem = "ENGLISH_US"
-                                    List.Button_OK.PerformClick()
+                                    List.AcceptButton.PerformClick()
                                 End Sub
         Picker.Start()
         F.Button_Language.Enabled = True
