@@ -194,6 +194,14 @@ Module Module1
 
     End Sub
 
+    ''' <summary>
+    ''' F1 and the "Internet VIDEO" links ask for the help video. The code names no address for it,
+    ''' so there is nothing to open.
+    ''' </summary>
+    Public Sub ShowVideo()
+        Beep()
+    End Sub
+
     Public Sub ChangeDefaultPage()
         Dim Ansr As String
         Dim LanguageTool As String = GetText(251)

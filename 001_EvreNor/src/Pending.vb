@@ -10,25 +10,7 @@ Public Class Conversion
     End Sub
 End Class
 
-Module Pending
-    Public Sub ShowVideo()
-        Throw New NotImplementedException("[console]")
-    End Sub
-End Module
-
 Partial Public Class Start
-    Public Function Decrypt(ByVal Text As String, ByVal Key As String) As String
-        Throw New NotImplementedException("[console]")
-    End Function
-    Public Function Encrypt(ByVal Text As String, ByVal Key As String) As String
-        Throw New NotImplementedException("[console]")
-    End Function
-    Public Sub GoNextpage()
-        Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub AddSubject()
-        Throw New NotImplementedException("[console]")
-    End Sub
     Public Sub KillSetup()
         Throw New NotImplementedException("[start]")
     End Sub
@@ -38,26 +20,8 @@ Partial Public Class Start
 End Class
 
 Partial Public Class Teacher_Console
-    Public Sub NewExercise(ByVal MediaType As Byte)
-        Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub GetClasses()
-        Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub getClassList(ByVal SelectedClass As String)
-        Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub SetButtons1()
-        Throw New NotImplementedException("[console]")
-    End Sub
     Public Sub SetButtons2()
         Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub RewriteFile(ByVal FileName As String, ByVal Mode As Byte)
-        Throw New NotImplementedException("[console]")
-    End Sub
-    Public Sub ChangeExerciseName(ByVal Destination As String)
-        Throw New NotImplementedException("[console]")
     End Sub
     Public Sub HideGradeLabels()
         Throw New NotImplementedException("[marking]")
@@ -151,16 +115,6 @@ Partial Public Class Exploitation
     End Sub
     Public Sub SetButtons()
         Throw New NotImplementedException("[images]")
-    End Sub
-End Class
-
-Public Class UserSelectList
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents ListBox_UserSelect As ListBox
-    Friend WithEvents TextBox_Request As TextBox
-    Public ListType As Byte
-    Public Sub New()
-        Throw New NotImplementedException("[console]")
     End Sub
 End Class
 

@@ -220,4 +220,41 @@ Partial Public Class Start
             Call WriteThisFile(saverep & Language & "\" & teacher & "\" & recordingonly & "\" & recordingonly & ".mdc", mdc2save, False)
         End If
     End Sub
+
+    Private Sub Button_AddSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_AddSubject.Click
+        AddSubject()
+    End Sub
+    ''' <summary>
+    ''' Exercise_Viewer's language buttons or typed subject fill ListBox_Sorter. Each subject gets
+    ''' its folder under saverep, holding the teacher's folder and the "Recording only" exercise.
+    ''' </summary>
+    Public Sub AddSubject()
+        ListBox_Sorter.Items.Clear()
+        Exercise_Viewer.Text = Button_AddSubject.Text.Replace("&", "")
+        Exercise_Viewer.Width = ScaleUp(506, False)
+        Exercise_Viewer.Height = ScaleUp(328, True)
+        Exercise_Viewer.Panel_Languages.Show()
+        Exercise_Viewer.ShowDialog()
+        For Each Subject As String In ListBox_Sorter.Items
+            Directory.CreateDirectory(saverep & Subject & "\" & teacher)
+            CopyRecordingOnly(Subject)
+        Next
+        ListBox_Sorter.Items.Clear()
+        Button_Access.Cursor = Cursors.Hand
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Encrypt and Decrypt write and read the parts of the "***" distribution code
+    ''' (CreateDistributionCode, CheckFile2, CheckForLicense), each part with the key its caller
+    ''' names. A text that does not decrypt with the key gives "".
+    ''' </summary>
+    Public Function Encrypt(ByVal Text As String, ByVal Key As String) As String
+        Return psEncrypt(Text, Key)
+    End Function
+    Public Function Decrypt(ByVal Text As String, ByVal Key As String) As String
+        Dim Result As String = psDecrypt(Text, Key)
+        If Result = "0" Then Result = ""
+        Return Result
+    End Function
 End Class

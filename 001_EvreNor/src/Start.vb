@@ -145,7 +145,9 @@ Partial Public Class Start
             Dim Partition_Found As Boolean
             Dim Folder_Found As Boolean
             For Each dr In allMyDrives
-                If dr.DriveType = DriveType.Removable And dr.IsReady = True Then
+                ' Under Linux a removable drive is mounted under /media or /run/media, and Mono
+                ' reports it as fixed.
+                If (dr.DriveType = DriveType.Removable Or dr.Name.StartsWith("/media/") Or dr.Name.StartsWith("/run/media/")) And dr.IsReady = True Then
                     ' Removable drives with no more than 1474560 bytes (1440 × 1024, the 1.44 MB
                     ' floppy size) of free space are skipped entirely.
                     If dr.AvailableFreeSpace > 1474560 Then ' > 1.44Mb
@@ -159,9 +161,9 @@ Partial Public Class Start
                             ' is the letter shown in the prompt when no Branelio folder is
                             ' found.
                             Drive_Name = dr.Name
-                            ' Keeps only the root, e.g. "E:\", because later paths append
-                            ' "Branelio" directly after it.
-                            Drive_Name = Drive_Name.Substring(0, 3)
+                            ' Keeps the root with its separator, e.g. "E:\" or "/media/u/KEY/",
+                            ' because later paths append "Branelio" directly after it.
+                            Drive_Name = Drive_Name.TrimEnd("\"c, "/"c) & IO.Path.DirectorySeparatorChar
                             If label <> Nothing Then
                                 UserSelectList.ListBox_UserSelect.Items.Add(Drive_Name & " (" & label & ")")
                             Else
@@ -363,9 +365,9 @@ Partial Public Class Start
             UserSelectList.ListBox_UserSelect.Items.Clear()
         End If
 
-        ' Entries in the list may read "E:\ (LABEL)", and cutting to three characters strips the
-        ' label so only the root remains.
-        Drive_Name = Drive_Name.Substring(0, 3)
+        ' Entries in the list may read "E:\ (LABEL)", and cutting after the last separator strips
+        ' the label so only the root remains.
+        Drive_Name = Drive_Name.Substring(0, InStrRev(Drive_Name, IO.Path.DirectorySeparatorChar))
         Cursor.Current = Cursors.WaitCursor
 
         If Not System.IO.Directory.Exists(Drive_Name & "Branelio") Then
@@ -396,6 +398,52 @@ Partial Public Class Start
         Return 1
 
     End Function
+
+    ''' <summary>
+    ''' Shows the teacher console where this window is. This window is only hidden, because it stays
+    ''' the main form; Teacher_Console.Transition(0) shows it again.
+    ''' </summary>
+    Public Sub GoNextpage()
+        Timer_Animation.Stop()
+        TheLeft = Left
+        TheTop = Top
+        If WindowState = FormWindowState.Maximized Then
+            LastWindowState = 1
+        Else
+            LastWindowState = 0
+        End If
+        ' The console lists this folder, so it must exist.
+        Directory.CreateDirectory(saverep & language & "\" & teacher)
+        Teacher_Console.Show()
+        Teacher_Console.Update()
+        ShowInTaskbar = False
+        Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Prepares a portable drive for every subject. The drive is chosen once, then Choose_USBDrive
+    ''' makes its folders for each subject in turn.
+    ''' </summary>
+    Private Sub Button_USB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_USB.Click
+        Dim Subjects As String() = Directory.GetDirectories(saverep)
+        UserSelectList.ListBox_UserSelect.Items.Clear()
+        For Each dr As DriveInfo In DriveInfo.GetDrives()
+            If (dr.DriveType = DriveType.Removable Or dr.Name.StartsWith("/media/") Or dr.Name.StartsWith("/run/media/")) And dr.IsReady = True Then
+                UserSelectList.ListBox_UserSelect.Items.Add(dr.Name.TrimEnd("\"c, "/"c) & IO.Path.DirectorySeparatorChar)
+            End If
+        Next
+        If UserSelectList.ListBox_UserSelect.Items.Count = 0 Or Subjects.Length = 0 Then
+            Beep()
+            Exit Sub
+        End If
+        For Each Subject As String In Subjects
+            language = System.IO.Path.GetFileName(Subject)
+            If Choose_USBDrive(UserSelectList.ListBox_UserSelect.Items.Count = 1) = 0 Then Exit Sub
+            UserSelectList.ListBox_UserSelect.Items.Clear()
+            UserSelectList.ListBox_UserSelect.Items.Add(Drive_Name)
+        Next
+        PlayOnList()
+    End Sub
 
     ''' <summary>
     ''' Any mouse press hides the instruction overlay and its shadow together.

@@ -147,7 +147,7 @@ Partial Public Class Teacher_Console
 
             If System.IO.Directory.Exists(tmp2) Then
                 preparation = GetText(163, 0, False)
-                preparation = preparation.Replace("$", dest)
+                preparation = preparation.Replace("$", FileOut)
                 ChoiceW = ShowRequest(preparation, GetText(220, 0, False), GetText(221, 0, False), GetText(334, 0, False), False, 0)
                 If ChoiceW = vbNullString Or ChoiceW = GetText(334, 0, False) Or ChoiceW = "Cancel" Then
                     Exit Sub
@@ -435,6 +435,7 @@ Partial Public Class Teacher_Console
         ' ListBox_Perso also sets NameChange, so dropping it back on ListBox_Perso renames the
         ' exercise instead of copying it.
         Dim nomSender As Object = sender
+        NameChange = False
         Select Case sender.name
             Case "ListBox_Perso"
                 If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -446,6 +447,64 @@ Partial Public Class Teacher_Console
         End Select
         'Process the control for the Drag operation
         nomSender.DoDragDrop(nomSender, DragDropEffects.Move)
+    End Sub
+
+    ''' <summary>
+    ''' Renames a personal exercise: its folder takes the name asked for, then RewriteFile makes the
+    ''' exercise file match it.
+    ''' </summary>
+    Public Sub ChangeExerciseName(ByVal JrdFile As String)
+        Dim Home As String = JrdFile.Substring(0, InStrRev(JrdFile, "\") - 1)
+        Dim Parent As String = Home.Substring(0, InStrRev(Home, "\") - 1)
+        Dim OldName As String = Home.Substring(Parent.Length + 1)
+        Dim TheName As String = NewName(Parent, OldName, True)
+        If TheName = "Cancel" Or TheName = Nothing Then Exit Sub
+        IO.Directory.Move(Home, Parent & "\" & TheName)
+        RewriteFile(Parent & "\" & TheName & "\" & OldName & ".jrd", 2)
+    End Sub
+
+    ''' <summary>
+    ''' JrdFile is the exercise file still bearing its old name in a folder with a new name (a
+    ''' renamed copy or a renamed exercise). The file takes the folder's name, and its lines naming
+    ''' the exercise and its distribution code are written for that name, so that it opens again.
+    ''' Place 2 then refreshes the personal list and 1 the portable one.
+    ''' </summary>
+    Public Sub RewriteFile(ByVal JrdFile As String, ByVal Place As Byte)
+        Dim Home As String = JrdFile.Substring(0, InStrRev(JrdFile, "\") - 1)
+        Dim NewJrd As String = FileInDirectory(Home)
+        Dim OldName As String = IO.Path.GetFileNameWithoutExtension(JrdFile.Substring(Home.Length + 1))
+        Dim TheName As String = IO.Path.GetFileNameWithoutExtension(NewJrd.Substring(Home.Length + 1))
+        Dim Lines() As String = Split(ReadThisFile(JrdFile).Replace(vbCrLf, vbLf), vbLf)
+        ' Images keep the name on line 3 and the code on line 8; audio and video keep the name on
+        ' line 2, the media and the folder under "<author>\<name>\" on lines 7 and 8, and the code on
+        ' line 16.
+        If InStr(Lines(1), "images") > 0 Then
+            Lines(3) = TheName
+            Lines(8) = "#Pdetails," & CreateDistributionCode(TheName)
+        Else
+            Lines(2) = TheName
+            Lines(7) = Lines(7).Replace("\" & OldName & "\", "\" & TheName & "\")
+            Lines(8) = Lines(8).Replace("\" & OldName & "\", "\" & TheName & "\")
+            Lines(16) = CreateDistributionCode(TheName)
+        End If
+        IO.File.SetAttributes(JrdFile, IO.FileAttributes.Normal)
+        IO.File.Delete(JrdFile)
+        ' The readers split the file on CR, so the lines end with CRLF.
+        WriteThisFile(NewJrd, Join(Lines, vbCrLf))
+        IO.File.SetAttributes(NewJrd, IO.FileAttributes.ReadOnly)
+        ' An exercise's .mdc names its file and folder too.
+        If IO.File.Exists(Home & "\" & OldName & ".mdc") Then
+            IO.File.Delete(Home & "\" & OldName & ".mdc")
+            WriteThisFile(Home & "\" & TheName & ".mdc", teacher & "\" & TheName & "\" & TheName & ".jrd" & vbCrLf & teacher & "\" & TheName & "\")
+        End If
+        PlayOnList()
+        If Place = 2 Then
+            GetPersoFiles()
+            ListBox_Perso.Cursor = Cursors.Hand
+        Else
+            GetUSBFiles()
+            ListBox_USB.Cursor = Cursors.Hand
+        End If
     End Sub
 #End Region
 

@@ -107,7 +107,7 @@ Partial Public Class Teacher_Console
                     ' already updated if deletion fails.
                     ListBox_USB.Items.RemoveAt(i)
                     ListBox_USB.Update()
-                    filepath = Drive_Name & "Branelio\" & teacher & "\" & language & "\Preps\" & FNW
+                    filepath = Drive_Name & "Branelio\" & teacher & "\" & language & "\preps\" & FNW
                     DeleteExercise(filepath)
                     PlayBinned()
                     Cursor.Current = Cursors.Default
@@ -172,7 +172,10 @@ Partial Public Class Teacher_Console
                     If ListBox_Classes.Items.Count > 0 Then
                         ListBox_Classes.SelectedIndex = 0
                         SelectedClass = ListBox_Classes.Items(0)
+                    Else
+                        SelectedClass = Nothing
                     End If
+                    getClassList(SelectedClass)
                     PlayBinned()
                     Cursor.Current = Cursors.Default
                 End If
@@ -241,6 +244,7 @@ Partial Public Class Teacher_Console
             Else
                 PlayOnList()
                 GetUSBFiles()
+                ListBox_USB.Cursor = Cursors.Hand
             End If
         End If
         ' Busy is cleared only after the lists are refreshed, so no drop can act on a stale list.

@@ -132,7 +132,7 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
-    Private Sub Teacher_Console_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Teacher_Console_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If LangTool.Visible = True Then
             LangTool.Close()
         End If
@@ -142,7 +142,7 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
-    Private Sub Teacher_Console_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Teacher_Console_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim MyControls() As Control
         Instructions.Hide()
         Instructions_Shadow.Hide()
@@ -170,7 +170,7 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
-    Private Sub Teacher_Console_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Teacher_Console_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Dim MyControls() As Control
 
         If NameChange = True Then
@@ -229,7 +229,7 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
-    Private Sub Teacher_Console_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Teacher_Console_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim Label_Mark As Label
         Dim RawInfos As String
         Dim TotalMark As Integer
@@ -415,8 +415,11 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
-    Private Sub Teacher_Console_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Teacher_Console_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim WindowLocation As Point
+
+        ' The switch that showed this form is over, so a later close also closes Start.
+        Transitioning = False
 
         WindowLocation = New Point(TheLeft, TheTop) 'Set new window to previous location
         Location = WindowLocation
@@ -449,8 +452,8 @@ Partial Public Class Teacher_Console
 
         SetButtons1()
 
-        ' Class lists and results need the USB drive. Without it they stay disabled, and the USB
-        ' list is not filled.
+        ' Class lists, results and the USB list need the USB drive. Without it they stay disabled,
+        ' and the USB list is not filled.
         If USB_OK = True Then
             GetUSBFiles()
             GetClasses()
@@ -460,6 +463,7 @@ Partial Public Class Teacher_Console
             Label_Classes.Enabled = True
             Label_ClassList.Enabled = True
             Label_USB.Enabled = True
+            ListBox_USB.Enabled = True
             ListBox_Classes.Enabled = True
             ListBox_ClassList.Enabled = True
             Button_Results.Enabled = True
@@ -467,6 +471,7 @@ Partial Public Class Teacher_Console
             Label_Classes.Enabled = False
             Label_ClassList.Enabled = False
             Label_USB.Enabled = False
+            ListBox_USB.Enabled = False
             ListBox_Classes.Enabled = False
             ListBox_ClassList.Enabled = False
             Button_Results.Enabled = False
@@ -482,9 +487,9 @@ Partial Public Class Teacher_Console
             ' The list is cleared first, so any failure below, such as a missing drive or folder,
             ' leaves it empty with no message.
             ListBox_USB.Items.Clear()
-            ' The folders come from <drive>branelio\<teacher>\<language>\preps. Only folder
+            ' The folders come from <drive>Branelio\<teacher>\<language>\preps. Only folder
             ' names are listed, not files.
-            Dim MyFolders = IO.Directory.GetDirectories(Drive_Name & "branelio\" & teacher & "\" & language & "\preps")
+            Dim MyFolders = IO.Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\preps")
             Dim dirName As String
             If MyFolders.Length <> 0 Then 'there are some files in the directory
                 For I = 0 To MyFolders.Length - 1
@@ -508,6 +513,106 @@ Partial Public Class Teacher_Console
                 ListBox_Perso.Items.Add(dirName)
             Next I
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The classes are the folders of the school year on the portable drive. The class chosen
+    ''' before stays chosen, otherwise the first one is.
+    ''' </summary>
+    Public Sub GetClasses()
+        ListBox_Classes.Items.Clear()
+        Try
+            For Each Folder As String In IO.Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear)
+                ListBox_Classes.Items.Add(System.IO.Path.GetFileName(Folder))
+            Next
+        Catch ex As Exception
+        End Try
+        If ListBox_Classes.Items.Count > 0 Then
+            If ListBox_Classes.FindStringExact(SelectedClass) < 0 Then SelectedClass = ListBox_Classes.Items(0)
+            ListBox_Classes.SelectedItem = SelectedClass
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The students of a class are its folders. No class, or a class folder gone, leaves the list
+    ''' empty.
+    ''' </summary>
+    Public Sub getClassList(ByVal ClassName As String)
+        ListBox_ClassList.Items.Clear()
+        If ClassName = Nothing Then Exit Sub
+        Try
+            For Each Folder As String In IO.Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & ClassName)
+                ListBox_ClassList.Items.Add(System.IO.Path.GetFileName(Folder))
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The texts of the lists' page (Overlay2) in the interface language.
+    ''' </summary>
+    Public Sub SetButtons1()
+        Text = "Médiacours - " & language
+        Label_Classes.Text = GetText(437, 1, False)
+        Label_ClassList.Text = GetText(440, 1, False)
+        Label_USB.Text = GetText(31, 0, False)
+        Label_Perso.Text = GetText(31, 1, False)
+        Button_Back.Text = GetText(148, 0, False)
+        Button_Help.Text = GetText(10, 0, False)
+        Button_NewProject.Text = GetText(13, 0, False)
+        Button_Results.Text = GetText(444, 0, False)
+        Button_Quit2.Text = GetText(213, 0, False)
+        Bin.Text = GetText(6, 0, False)
+    End Sub
+
+    ''' <summary>
+    ''' Exercise_Viewer's type picker calls this with 1 for video, 2 for audio and 3 for images. The
+    ''' editor then opens on an empty exercise.
+    ''' </summary>
+    Public Sub NewExercise(ByVal MediaType As Byte)
+        Module1.NewExercise = True
+        Module1.ExName = ""
+        HoldEx = Nothing
+        If MediaType = 3 Then
+            Transition(4)
+        Else
+            IsVideo = (MediaType = 1)
+            Transition(3)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A close outside a transition also closes Start (FormClosing), which ends the program.
+    ''' </summary>
+    Private Sub Button_Quit2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Quit2.Click
+        Transitioning = False
+        Close()
+    End Sub
+    Private Sub Button_OpenExercises_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OpenExercises.Click
+        ShowExercises()
+    End Sub
+    Private Sub LinkLabel_Video_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel_Video.LinkClicked
+        ShowVideo()
+    End Sub
+
+    ''' <summary>
+    ''' The pointer on a button of the lists' page shows its instruction under it. InstructionsList1
+    ''' holds one "ControlName;text id, item" entry for each of these buttons.
+    ''' </summary>
+    Private Sub Shared_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Back.MouseEnter, Button_Help.MouseEnter, Button_NewProject.MouseEnter, Button_Results.MouseEnter, Button_Quit2.MouseEnter, Bin.MouseEnter
+        Dim Entry() As String = InstructionsList1.Items(InstructionsList1.FindString(sender.Name & ";")).Split(";")
+        Dim Id() As String = Entry(1).Split(",")
+        Instructions.Text = GetText(Id(0), If(Id.Length = 2, Id(1), 0), False)
+        Instructions.Left = sender.Left
+        Instructions.Top = sender.Bottom + ScaleUp(8, True)
+        Instructions_Shadow.Size = Instructions.Size
+        Instructions_Shadow.Location = New Point(Instructions.Left + ScaleUp(3), Instructions.Top + ScaleUp(4, True))
+        Instructions_Shadow.Show()
+        Instructions.Show()
+    End Sub
+    Private Sub Shared_MouseLeave2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Back.MouseLeave, Button_Help.MouseLeave, Button_NewProject.MouseLeave, Button_Results.MouseLeave, Button_Quit2.MouseLeave, Bin.MouseLeave
+        Instructions.Hide()
+        Instructions_Shadow.Hide()
     End Sub
 
 End Class
