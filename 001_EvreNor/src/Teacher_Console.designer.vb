@@ -248,6 +248,7 @@ Partial Class Teacher_Console
         Me.TextBox_UserName2.Name = "TextBox_UserName2"
         Me.TextBox_UserName2.ReadOnly = True
         Me.TextBox_UserName2.Size = New System.Drawing.Size(220, 29)
+        Me.TextBox_UserName2.TabStop = False
         Me.TextBox_UserName2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Button_Back
@@ -335,6 +336,7 @@ Partial Class Teacher_Console
         '
         'ListBox_Classes
         '
+        Me.ListBox_Classes.BackColor = System.Drawing.Color.White
         Me.ListBox_Classes.Cursor = System.Windows.Forms.Cursors.Hand
         Me.ListBox_Classes.Font = New System.Drawing.Font("Times New Roman", 14.25!)
         Me.ListBox_Classes.IntegralHeight = False
@@ -345,6 +347,7 @@ Partial Class Teacher_Console
         '
         'ListBox_ClassList
         '
+        Me.ListBox_ClassList.BackColor = System.Drawing.Color.White
         Me.ListBox_ClassList.Cursor = System.Windows.Forms.Cursors.Hand
         Me.ListBox_ClassList.Font = New System.Drawing.Font("Times New Roman", 14.25!)
         Me.ListBox_ClassList.IntegralHeight = False
@@ -356,6 +359,7 @@ Partial Class Teacher_Console
         'ListBox_USB
         '
         Me.ListBox_USB.AllowDrop = True
+        Me.ListBox_USB.BackColor = System.Drawing.Color.White
         Me.ListBox_USB.Cursor = System.Windows.Forms.Cursors.Hand
         Me.ListBox_USB.Font = New System.Drawing.Font("Times New Roman", 14.25!)
         Me.ListBox_USB.IntegralHeight = False
@@ -367,6 +371,7 @@ Partial Class Teacher_Console
         'ListBox_Perso
         '
         Me.ListBox_Perso.AllowDrop = True
+        Me.ListBox_Perso.BackColor = System.Drawing.Color.White
         Me.ListBox_Perso.Cursor = System.Windows.Forms.Cursors.Hand
         Me.ListBox_Perso.Font = New System.Drawing.Font("Times New Roman", 14.25!)
         Me.ListBox_Perso.IntegralHeight = False
@@ -1363,7 +1368,6 @@ Partial Class Teacher_Console
         Me.Panel_Backdrop.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
-
 
     End Sub
     Public ExercisesToMark As Byte
