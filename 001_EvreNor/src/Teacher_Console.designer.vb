@@ -1219,7 +1219,7 @@ Partial Class Teacher_Console
         '
         'InstructionsList1
         '
-        Me.InstructionsList1.Items.AddRange(New Object() {"Button_Back;148", "Button_NewProject;13", "Button_Results;444", "Button_Help;10, 1", "Button_Quit2;213, 1", "Bin;6"})
+        Me.InstructionsList1.Items.AddRange(New Object() {"Button_Back;698, 1", "Button_NewProject;701, 1", "Button_Results;702, 1", "Button_Help;10, 1", "Button_Quit2;213, 1", "Bin;703, 1"})
         Me.InstructionsList1.Location = New System.Drawing.Point(0, 0)
         Me.InstructionsList1.Name = "InstructionsList1"
         Me.InstructionsList1.Size = New System.Drawing.Size(120, 95)

@@ -553,16 +553,16 @@ Partial Public Class Teacher_Console
     ''' </summary>
     Public Sub SetButtons1()
         Text = "Médiacours - " & language
-        Label_Classes.Text = GetText(437, 1, False)
-        Label_ClassList.Text = GetText(440, 1, False)
-        Label_USB.Text = GetText(31, 0, False)
-        Label_Perso.Text = GetText(31, 1, False)
-        Button_Back.Text = GetText(148, 0, False)
+        Label_Classes.Text = GetText(437, 0, False)
+        Label_ClassList.Text = GetText(440, 0, False)
+        Label_USB.Text = GetText(699, 0, False)
+        Label_Perso.Text = GetText(700, 0, False)
+        Button_Back.Text = GetText(698, 0, False)
         Button_Help.Text = GetText(10, 0, False)
-        Button_NewProject.Text = GetText(13, 0, False)
-        Button_Results.Text = GetText(444, 0, False)
+        Button_NewProject.Text = GetText(701, 0, False)
+        Button_Results.Text = GetText(702, 0, False)
         Button_Quit2.Text = GetText(213, 0, False)
-        Bin.Text = GetText(6, 0, False)
+        Bin.Text = GetText(703, 0, False)
     End Sub
 
     ''' <summary>

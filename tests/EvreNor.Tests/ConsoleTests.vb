@@ -3,6 +3,7 @@ Imports System.Reflection
 ' The teacher console's jobs: the way in from Start, subjects, and exercises kept on this computer and
 ' on the portable drive. No removable drive exists here, so Drive_Name is a folder.
 Public Class ConsoleTests
+    Implements IDisposable
 
     Private ReadOnly Console As Teacher_Console
 
@@ -19,6 +20,13 @@ Public Class ConsoleTests
         LoadXML()
         Directory.CreateDirectory(Drive_Name & "Branelio\T\ENGLISH\preps")
         Console = Instance(Of Teacher_Console)()
+    End Sub
+
+    ' GetText makes the editors' default instances, whose animation timers would tick on into
+    ' other tests.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Instance(Of Audio_Video)().Dispose()
+        Instance(Of Images)().Dispose()
     End Sub
 
     ' The form's default instance (My.Forms), the one the program's code uses.
