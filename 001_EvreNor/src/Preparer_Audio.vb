@@ -15,7 +15,7 @@ Partial Public Class Audio_Video
     Dim Cmd As HtmlElement
     Dim MyStartTime As Long
     Dim Moving As Boolean
-    Dim objRandom As Random
+    Dim objRandom As New Random
 #Region "Gets the video length in seconds"
     Private Sub Timer_PlayerLoading_Tick(sender As System.Object, e As System.EventArgs) Handles Timer_PlayerLoading.Tick
         ' Every tick puts the interval back to 100 ms, so the 6000 ms and 1000 ms delays set
