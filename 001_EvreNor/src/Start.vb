@@ -191,7 +191,7 @@ Partial Public Class Start
             If Folder_Found = False Then
 
                 Dim line As String = GetText(76, 1, False)
-                Dim letter = Drive_Name.Chars(0)
+                Dim letter = Drive_Name.TrimEnd("\"c, "/"c, ":"c)
                 line = line.Replace("$", letter)
                 Response = ShowRequest(line, GetText(190, 0, False), GetText(180, 0, False), "", False, 0)
                 If Response = GetText(190, 0, False) Then
