@@ -189,7 +189,7 @@ Module Module1
     Public Sub ShowLanguageTools()
         Dim Ini As New IniFile(ProgDataFolder & "\branelio\branelio.ini")
         LangTool.Text = GetText(507)
-        LangTool.WebBrowser1.Url = New System.Uri(Ini.GetString("Internet", "Site", Nothing))
+        LangTool.WebBrowser1.Url = New System.Uri(Ini.GetString("Internet", "Site", "https://www.lexilogos.com/keyboard/index.htm"))
         LangTool.Show()
 
     End Sub
@@ -684,6 +684,14 @@ exitdo:
         _Conversion.OutFile = OutFile
         _Conversion.Options = "-b 32"
         _Conversion.Start()
+    End Sub
+
+    Private Sub _Conversion_Progress(ByVal e As LameProgress) Handles _Conversion.Progress
+        PercentDone = e.PercentDone
+    End Sub
+
+    Private Sub _Conversion_Done() Handles _Conversion.Done
+        PercentDone = 100
     End Sub
 
     Public Function RandomNumber(ByVal MaxNumber As Integer, Optional ByVal MinNumber As Integer = 0) As Integer
