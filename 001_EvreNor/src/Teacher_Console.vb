@@ -610,7 +610,8 @@ Partial Public Class Teacher_Console
         Instructions_Shadow.Show()
         Instructions.Show()
     End Sub
-    Private Sub Shared_MouseLeave2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Back.MouseLeave, Button_Help.MouseLeave, Button_NewProject.MouseLeave, Button_Results.MouseLeave, Button_Quit2.MouseLeave, Bin.MouseLeave
+    Private Sub Shared_MouseLeave2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Back.MouseLeave, Button_Help.MouseLeave, Button_NewProject.MouseLeave, Button_Results.MouseLeave, Button_Quit2.MouseLeave, Bin.MouseLeave,
+        Button_Back.MouseDown, Button_Help.MouseDown, Button_NewProject.MouseDown, Button_Results.MouseDown, Button_Quit2.MouseDown
         Instructions.Hide()
         Instructions_Shadow.Hide()
     End Sub
