@@ -4,9 +4,6 @@ Public Class ImportExportTests
     <Fact>
     Public Sub AnExerciseImportedUnderATakenNameArrivesRenamedAndOpens()
         LoadXML() : DefaultLanguage = "ENGLISH" : ScaleW = 1 : ScaleH = 1
-        ' The Audio_Video that GetText makes has a Timer_Animation that throws in any loop ([audio-video]).
-        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        CType(Forms.Audio_Video, Audio_Video).Timer_Animation.Stop()
         ' A dialog closed while ScaleW was 0 keeps a text box 0 wide, on which Mono's caret loops.
         Dialogue.TextBox1.Width = ScaleUp(255)
         saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
