@@ -57,6 +57,8 @@ Public Class MarkingTests
     <Fact>
     Public Sub GradeTypedForATaskIsSavedAndReadBackWithoutWarning()
         GradeSystem = 1
+        ' Without a marking scheme the task gets one row named after it (another test may leave one).
+        File.Delete(ProgDataFolder & "\branelio\rscheme.hen")
         Dim Exercise As String = "Ex 1 2026-03-01 10-00-00"
         Dim Work As String = ClassFolder & "Alice Martin\" & Exercise
         Directory.CreateDirectory(Work)
