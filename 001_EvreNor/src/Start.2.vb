@@ -17,7 +17,7 @@ Partial Public Class Start
     Friend WithEvents Timer_DisposePanel As System.Windows.Forms.Timer
     Friend WithEvents Process_Win7Record As System.Diagnostics.Process
 
-    Private Sub Shared_MouseEnter1(sender As Object, e As EventArgs)
+    Private Sub Shared_MouseEnter1(sender As Object, e As EventArgs) Handles Button_Access.MouseEnter, Button_AddSubject.MouseEnter, Button_Help.MouseEnter, Button_Language.MouseEnter, Button_Branelio.MouseEnter, Button_Audio_Setup.MouseEnter, Button_Import_Export.MouseEnter, Button_USB.MouseEnter, Button_Quit.MouseEnter
         Instructions.Hide()
         Instructions_Shadow.Hide()
         Dim LeftPos, TopPos As Integer
@@ -31,7 +31,7 @@ Partial Public Class Start
             If Button_Audio_Setup.Left <> ScaleUp(568) Then
                 ToLeft = False
                 LeftPos = sender.left + sender.width + ScaleUp(30)
-                TopPos = sender.Top + (sender.Parent.Top + ScaleUp(20, True))
+                TopPos = sender.Top + ScaleUp(20, True)
             Else
                 ToLeft = True
                 LeftPos = sender.left - ScaleUp(30)
@@ -40,7 +40,7 @@ Partial Public Class Start
         Else
             ToLeft = False
             LeftPos = sender.left + sender.width + ScaleUp(30)
-            TopPos = sender.Top + (sender.Parent.Top + ScaleUp(20, True))
+            TopPos = sender.Top + ScaleUp(20, True)
         End If
         ShowInstructions1(sender.Name, TopPos, LeftPos)
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class Start
         Instructions.Show()
         Instructions_Shadow.Show()
     End Sub
-    Private Sub Button_Audio_Setup_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Audio_Setup_Click(sender As Object, e As EventArgs) Handles Button_Audio_Setup.Click
         If Volume_Setup.Visible = False Then
             ' When a saved volume file exists and Tag is empty, the user must confirm before setup
             ' opens again. A non-empty Tag skips the question once, then is cleared.
@@ -109,14 +109,14 @@ Partial Public Class Start
         End If
 
     End Sub
-    Private Sub Start_Shown(sender As Object, e As System.EventArgs)
+    Private Sub Start_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         If FirstUse = False Then
             Timer_StartUp.Start()
         Else
             Timer_Setup.Start()
         End If
     End Sub
-    Private Sub Timer_StartUp_Tick(sender As Object, e As System.EventArgs)
+    Private Sub Timer_StartUp_Tick(sender As Object, e As System.EventArgs) Handles Timer_StartUp.Tick
         ' Disabled first so the start-up work runs only once.
         Timer_StartUp.Enabled = False
         Call KillSetup()
@@ -220,4 +220,41 @@ Partial Public Class Start
             Call WriteThisFile(saverep & Language & "\" & teacher & "\" & recordingonly & "\" & recordingonly & ".mdc", mdc2save, False)
         End If
     End Sub
+
+    Private Sub Button_AddSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_AddSubject.Click
+        AddSubject()
+    End Sub
+    ''' <summary>
+    ''' Exercise_Viewer's language buttons or typed subject fill ListBox_Sorter. Each subject gets
+    ''' its folder under saverep, holding the teacher's folder and the "Recording only" exercise.
+    ''' </summary>
+    Public Sub AddSubject()
+        ListBox_Sorter.Items.Clear()
+        Exercise_Viewer.Text = Button_AddSubject.Text.Replace("&", "")
+        Exercise_Viewer.Width = ScaleUp(506, False)
+        Exercise_Viewer.Height = ScaleUp(328, True)
+        Exercise_Viewer.Panel_Languages.Show()
+        Exercise_Viewer.ShowDialog()
+        For Each Subject As String In ListBox_Sorter.Items
+            Directory.CreateDirectory(saverep & Subject & "\" & teacher)
+            CopyRecordingOnly(Subject)
+        Next
+        ListBox_Sorter.Items.Clear()
+        Button_Access.Cursor = Cursors.Hand
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Encrypt and Decrypt write and read the parts of the "***" distribution code
+    ''' (CreateDistributionCode, CheckFile2, CheckForLicense), each part with the key its caller
+    ''' names. A text that does not decrypt with the key gives "".
+    ''' </summary>
+    Public Function Encrypt(ByVal Text As String, ByVal Key As String) As String
+        Return psEncrypt(Text, Key)
+    End Function
+    Public Function Decrypt(ByVal Text As String, ByVal Key As String) As String
+        Dim Result As String = psDecrypt(Text, Key)
+        If Result = "0" Then Result = ""
+        Return Result
+    End Function
 End Class

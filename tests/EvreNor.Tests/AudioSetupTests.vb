@@ -7,10 +7,8 @@ Public Class AudioSetupTests
 
     <Fact>
     Public Sub FinishedSetupIsAppliedAtTheNextStartWithoutAsking()
-        ProgDataFolder = Path.Combine(Path.GetTempPath, "audio-setup-tests")
         Directory.CreateDirectory(ProgDataFolder & "\branelio")
         File.Delete(ProgDataFolder & "\branelio\MWA_Vol.ini")
-        saverep = ProgDataFolder & "\"
         WinVerNo = 6
         DefaultLanguage = "ENGLISH"
         ' Any question (ShowRequest) is answered by closing it, and noted.
