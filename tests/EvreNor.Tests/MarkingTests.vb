@@ -57,8 +57,9 @@ Public Class MarkingTests
     <Fact>
     Public Sub GradeTypedForATaskIsSavedAndReadBackWithoutWarning()
         GradeSystem = 1
-        ' Without a marking scheme the task gets one row named after it (another test may leave one).
-        File.Delete(ProgDataFolder & "\branelio\rscheme.hen")
+        ' The marking scheme gives the task's rows.
+        Directory.CreateDirectory(ProgDataFolder & "\branelio")
+        File.WriteAllText(ProgDataFolder & "\branelio\rscheme.hen", "Pronunciation" & vbCrLf)
         Dim Exercise As String = "Ex 1 2026-03-01 10-00-00"
         Dim Work As String = ClassFolder & "Alice Martin\" & Exercise
         Directory.CreateDirectory(Work)
@@ -89,7 +90,7 @@ Public Class MarkingTests
         Run(Console, "OnKeyPress", New KeyPressEventArgs("5"c))
         Run(Console, "OnKeyUp", New KeyEventArgs(Keys.Return))
 
-        Assert.Equal({"e,15", "Take 1,15,20"}, File.ReadAllText(Work & "\sol.hen").Split({vbCrLf}, 0).Skip(9).Take(2))
+        Assert.Equal({"e,15", "Pronunciation,15,20"}, File.ReadAllText(Work & "\sol.hen").Split({vbCrLf}, 0).Skip(9).Take(2))
         Assert.Contains(vbCrLf & Exercise & ",15" & vbCrLf, File.ReadAllText(ClassFolder & "Alice Martin\do.hen"))
         Assert.Equal("15", Console.Label_Mark.Text)
         Dim Listed As String = Nothing
