@@ -516,11 +516,12 @@ Partial Public Class Teacher_Console
     End Sub
 
     ''' <summary>
-    ''' The classes are the folders of the school year on the portable drive. The class chosen
-    ''' before stays chosen, otherwise the first one is.
+    ''' The classes are the folders of the school year on the portable drive; with no school
+    ''' year known there are none. The class chosen before stays chosen, otherwise the first one is.
     ''' </summary>
     Public Sub GetClasses()
         ListBox_Classes.Items.Clear()
+        If CurrentYear = Nothing Then Exit Sub
         Try
             For Each Folder As String In IO.Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear)
                 ListBox_Classes.Items.Add(System.IO.Path.GetFileName(Folder))
