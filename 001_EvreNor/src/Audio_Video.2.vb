@@ -139,7 +139,9 @@ Partial Public Class Audio_Video
     End Sub
 
     Private Sub Audio_Video_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Transitioning = False
+        ' Mono raises Shown inside Show(), before the form that showed this one closes, so the flag
+        ' is cleared once that close has run.
+        BeginInvoke(New MethodInvoker(Sub() Transitioning = False))
 
         MyCountDown = -5000
         ' ASPlayerRun keeps Timer_RunSoundPlayer from being started again on later showings.

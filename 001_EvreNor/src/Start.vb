@@ -416,7 +416,6 @@ Partial Public Class Start
         Directory.CreateDirectory(saverep & language & "\" & teacher)
         Teacher_Console.Show()
         Teacher_Console.Update()
-        ShowInTaskbar = False
         Hide()
     End Sub
 

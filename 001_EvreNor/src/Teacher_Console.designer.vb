@@ -183,6 +183,7 @@ Partial Class Teacher_Console
         Me.Instructions.Name = "Instructions"
         Me.Instructions.MaximumSize = New System.Drawing.Size(300, 10000)
         Me.Instructions.Text = ""
+        Me.Instructions.UseCompatibleTextRendering = True
         Me.Instructions.Visible = False
         '
         'Instructions_Shadow
@@ -228,6 +229,7 @@ Partial Class Teacher_Console
         Me.DisplayName.Name = "DisplayName"
         Me.DisplayName.MaximumSize = New System.Drawing.Size(300, 10000)
         Me.DisplayName.Text = ""
+        Me.DisplayName.UseCompatibleTextRendering = True
         Me.DisplayName.Visible = False
         '
         'DisplayName_Shadow
@@ -1251,6 +1253,7 @@ Partial Class Teacher_Console
         Me.Label_ShowMessage.Name = "Label_ShowMessage"
         Me.Label_ShowMessage.MaximumSize = New System.Drawing.Size(300, 10000)
         Me.Label_ShowMessage.Text = ""
+        Me.Label_ShowMessage.UseCompatibleTextRendering = True
         Me.Label_ShowMessage.Visible = False
         '
         'Label_ShowMessage_Shadow

@@ -418,9 +418,6 @@ Partial Public Class Teacher_Console
     Private Sub Teacher_Console_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim WindowLocation As Point
 
-        ' The switch that showed this form is over, so a later close also closes Start.
-        Transitioning = False
-
         WindowLocation = New Point(TheLeft, TheTop) 'Set new window to previous location
         Location = WindowLocation
 
@@ -480,6 +477,14 @@ Partial Public Class Teacher_Console
         ' The local folders are listed whether or not the USB drive is present.
         GetPersoFiles()
 
+    End Sub
+
+    ''' <summary>
+    ''' The switch that showed this form ends once the form that showed it has closed, so a later
+    ''' close also closes Start. Mono raises Shown inside Show(), before that close.
+    ''' </summary>
+    Private Sub Teacher_Console_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        BeginInvoke(New MethodInvoker(Sub() Transitioning = False))
     End Sub
 
     Private Sub GetUSBFiles()
