@@ -1,30 +1,6 @@
 ' Declarations whose behaviour a later issue writes; each throws NotImplementedException naming its issue.
 Imports System.Xml
 
-Partial Public Class Teacher_Console
-    Public Sub SetButtons2()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub HideGradeLabels()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub UpdateGradesFile()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-End Class
-
-Partial Public Class Volume_Setup
-    Public Function GetVolText(ByVal LineNo As Integer, Optional ByVal ItemNo As Integer = 0, Optional ByVal IsDefaultLanguage As Boolean = False) As String
-        Throw New NotImplementedException("[audio-setup]")
-    End Function
-    Public Sub SwitchTabs()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-    Public Sub AbortInstall()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-End Class
-
 Partial Public Class Images
     Public Function RemovePrefix(ByVal Text As String) As String
         Throw New NotImplementedException("[images]")
@@ -100,17 +76,6 @@ Partial Public Class Exploitation
     End Sub
 End Class
 
-Public Class Volume_Controls
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents VolPic As Panel
-    Public Sub New()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-    Public Sub ShowWin7Record()
-        Throw New NotImplementedException("[audio-setup]")
-    End Sub
-End Class
-
 Public Class ShowActions
     Inherits System.Windows.Forms.Form
     Friend WithEvents Label2, Label3, Label4, Label5, Label6, Label7 As Label
@@ -130,17 +95,5 @@ Public Class Images2
     Friend WithEvents SoundPlayer As AxWMPLib.AxWindowsMediaPlayer
     Public Sub New()
         Throw New NotImplementedException("[images]")
-    End Sub
-End Class
-
-Public Class Teacher_Viewer
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents RichTextBox1 As RichTextBox
-    Friend WithEvents TextBox1 As TextBox
-    Friend WithEvents StudentName As Label
-    Friend WithEvents ClassName As Label
-    Friend WithEvents PreviousStudent, NextStudent, PreviousClass, NextClass As Button
-    Public Sub New()
-        Throw New NotImplementedException("[marking]")
     End Sub
 End Class
