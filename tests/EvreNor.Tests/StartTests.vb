@@ -5,7 +5,7 @@ Public Class StartTests
 
     ' The program's default instance of Start, which UserSelectList answers through Label_Test.
     Private Shared Function ShowStart() As Start
-        Dim Home As String = Path.GetTempPath() & "start-tests"
+        Dim Home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "/start-tests"
         ProgDataFolder = Home : PersoFolder = Home
         Directory.CreateDirectory(Home & "\branelio")
         File.WriteAllText(Home & "\branelio\MWA_Vol.ini", "[Volume]")

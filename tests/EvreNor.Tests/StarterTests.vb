@@ -13,23 +13,23 @@ Public Class StarterTests
         Return Starter
     End Function
 
-    ' Under Mono every program's process is named after mono itself, so the main program is found
-    ' by its command line.
-    Private Function MainPrograms(ByVal Before As List(Of Integer)) As List(Of Integer)
-        Return Process.GetProcesses().Select(Function(p) p.Id).Where(Function(Id) Not Before.Contains(Id) AndAlso
-            File.Exists("/proc/" & Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & Id & "/cmdline").Contains("EvreNor.exe")).ToList
+    ' Under Mono every program's process is named after mono itself, so the main program the starter
+    ' starts is found as a child of this process with EvreNor.exe on its command line.
+    Private Function MainPrograms() As List(Of Integer)
+        Dim ThisProcess As String = CStr(Process.GetCurrentProcess().Id)
+        Return Process.GetProcesses().Select(Function(p) p.Id).Where(Function(Id) File.Exists("/proc/" & Id & "/stat") AndAlso
+            File.ReadAllText("/proc/" & Id & "/stat").Split(" "c)(3) = ThisProcess AndAlso File.ReadAllText("/proc/" & Id & "/cmdline").Contains("EvreNor.exe")).ToList
     End Function
 
     <Fact>
     Public Sub AgreeStartsTheMainProgram()
         Dim Starter As Evrenor.Start_Form = NewStarter("Yes")
-        Dim Before As List(Of Integer) = MainPrograms(New List(Of Integer))
         Starter.Button_Agree.PerformClick()
-        Dim Started As List(Of Integer) = MainPrograms(Before)
+        Dim Started As List(Of Integer) = MainPrograms()
         For i As Integer = 1 To 200
             If Started.Count > 0 Then Exit For
             Thread.Sleep(100)
-            Started = MainPrograms(Before)
+            Started = MainPrograms()
         Next
         For Each Id As Integer In Started
             Process.GetProcessById(Id).Kill()
