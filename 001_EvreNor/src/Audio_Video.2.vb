@@ -142,8 +142,8 @@ Partial Public Class Audio_Video
     End Sub
 
     Private Sub Audio_Video_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' Mono raises Shown inside Show(), so the switch is ended once the form that called Show
-        ' has closed.
+        ' Mono raises Shown inside Show(), before the form that showed this one closes, so the flag
+        ' is cleared once that close has run.
         BeginInvoke(New MethodInvoker(Sub() Transitioning = False))
 
         MyCountDown = -5000
