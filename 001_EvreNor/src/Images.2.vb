@@ -13,7 +13,7 @@ Partial Public Class Images
     ''' together. Column 0 is the name with an optional "P-" or "$-" prefix, and column 1 is "web"
     ''' for pages. Columns 3, 4 and 5 hold the observe, record and write timings.
     ''' </summary>
-    Public Pdetails As String(,)
+    Public Pdetails As String(,) = New String(10, 8) {}
     Public Nombre As Byte, Total As Byte
     ''' <summary>
     ''' All four counter buttons share these fields. Each MouseDown overwrites them, so only one
@@ -30,7 +30,8 @@ Partial Public Class Images
 #Region " Drag N Drop "
 
 
-    Private Sub Shared_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles wri4.DragDrop, wri1.DragDrop, Group1.DragDrop, rec1.DragDrop, wri5.DragDrop, obs5.DragDrop, rec5.DragDrop, obs4.DragDrop, rec4.DragDrop, number5.DragDrop, number4.DragDrop, nom5.DragDrop, Group5.DragDrop, wri6.DragDrop, wri7.DragDrop, wri8.DragDrop, wri9.DragDrop, wri10.DragDrop, rec10.DragDrop, rec9.DragDrop, rec8.DragDrop, rec7.DragDrop, rec6.DragDrop, obs10.DragDrop, obs9.DragDrop, obs8.DragDrop, obs7.DragDrop, obs6.DragDrop, nom10.DragDrop, nom9.DragDrop, nom8.DragDrop, nom7.DragDrop, nom6.DragDrop, Group6.DragDrop, Group7.DragDrop, Group8.DragDrop, Group9.DragDrop, Group10.DragDrop, number10.DragDrop, number9.DragDrop, number8.DragDrop, number7.DragDrop, number6.DragDrop
+    Private Sub Shared_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles wri4.DragDrop, wri1.DragDrop, Group1.DragDrop, rec1.DragDrop, wri5.DragDrop, obs5.DragDrop, rec5.DragDrop, obs4.DragDrop, rec4.DragDrop, number5.DragDrop, number4.DragDrop, nom5.DragDrop, Group5.DragDrop, wri6.DragDrop, wri7.DragDrop, wri8.DragDrop, wri9.DragDrop, wri10.DragDrop, rec10.DragDrop, rec9.DragDrop, rec8.DragDrop, rec7.DragDrop, rec6.DragDrop, obs10.DragDrop, obs9.DragDrop, obs8.DragDrop, obs7.DragDrop, obs6.DragDrop, nom10.DragDrop, nom9.DragDrop, nom8.DragDrop, nom7.DragDrop, nom6.DragDrop, Group6.DragDrop, Group7.DragDrop, Group8.DragDrop, Group9.DragDrop, Group10.DragDrop, number10.DragDrop, number9.DragDrop, number8.DragDrop, number7.DragDrop, number6.DragDrop, _
+        Group2.DragDrop, Group3.DragDrop, Group4.DragDrop, nom1.DragDrop, obs1.DragDrop, number1.DragDrop, nom2.DragDrop, wri2.DragDrop, obs2.DragDrop, number2.DragDrop, rec2.DragDrop, nom3.DragDrop, wri3.DragDrop, obs3.DragDrop, number3.DragDrop, rec3.DragDrop, nom4.DragDrop
 
         'Execute the drop action
         Dim tmp As String = sender.name
@@ -182,6 +183,7 @@ Partial Public Class Images
             ShowWebPage(PrefixMark, True)
             Button_DisplayPage.Show()
         Else
+            Exploitation.Button_Resize.Enabled = True
             ShowPicture()
         End If
 

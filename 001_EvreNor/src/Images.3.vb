@@ -56,6 +56,8 @@ Partial Public Class Images
             End If
             If N = 6 Then
                 Previews = CByte(Cpart.Trim)
+                Dcounter.Text = Previews
+                Tcounter.Text = Attempts
             End If
             If N = 7 Then
                 ' A file type of 0 is read as 1, the same default SaveFile writes.
@@ -123,8 +125,9 @@ Partial Public Class Images
         HoldEx = Nothing
     End Sub
     Public Sub SaveFile(ByVal NextAction As Byte)
+        ' With no exercise there is nothing to write, but the next action still runs.
         If ExName = Nothing Then
-            Exit Sub
+            GoTo DoNext
         End If
         MP3ReadOnly(FilesHome)
         Dim Pcode As String = ""
@@ -215,6 +218,7 @@ Partial Public Class Images
         WriteThisFile(FilesHome & ExName & ".jrd", outstring, False)
         File.SetAttributes(FilesHome & ExName & ".jrd", FileAttributes.ReadOnly)
         words.Length = 0
+DoNext:
         ' 1 closes the form, 2 opens, 3 starts a new exercise, and 4, 5 and 6 call Transition(2),
         ' (3) and (1). Any other value only saves.
         If NextAction = 1 Then
@@ -247,10 +251,10 @@ Partial Public Class Images
     Public Sub Hide_Limits()
         Limits.Visible = False
     End Sub
-    Private Sub Images_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Images_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         UseLanguage = False
     End Sub
-    Private Sub Images_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Images_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         SoundPlayer.URL = Nothing
         SoundPlayer2.URL = Nothing
         If LangTool.Visible = True Then
@@ -264,12 +268,12 @@ Partial Public Class Images
             Start.Close()
         End If
     End Sub
-    Private Sub Images_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Images_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             Call ResetToStart()
         End If
     End Sub
-    Private Sub Images_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Images_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim thispoint As New Point
         thispoint.X = theleft
         thispoint.Y = thetop
@@ -290,6 +294,7 @@ Partial Public Class Images
             Timer_LoadExercise.Start()
         End If
         Panel_Backdrop.Top = ScaleUp(12, True)
+        TheWidth = Width
         ClosedDoorSize = LeftDoor.Width
         SoundPlayer.Left = ScaleUp(31, False)
         SoundPlayer.Top = ScaleUp(116, True)
@@ -509,14 +514,8 @@ Partial Public Class Images
             Exploitation.PictureUp.Enabled = False
             Exploitation.Button_Delete.Enabled = False
         End If
-        Dim path As String = Pdetails(Nombre - 1, 0)
-        ' A field 1 value of "web" marks a web page instead of an image file.
-        If Pdetails(Nombre - 1, 1) = "web" Then
-            path = RemovePrefix(path)
-            ShowWebPage(path, True)
-        Else
-            DisplayPicture()
-        End If
+        ' DisplayPicture shows a picture or a web page ("web" in field 1) with its details.
+        DisplayPicture()
     End Sub
     Private Sub Timer_Animation_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Animation.Tick
         Dim Index1 As Integer = RandomNumber(2, 0)

@@ -38,7 +38,7 @@ Partial Public Class Images
         Help.ShowDialog()
     End Sub
 
-    Private Sub Button_Volume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Volume.Click
+    Private Sub Button_Volume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Volume.Click, Button_Volume2.Click, Button_Volume3.Click
 
         Button_Volume.Cursor = Cursors.WaitCursor
         Volume_Controls.Owner = Me
@@ -258,6 +258,198 @@ Partial Public Class Images
         Next
         Group1.Hide() : Group2.Hide() : Group3.Hide() : Group4.Hide() : Group5.Hide()
         Group6.Hide() : Group7.Hide() : Group8.Hide() : Group9.Hide() : Group10.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Adds a picture or a web page to the exercise, or with NewFolder first makes a new exercise
+    ''' folder, named after that first item. A page is kept as "P-", a digit no other page of the
+    ''' exercise has (RecNameFromImageName names its prompts after these three characters), and
+    ''' its address.
+    ''' </summary>
+    Public Sub NewImageOrFolder(Optional ByVal NewFolder As Boolean = True)
+        If Not NewFolder And Total = 10 Then
+            ShowRequest(GetText(9001, 0, False), "&OK")
+            Exit Sub
+        End If
+        Dim IsPage As Boolean
+        Dim ItemName As String
+        Dim Answer As String = ShowRequest(GetText(9002, 0, False), GetText(209, 0, False), GetText(515, 0, False), GetText(334, 0, False))
+        If Answer = GetText(209, 0, False) Then
+            OpenFileDialog2.InitialDirectory = OpenPersoFolder
+            If OpenFileDialog2.ShowDialog() <> DialogResult.OK Then Exit Sub
+            ItemName = IO.Path.GetFileName(OpenFileDialog2.FileName)
+        ElseIf Answer = GetText(515, 0, False) Then
+            ItemName = ShowAsk(GetText(9003, 0, False), GetText(334, 0, False), "http://")
+            If ItemName = "Cancel" Or ItemName = Nothing Then Exit Sub
+            IsPage = True
+        Else
+            Exit Sub
+        End If
+        If NewFolder Then
+            Dim TheName As String = NewName(saverep & language & "\" & teacher, ReplaceForbidden(IO.Path.GetFileNameWithoutExtension(ItemName.TrimEnd("/"c))).Trim, True)
+            If TheName = "Cancel" Then Exit Sub
+            ClearAll()
+            ExName = TheName
+            FilesHome = saverep & language & "\" & teacher & "\" & ExName & "\"
+            IO.Directory.CreateDirectory(FilesHome)
+            ' The author line and the code must not be empty, or the file cannot be read back.
+            HoldAuthor = teacher
+            HoldCode = ExName & "|" & CreateDistributionCode(ExName, False, Nothing)
+            Total = 0 : R2L = 0 : Dtype = 1 : Previews = 2 : Attempts = 1 : UseLanguage = False
+            Dcounter.Text = Previews : Tcounter.Text = Attempts
+            Text = "Médiacours - " & ExName
+        End If
+        If IsPage Then
+            Dim Used As String = ""
+            Dim Digit As Integer
+            For X = 0 To Total - 1
+                If Pdetails(X, 1) = "web" Then Used &= Pdetails(X, 0)(2)
+            Next
+            Do While Used.Contains(CStr(Digit))
+                Digit += 1
+            Loop
+            ItemName = "P-" & Digit & ItemName
+        ElseIf Not IO.File.Exists(FilesHome & ItemName) Then
+            IO.File.Copy(OpenFileDialog2.FileName, FilesHome & ItemName)
+        End If
+        ' A new item has 30 seconds for each phase, as the designer's fields show.
+        Total += 1
+        Pdetails(Total - 1, 0) = ItemName
+        If IsPage Then Pdetails(Total - 1, 1) = "web"
+        For X = 3 To 5
+            Pdetails(Total - 1, X) = 30
+        Next
+        Show_Group(Total)
+        Change_Field_Text(Total, "nom", ItemName)
+        Change_Field_Text(Total, "obs", "00:30")
+        Change_Field_Text(Total, "rec", "00:30")
+        Change_Field_Text(Total, "wri", "00:30")
+        Position_Tools(Total)
+        Buttons2.Visible = True
+        Timer_Animation.Stop()
+        Button_Animation.Hide()
+        Speech.Hide()
+        SaveFile(0)
+        Nombre = Total
+        DisplayPicture()
+    End Sub
+
+    ''' <summary>
+    ''' Gives the address of a web page's name ("P-" or "$-" and a digit before it). Any other
+    ''' name, Nothing too, comes back as it is.
+    ''' </summary>
+    Public Function RemovePrefix(ByVal Text As String) As String
+        If Text <> Nothing AndAlso Text.Length > 2 AndAlso (Text.StartsWith("P-") Or Text.StartsWith("$-")) Then Return Text.Substring(3)
+        Return Text
+    End Function
+
+    ''' <summary>
+    ''' Shows the picture of item Nombre at its stored size (field 1 "W,H", unscaled), or at its
+    ''' own size made to fit the 455 x 600 frame of Bigger_Click. The file is read through memory
+    ''' so that it is not held open.
+    ''' </summary>
+    Public Sub ShowPicture()
+        PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FilesHome & Pdetails(Nombre - 1, 0))))
+        Dim Size() As String = Split(Pdetails(Nombre - 1, 1), ",")
+        If Size.Length = 2 Then
+            PictureBox1.Width = Size(0) * ScaleW
+            PictureBox1.Height = Size(1) * ScaleH
+        Else
+            Dim Ratio As Double = Math.Min(1, Math.Min(ScaleUp(455, False) / PictureBox1.Image.Width, ScaleUp(600, True) / PictureBox1.Image.Height))
+            PictureBox1.Width = PictureBox1.Image.Width * Ratio
+            PictureBox1.Height = PictureBox1.Image.Height * Ratio
+        End If
+        Shadow.Size = PictureBox1.Size
+        Shadow.Show()
+        PictureBox1.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page in WebTool: for the teacher over the picture frame, for a run full screen
+    ''' with this form made the strip of the student's controls on top of it.
+    ''' </summary>
+    Public Sub ShowWebPage(ByVal Address As String, ByVal IsTeacher As Boolean)
+        WebTool.Show()
+        WebTool.WebBrowser1.Navigate(Address)
+        If IsTeacher Then
+            WebTool.Bounds = New Rectangle(Left + ScaleUp(12, False), Top + ScaleUp(40, True), ScaleUp(473, False), ScaleUp(603, True))
+        Else
+            WebTool.WindowState = FormWindowState.Maximized
+            PictureBox1.Hide()
+            Shadow.Hide()
+            Panel_OnWebPage.Location = New Point(0, 0)
+            Width = ScaleUp(500, False)
+            Height = ScaleUp(185, True)
+            TopMost = True
+            Button_Volume3.Show()
+        End If
+    End Sub
+
+    Private Sub Button_DisplayPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DisplayPage.Click
+        WebTool.WindowState = FormWindowState.Maximized
+        WebTool.BringToFront()
+    End Sub
+
+    Private Sub Button_Teacher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Teacher.Click
+        SaveFile(4)
+    End Sub
+
+    Private Sub Button_Reception_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Reception.Click
+        SaveFile(5)
+    End Sub
+
+    ''' <summary>
+    ''' The exercise details, as Audio_Video's: whether a preview shows the tasks (Dtype 1) or the
+    ''' observation only (Dtype 2), and the language of the texts.
+    ''' </summary>
+    Private Sub Details_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Details_Button.Click
+        Dim Answer As String = ShowRequest(GetText(356, 0, False), GetText(359, 0, False), GetText(360, 0, False))
+        If Answer = GetText(359, 0, False) Then Dtype = 1
+        If Answer = GetText(360, 0, False) Then Dtype = 2
+        If LanguageIsOnList() And language <> DefaultLanguage Then
+            Answer = ShowRequest(GetText(356, 0, False), GetText(168, 0, False) & " " & DefaultLanguage, GetText(168, 0, False) & " " & language)
+            UseLanguage = (Answer = GetText(168, 0, False) & " " & language)
+        End If
+        SaveFile(0)
+    End Sub
+
+    Private Sub Timer_HideDoor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_HideDoor.Tick
+        Timer_HideDoor.Stop()
+        FrontDoor.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' A new exercise (from the console or Audio_Video) starts with no name and asks for its
+    ''' first item.
+    ''' </summary>
+    Private Sub Timer_LoadExercise_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_LoadExercise.Tick
+        Timer_LoadExercise.Stop()
+        If NewExercise Then
+            NewExercise = False
+            ExName = Nothing
+            NewImageOrFolder()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' InstructionsList entries read "ControlName;TextNo[,item]"; the tip is item 1 of the text,
+    ''' shown beside the control, to its left on the right half of the form.
+    ''' </summary>
+    Private Sub Shared_MouseEnter2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Help.MouseEnter, Button_Volume.MouseEnter, Button_Documents.MouseEnter, Button_New.MouseEnter, Button_Quit.MouseEnter, Button_Open.MouseEnter, Button_Reception.MouseEnter, Button_Teacher.MouseEnter, Details_Button.MouseEnter, _
+        Group1.MouseEnter, Group2.MouseEnter, Group3.MouseEnter, Group4.MouseEnter, Group5.MouseEnter, Group6.MouseEnter, Group7.MouseEnter, Group8.MouseEnter, Group9.MouseEnter, Group10.MouseEnter, _
+        Button_Record.MouseEnter, Button_Pause.MouseEnter, Button_Next.MouseEnter, Label_AttemptsNo.MouseEnter, Tcounter.MouseEnter, Label_PreviewsNo.MouseEnter, Dcounter.MouseEnter
+        Dim Entry() As String = InstructionsList.Items(InstructionsList.FindString(sender.Name & ";")).ToString.Split(";"c, ","c)
+        Dim Where As Point = PointToClient(sender.Parent.PointToScreen(sender.Location))
+        ToLeft = Where.X > Width / 2
+        If Not ToLeft Then Where.X += sender.Width
+        ShowInstructions3(GetText(CInt(Entry(1)), 1, False), Where.Y + sender.Height, Where.X)
+    End Sub
+
+    Private Sub Shared_MouseLeave2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Help.MouseLeave, Button_Volume.MouseLeave, Button_Documents.MouseLeave, Button_New.MouseLeave, Button_Quit.MouseLeave, Button_Open.MouseLeave, Button_Reception.MouseLeave, Button_Teacher.MouseLeave, Details_Button.MouseLeave, _
+        Group1.MouseLeave, Group2.MouseLeave, Group3.MouseLeave, Group4.MouseLeave, Group5.MouseLeave, Group6.MouseLeave, Group7.MouseLeave, Group8.MouseLeave, Group9.MouseLeave, Group10.MouseLeave, _
+        Button_Record.MouseLeave, Button_Pause.MouseLeave, Button_Next.MouseLeave, Label_AttemptsNo.MouseLeave, Tcounter.MouseLeave, Label_PreviewsNo.MouseLeave, Dcounter.MouseLeave, Button_Start1.MouseLeave, Button_Start2.MouseLeave
+        Instructions_Shadow.Hide()
+        Instructions.Hide()
     End Sub
 
 End Class

@@ -437,7 +437,7 @@ Partial Public Class Images
             End If
 
             ' On the first counted tick of the recording phase, the off light is swapped for the
-            ' on light and the record label.
+            ' on light and the record label, and the recording starts.
             If PhaseNumber = 2 Then
                 If LightOff.Visible Then
                     LightOff.Hide()
@@ -447,6 +447,7 @@ Partial Public Class Images
                     Label_Record_Shadow.Height = Label_Record.Height
                     Label_Record.Show()
                     Label_Record_Shadow.Show()
+                    StartRecord()
                 End If
             End If
 
@@ -458,6 +459,7 @@ Partial Public Class Images
             CloseDoors()
             LightOff.Hide()
             If LightOn.Visible Then
+                EndRecord()
                 LightOn.Hide()
                 Label_Record.Hide()
                 Label_Record_Shadow.Hide()
@@ -568,6 +570,291 @@ Partial Public Class Images
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Start1 runs a preview of the exercise, Start2 the exercise as the student has it. The
+    ''' editor is hidden, and the next tick of Timer_Counter opens phase 1 of item 1.
+    ''' </summary>
+    Private Sub Button_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start1.Click, Button_Start2.Click
+        Exercise = sender Is Button_Start2
+        Instructions_Shadow.Hide()
+        Instructions.Hide()
+        For Each Item As Control In New Control() {Buttons1, Buttons2, Group_Tools, Panel_RoundShape, Label_Image, Label_Observation, Label_Recording, Label_Writing, Line_Top, Line_TopLeft, Line_TopRight, Line_ToolLeft, Line_ToolRight}
+            Item.Hide()
+        Next
+        For X = 1 To Total
+            Hide_Group(X)
+        Next
+        Panel_OnWebPage.Show()
+        Nombre = 0
+        PhaseNumber = 3
+        PhaseOver = True
+        Cursor = Cursors.WaitCursor
+        Timer_Counter.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Ends a run (Escape, or the end of the list): the timers, a recording and the players stop,
+    ''' the run's windows close, and the editor is shown again.
+    ''' </summary>
+    Public Sub ResetToStart()
+        If LightOn.Visible Or Button_Record.BackColor = Color.FromArgb(255, 191, 255) Then EndRecord()
+        For Each Clock As Timer In New Timer() {Timer_Counter, Timer_RedLight, Timer_Loading, Timer_Restart, Timer_RunSoundPlayer}
+            Clock.Stop()
+        Next
+        SoundPlayer.URL = Nothing
+        SoundPlayer2.URL = Nothing
+        Images2.SoundPlayer.URL = Nothing
+        If WebTool.Visible Then
+            WebTool.AllowClose = True
+            WebTool.Close()
+        End If
+        If Pad.Visible Then
+            Pad.NoConfirmation = True
+            Pad.Close()
+        End If
+        If Width < TheWidth Then ResetImagesForm()
+        ResetTextDisplay()
+        CloseDoors()
+        For Each Item As Control In Panel_OnWebPage.Controls
+            Item.Hide()
+        Next
+        For Each Item As Control In New Control() {PictureBox1, Shadow, Panel_OnWebPage, Panel_Player, Button_PlayerShadow, Label_ShowMessage, Label_ShowMessage_Shadow}
+            Item.Hide()
+        Next
+        For Each Item As Control In New Control() {Buttons1, Group_Tools, Panel_RoundShape, Label_Image, Label_Observation, Label_Recording, Label_Writing, Line_Top, Line_TopLeft, Line_TopRight, Line_ToolLeft, Line_ToolRight}
+            Item.Show()
+        Next
+        For X = 1 To Total
+            Show_Group(X)
+        Next
+        Buttons2.Visible = Total > 0
+        Button_Record.BackColor = Color.DarkGray
+        Button_Record.Text = GetText(119, 0, False)
+        Button_Record.Image = My.Resources.MIC_on
+        Button_Pause.Text = GetText(200, 0, False)
+        PhaseNumber = 0
+        CountDown = 0
+        PhaseOver = True
+        Exercise = False
+        Application.UseWaitCursor = False
+        Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' In a preview, tells what time the phase has in the exercise (Seconds 0: no limit); then
+    ''' Timer_Restart lets the run go on.
+    ''' </summary>
+    Public Sub DisplayTime(ByVal Seconds As Integer, ByVal Limited As Boolean)
+        Dim Time As String = GetText(234, 0, False)
+        If Seconds > 0 Then Time = SecondsToMinSec(Seconds)
+        TimeDisplay.Text = GetText(Choose(PhaseNumber, 188, 119, 106), 0, False) & " - " & GetText(9004, 0, False).Replace("$", Time)
+        TimeDisplay_Shadow.Size = TimeDisplay.Size
+        TimeDisplay.Show()
+        TimeDisplay_Shadow.Show()
+        Me.Cursor = Cursors.Default
+        Timer_Restart.Start()
+    End Sub
+
+    Private Sub Timer_Restart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Restart.Tick
+        Timer_Restart.Stop()
+        TimeDisplay_Shadow.Hide()
+        TimeDisplay.Hide()
+        Timer_Counter.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' The countdown line: Text, CountDown as min:sec, then the unit, on a base that fits them.
+    ''' </summary>
+    Public Sub DisplayTimeLeft(ByVal Text As String)
+        TimeLeft_Phase.Text = Text
+        CounterDisplay.Text = SecondsToMinSec(CountDown)
+        CounterDisplay.Left = TimeLeft_Phase.Right + ScaleUp(4, False)
+        TimeLeft_Seconds.Left = CounterDisplay.Right + ScaleUp(6, False)
+        TimeLeft_Base.Width = TimeLeft_Seconds.Right + ScaleUp(6, False)
+        TimeLeft_Shadow.Width = TimeLeft_Base.Width
+        TimeLeft.Width = TimeLeft_Shadow.Right
+    End Sub
+
+    ''' <summary>
+    ''' The doors open on the phase's caption and close at its end, as in Audio_Video, each only
+    ''' from the other state.
+    ''' </summary>
+    Public Sub OpenDoors(ByVal Text As String)
+        If LeftDoor.Width = ClosedDoorSize Then
+            PhaseDisplay.Text = Text
+            For Each Item As Control In DoorsAndTextDisplay.Controls
+                Item.Show()
+            Next
+            DoorsAndTextDisplay.Show()
+            For doorCounter As Integer = 1 To 23
+                LeftDoor.Width = LeftDoor.Width - ScaleUp(5, False)
+                RightDoor.Width = RightDoor.Width - ScaleUp(5, False)
+                RightDoor.Left = RightDoor.Left + ScaleUp(5, False)
+                Me.Update()
+                Sleep(10)
+            Next
+        End If
+    End Sub
+    Public Sub CloseDoors()
+        If LeftDoor.Width <> ClosedDoorSize Then
+            For doorCounter As Integer = 1 To 23
+                LeftDoor.Width = LeftDoor.Width + ScaleUp(5, False)
+                RightDoor.Width = RightDoor.Width + ScaleUp(5, False)
+                RightDoor.Left = RightDoor.Left - ScaleUp(5, False)
+                Me.Update()
+                Sleep(10)
+            Next
+            LeftDoor.Width = ClosedDoorSize
+            RightDoor.Width = ClosedDoorSize
+            DoorsAndTextDisplay.Hide()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the phase's text (column 5 + PhaseNumber): a long one in the scrolling box, as
+    ''' Audio_Video's FitText does; over a web page, in Images2 under this strip.
+    ''' </summary>
+    Public Sub ShowMyText()
+        Dim Txt As String = restoreCRLF(Pdetails(Nombre - 1, 5 + PhaseNumber))
+        If Txt = Nothing Then Exit Sub
+        If WebTool.Visible Then
+            Images2.Label1.Text = Txt
+            Images2.Panel_TextDisplay.Height = Images2.Label1.Height + ScaleUp(16, True)
+            Images2.Height = Images2.Panel_TextDisplay.Height + ScaleUp(40, True)
+            Images2.Location = New Point(Left, Bottom)
+            Images2.Show()
+            Exit Sub
+        End If
+        Label1.RightToLeft = If(R2L > 0, RightToLeft.Yes, RightToLeft.No)
+        RichTextBox1.RightToLeft = Label1.RightToLeft
+        Label1.Text = Txt
+        If Label1.Height > ScaleUp(360, True) Then
+            RichTextBox1.Text = Txt
+            Label1.Hide()
+            RichTextBox1.Height = ScaleUp(360, True)
+            Mask.Height = RichTextBox1.Height
+            LeftBorder.Height = RichTextBox1.Height
+            Button_Base.Height = ScaleUp(405, True)
+            RichTextBox1.Show()
+            Mask.Show()
+            LeftBorder.Show()
+        Else
+            RichTextBox1.Hide()
+            Mask.Hide()
+            LeftBorder.Hide()
+            Button_Base.Height = Label1.Height + ScaleUp(45, True)
+            Label1.Show()
+        End If
+        Panel_TextDisplay.Height = Button_Base.Height + ScaleUp(4, True)
+        Panel_TextDisplay.Show()
+    End Sub
+    Public Sub ResetTextDisplay()
+        Panel_TextDisplay.Hide()
+        Label1.Text = Nothing
+        RichTextBox1.Text = Nothing
+        Images2.Label1.Text = Nothing
+        Images2.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Gives the form back its size and layout after the strip over a web page.
+    ''' </summary>
+    Public Sub ResetImagesForm()
+        TopMost = False
+        Width = TheWidth
+        ClientSize = New Size(ClientSize.Width, ScaleUp(730, True))
+        Panel_OnWebPage.Location = New Point(ScaleUp(41, False), ScaleUp(550, True))
+        Button_Volume3.Hide()
+        Images2.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Plays the teacher's prompt of the phase, unseen (SoundPlayer's panel is the student's
+    ''' review). When it ends, Timer_RunSoundPlayer goes on as the phase does without one.
+    ''' StartSoundPlayer2 is the limited phases' call.
+    ''' </summary>
+    Public Sub StartSoundPlayer(ByVal FileName As String)
+        SoundPlayer2.URL = FileName
+        SoundPlayer2.Ctlcontrols.play()
+        Timer_RunSoundPlayer.Start()
+    End Sub
+    Public Sub StartSoundPlayer2(ByVal FileName As String)
+        StartSoundPlayer(FileName)
+    End Sub
+
+    Private Sub Timer_RunSoundPlayer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_RunSoundPlayer.Tick
+        If SoundPlayer2.playState = 3 Then Exit Sub
+        Timer_RunSoundPlayer.Stop()
+        SoundPlayer2.URL = Nothing
+        Me.Cursor = Cursors.Default
+        Dim Timing As String = Pdetails(Nombre - 1, 2 + PhaseNumber)
+        If Not Exercise Then
+            If Timing = "xxxx" Then DisplayTime(0, False) Else DisplayTime(Timing, False)
+            Exit Sub
+        End If
+        If Timing <> "xxxx" Then
+            Dim NextPhase As Integer = 149
+            If PhaseNumber = 1 And Pdetails(Nombre - 1, 4) <> Nothing Then
+                NextPhase = 119
+            ElseIf PhaseNumber < 3 And Pdetails(Nombre - 1, 5) <> Nothing Then
+                NextPhase = 106
+            End If
+            DisplayTimeLeft(GetText(NextPhase, 0, False) & " " & GetText(98, 0, False))
+            TimeLeft.Show()
+        ElseIf PhaseNumber < 3 Then
+            TimeDisplay.Text = GetText(Choose(PhaseNumber, 77, 75), 0, False)
+            TimeDisplay_Shadow.Size = TimeDisplay.Size
+            TimeDisplay.Show()
+            TimeDisplay_Shadow.Show()
+            If PhaseNumber = 1 Then Button_Next.Enabled = True : Button_Next.Image = My.Resources.start1 Else Button_Record.Enabled = True : Button_Record.Image = My.Resources.MIC_on
+        End If
+        If PhaseNumber = 3 Then
+            Pad.Button_ClosePad.BackColor = Color.FromArgb(192, 220, 192)
+            Pad.Owner = Me
+            If WebTool.Visible Then Pad.TopMost = True Else Pad.Top = ScaleUp(250, True)
+            Pad.Height = ScaleUp(If(Timing = "xxxx", 466, 390), True)
+            Pad.NoConfirmation = Timing <> "xxxx"
+            Pad.Opacity = 1
+            Pad.Show()
+        End If
+        If Timing <> "xxxx" Then Timer_Counter.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Runs while the student's take is turned into an MP3 (PercentDone), then plays it in the
+    ''' review player, in Images2 over a web page.
+    ''' </summary>
+    Private Sub Timer_Loading_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Loading.Tick
+        If PercentDone < 100 Then
+            For X = 1 To 10
+                If Not Controls("block" & X).Visible Then
+                    Controls("block" & X).Show()
+                    Exit Sub
+                End If
+            Next
+        End If
+        For X = 1 To 10
+            Controls("block" & X).Hide()
+        Next
+        If PercentDone < 100 Then Exit Sub
+        Timer_Loading.Stop()
+        Label_ShowMessage.Hide()
+        Label_ShowMessage_Shadow.Hide()
+        If WebTool.Visible Then
+            Images2.SoundPlayer.URL = saverep & Temp & ".mp3"
+            Images2.Panel_ShowPlayer.Show()
+            Images2.Height = Images2.Panel_TextDisplay.Height + Images2.Panel_ShowPlayer.Height + ScaleUp(40, True)
+            Images2.Show()
+            Images2.SoundPlayer.Ctlcontrols.play()
+        Else
+            SoundPlayer.URL = saverep & Temp & ".mp3"
+            Panel_Player.Show()
+            Button_PlayerShadow.Show()
+            SoundPlayer.Ctlcontrols.play()
+        End If
+        Application.UseWaitCursor = False
     End Sub
 
 End Class

@@ -142,7 +142,7 @@ Partial Public Class Exploitation
     End Sub
     'Couper ------------------------------------------------------------------------------------------------------------
     Private Sub Cutter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cutter.Click
-        Dim rdf_data As Object = RichTextBox1.SelectedText
+        Dim rdf_data As Object = RichTextBox1.SelectedRtf
 
         Clipboard.SetDataObject(New DataObject(DataFormats.Rtf, rdf_data))
         RichTextBox1.SelectedText = ""
@@ -265,7 +265,7 @@ Partial Public Class Exploitation
     ''' While LightOn is visible, the form only ends the recording and beeps. SaveText is not called
     ''' and Images is not restored on that path.
     ''' </summary>
-    Private Sub Exploitation_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Exploitation_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Clearing the URL stops whatever the shared sound player was playing.
         Images.SoundPlayer.URL = Nothing
         If WebTool.Visible Then WebTool.Close()
@@ -291,7 +291,7 @@ Partial Public Class Exploitation
         End If
     End Sub
 
-    Private Sub Exploitation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Exploitation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyValue = Keys.ControlKey Then
             MyFont = RichTextBox1.Font
             ControlDown = True
@@ -304,14 +304,14 @@ Partial Public Class Exploitation
         End If
     End Sub
 
-    Private Sub Exploitation_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Exploitation_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ControlDown = False
     End Sub
 
     ''' <summary>
     ''' Button_Delete is disabled when Images.Total is 1.
     ''' </summary>
-    Private Sub Exploitation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Exploitation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The light buttons are made square, based on their height.
         LightOn.Width = LightOn.Height
         LightOff.Width = LightOff.Height
@@ -415,9 +415,8 @@ Partial Public Class Exploitation
         PhaseUp.BackgroundImage = My.Resources.PictureUp1
         PhaseUp.Enabled = True
         PhaseDown.Enabled = False
-        ' Column 6 receives the box text only when the phase label already shows GetText(188). The
-        ' text is stored before DisplayText(1) runs.
-        If CurrentPhase.Text = GetText(188) Then Images.Pdetails(Images.Nombre - 1, 6) = RichTextBox1.Text
+        ' The box text is stored for its phase before DisplayText(1) runs.
+        SaveText()
         Images.DisplayText(1)
         CurrentPhase.Text = GetText(188)
         RecordingActivation()
@@ -433,8 +432,7 @@ Partial Public Class Exploitation
             DisableRecord()
         Else
             ' Because column 4 is set to "xxxx" just before, EnableRecord takes its non-numeric
-            ' branch here. The counter then shows "xxxx" even though CheckBox_Limited_2 becomes
-            ' checked.
+            ' branch here: the counter shows "xxxx" and CheckBox_Unlimited_2 is checked.
             Images.Pdetails(Images.Nombre - 1, 4) = "xxxx"
             EnableRecord()
         End If
@@ -484,7 +482,234 @@ Partial Public Class Exploitation
             Counter_2.Text = "xxxx"
             Images.Change_Field_Text(Images.Nombre, "rec", "xxxx")
             ShowDisabled(2)
+            CheckBox_Limited_2.Checked = False
+            CheckBox_Unlimited_2.Checked = True
         End If
     End Sub
+
+#Region "Missing parts"
+
+    ''' <summary>
+    ''' The look of counter Phase: limited, its arrows work; unlimited or off, they are greyed. The
+    ''' check boxes are left to the callers.
+    ''' </summary>
+    Public Sub ShowEnabled(ByVal Phase As Byte)
+        For Each Arrow As Button In New Control() {Controls("Button_CounterUp_" & Phase), Controls("Button_CounterDown_" & Phase)}
+            Arrow.Enabled = True
+            Arrow.Cursor = Cursors.Hand
+        Next
+        Controls("Button_CounterUp_" & Phase).BackgroundImage = My.Resources.counterUp
+        Controls("Button_CounterDown_" & Phase).BackgroundImage = My.Resources.counterdown
+        Controls("Counter_" & Phase).Enabled = True
+    End Sub
+    Public Sub ShowDisabled(ByVal Phase As Byte)
+        For Each Arrow As Button In New Control() {Controls("Button_CounterUp_" & Phase), Controls("Button_CounterDown_" & Phase)}
+            Arrow.Enabled = False
+            Arrow.Cursor = Cursors.Default
+        Next
+        Controls("Button_CounterUp_" & Phase).BackgroundImage = My.Resources.counterUpD
+        Controls("Button_CounterDown_" & Phase).BackgroundImage = My.Resources.counterdownD
+        Controls("Counter_" & Phase).Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' The writing phase, as DisableRecord, EnableRecord and RecordingActivation do the recording
+    ''' phase: column 5 holds seconds, "xxxx" or Nothing (off), and Label_Write tells which.
+    ''' </summary>
+    Public Sub DisableWrite()
+        ShowDisabled(3)
+        Label_Write.Text = GetText(9011, 0, True)
+        CheckBox_Limited_3.Enabled = False
+        CheckBox_Unlimited_3.Enabled = False
+        Counter_3.Text = Nothing
+        Images.Change_Field_Text(Images.Nombre, "wri", Nothing)
+    End Sub
+    Public Sub EnableWrite()
+        Label_Write.Text = GetText(9010, 0, True)
+        CheckBox_Limited_3.Enabled = True
+        CheckBox_Unlimited_3.Enabled = True
+        If IsNumeric(Images.Pdetails(Images.Nombre - 1, 5)) Then
+            Counter_3.Text = SecondsToMinSec(Images.Pdetails(Images.Nombre - 1, 5))
+            ShowEnabled(3)
+        Else
+            Counter_3.Text = "xxxx"
+            ShowDisabled(3)
+        End If
+        CheckBox_Limited_3.Checked = Counter_3.Text <> "xxxx"
+        CheckBox_Unlimited_3.Checked = Counter_3.Text = "xxxx"
+        Images.Change_Field_Text(Images.Nombre, "wri", Counter_3.Text)
+    End Sub
+    Public Sub WritingActivation()
+        If Label_Write.Text = GetText(9010, 0, True) Then
+            Images.Pdetails(Images.Nombre - 1, 5) = Nothing
+            DisableWrite()
+        Else
+            Images.Pdetails(Images.Nombre - 1, 5) = "xxxx"
+            EnableWrite()
+        End If
+    End Sub
+    Private Sub Label_Write_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_Write.Click
+        WritingActivation()
+    End Sub
+
+    ''' <summary>
+    ''' Steps the held counter's time by Stepping seconds (5, or a minute from DisplayNewTime), in
+    ''' the label, Pdetails and the Images field, between 5 seconds and 59:59. Only a limited
+    ''' counter holds seconds.
+    ''' </summary>
+    Private Sub ChangeCounter(Optional ByVal Stepping As Integer = 5)
+        Dim Phase As Integer = ThisLabel.Name.Substring(8)
+        Dim Seconds As String = Images.Pdetails(Images.Nombre - 1, 2 + Phase)
+        If Not IsNumeric(Seconds) Then Exit Sub
+        If Not Increment Then Stepping = -Stepping
+        If Seconds + Stepping < 5 Or Seconds + Stepping > 3599 Then
+            Timer_Counters.Enabled = False
+            Beep()
+            Exit Sub
+        End If
+        Images.Pdetails(Images.Nombre - 1, 2 + Phase) = Seconds + Stepping
+        ThisLabel.Text = SecondsToMinSec(Seconds + Stepping)
+        Images.Change_Field_Text(Images.Nombre, Choose(Phase, "obs", "rec", "wri"), ThisLabel.Text)
+    End Sub
+    Public Sub EndChangeCounter()
+        Timer_Counters.Enabled = False
+        ' A click too short for a tick still makes one step.
+        If CounterValue = ThisLabel.Text Then ChangeCounter()
+    End Sub
+    Private Sub Timer_Counters_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Counters.Tick
+        ChangeCounter()
+    End Sub
+    ''' <summary>
+    ''' A right or middle click on an arrow steps its counter by a minute.
+    ''' </summary>
+    Public Sub DisplayNewTime(ByVal CounterName As String)
+        ThisLabel = Controls("Counter_" & CounterName.Substring(CounterName.Length - 1))
+        Increment = CounterName.Contains("Up")
+        ChangeCounter(60)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the box text as the text of the phase CurrentPhase shows (columns 6 to 8) and saves
+    ''' the exercise.
+    ''' </summary>
+    Public Sub SaveText()
+        Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text)
+        If Phase < 0 Then Exit Sub
+        Images.Pdetails(Images.Nombre - 1, 6 + Phase) = RichTextBox1.Text
+        Images.SaveFile(0)
+    End Sub
+
+    ''' <summary>
+    ''' Captions in the teacher's language. Label_Record, Label_Write, CurrentPhase and the counters
+    ''' are set by Images.DisplayPicture before the form loads, so they are left alone.
+    ''' </summary>
+    Public Sub SetButtons()
+        Text = GetText(103, 0, True)
+        Edition.Text = GetText(321, 0, True)
+        Cutter.Text = GetText(280, 0, True)
+        Copier.Text = GetText(348, 0, True)
+        Paster.Text = GetText(349, 0, True)
+        Deleter.Text = GetText(338, 0, True)
+        SelectAllText.Text = GetText(350, 0, True)
+        Police.Text = GetText(351, 0, True)
+        CompleteText.Text = GetText(414, 0, True)
+        SelectionOnly.Text = GetText(415, 0, True)
+        Internet.Text = GetText(328, 0, True)
+        OpenDefaultPage.Text = GetText(57, 0, True)
+        Orientation.Text = GetText(329, 0, True)
+        LeftRight.Text = GetText(9, 0, True)
+        RightLeft.Text = GetText(59, 0, True)
+        Label_Observation.Text = GetText(188, 0, True)
+        For Phase As Integer = 1 To 3
+            Controls("CheckBox_Limited_" & Phase).Text = GetText(234, 1, True)
+            Controls("CheckBox_Unlimited_" & Phase).Text = GetText(234, 0, True)
+        Next
+        Button_Resize.Text = GetText(9006, 0, True)
+        Button_Delete.Text = GetText(9007, 0, True)
+        CheckBox_Recording.Text = GetText(9008, 0, True)
+        Button_PlayRecording.Text = GetText(9009, 0, True)
+    End Sub
+
+    Private Sub PictureUpDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureUp.Click, PictureDown.Click
+        SaveText()
+        If sender Is PictureUp Then Images.Nombre += 1 Else Images.Nombre -= 1
+        Images.DisplayPicture()
+    End Sub
+
+    Private Sub PhaseUpDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhaseUp.Click, PhaseDown.Click
+        SaveText()
+        Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text) + 1
+        If sender Is PhaseUp Then Phase += 1 Else Phase -= 1
+        Images.DisplayText(Phase)
+        CurrentPhase.Text = GetText(Choose(Phase, 188, 119, 106))
+        PhaseDown.Enabled = Phase > 1
+        PhaseUp.Enabled = Phase < 3
+        PhaseDown.BackgroundImage = If(Phase > 1, My.Resources.PictureDown1, My.Resources.PictureDown2)
+        PhaseUp.BackgroundImage = If(Phase < 3, My.Resources.PictureUp1, My.Resources.PictureUp2)
+        CheckBox_Recording.Checked = InStr(Images.Pdetails(Images.Nombre - 1, 2), Phase) > 0
+        Button_PlayRecording.Enabled = CheckBox_Recording.Checked
+    End Sub
+
+    Private Sub Button_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Delete.Click
+        If ShowRequest(GetText(9005), GetText(190), GetText(180)) = GetText(190) Then Images.RemovePicture()
+    End Sub
+
+    Private Sub Button_Resize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Resize.Click
+        Images.Show_Limits()
+        Images.Limits_Caption.Show()
+        Images.Button_Bigger.Show()
+        Images.Button_Smaller.Show()
+        Images.Button_SaveSize.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The teacher's prompt for the phase shown, FilesHome &amp; RecNameFromImageName(name) &amp;
+    ''' phase &amp; ".mp3", which the run plays: a first click records it (LightOn), the next one
+    ''' keeps it and puts the phase's digit in column 2; a click on a kept prompt deletes it.
+    ''' </summary>
+    Private Sub CheckBox_Recording_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Recording.Click
+        Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text) + 1
+        Dim Prompt As String = FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
+        Images.SoundPlayer.URL = Nothing
+        If LightOn.Visible Then
+            EndRecord()
+            LightOn.Hide()
+            LightOff.Show()
+            ConvertToMP3(saverep & Temp & ".wav", Prompt)
+            Images.Pdetails(Images.Nombre - 1, 2) &= Phase
+        ElseIf CheckBox_Recording.Checked Then
+            If IO.File.Exists(Prompt) Then
+                IO.File.SetAttributes(Prompt, IO.FileAttributes.Normal)
+                IO.File.Delete(Prompt)
+            End If
+            Images.Pdetails(Images.Nombre - 1, 2) = Replace(Images.Pdetails(Images.Nombre - 1, 2), Phase, "")
+        Else
+            StartRecord()
+            LightOff.Hide()
+            LightOn.Show()
+            Exit Sub
+        End If
+        CheckBox_Recording.Checked = InStr(Images.Pdetails(Images.Nombre - 1, 2), Phase) > 0
+        Button_PlayRecording.Enabled = CheckBox_Recording.Checked
+        SaveText()
+    End Sub
+
+    Private Sub Button_PlayRecording_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PlayRecording.Click
+        Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text) + 1
+        Images.SoundPlayer.URL = FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
+        Images.SoundPlayer.Ctlcontrols.play()
+    End Sub
+
+    ''' <summary>
+    ''' After Ctrl+V the pasted text takes the box's font again (MyFont, kept when Ctrl went down).
+    ''' </summary>
+    Private Sub Timer_SetText_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_SetText.Tick
+        Timer_SetText.Enabled = False
+        RichTextBox1.SelectAll()
+        RichTextBox1.SelectionFont = MyFont
+        RichTextBox1.SelectionStart = RichTextBox1.TextLength
+    End Sub
+
+#End Region
 
 End Class
