@@ -268,18 +268,18 @@ Partial Public Class Images
     ''' </summary>
     Public Sub NewImageOrFolder(Optional ByVal NewFolder As Boolean = True)
         If Not NewFolder And Total = 10 Then
-            ShowRequest(GetText(9001, 0, False), "&OK")
+            ShowRequest(GetText(303, 0, False), "&OK")
             Exit Sub
         End If
         Dim IsPage As Boolean
         Dim ItemName As String
-        Dim Answer As String = ShowRequest(GetText(9002, 0, False), GetText(209, 0, False), GetText(515, 0, False), GetText(334, 0, False))
-        If Answer = GetText(209, 0, False) Then
+        Dim Answer As String = ShowRequest(GetText(304, 0, False), GetText(159, 0, False), GetText(515, 0, False), GetText(334, 0, False))
+        If Answer = GetText(159, 0, False) Then
             OpenFileDialog2.InitialDirectory = OpenPersoFolder
             If OpenFileDialog2.ShowDialog() <> DialogResult.OK Then Exit Sub
             ItemName = IO.Path.GetFileName(OpenFileDialog2.FileName)
         ElseIf Answer = GetText(515, 0, False) Then
-            ItemName = ShowAsk(GetText(9003, 0, False), GetText(334, 0, False), "http://")
+            ItemName = ShowAsk(GetText(305, 0, False), GetText(334, 0, False), "http://")
             If ItemName = "Cancel" Or ItemName = Nothing Then Exit Sub
             IsPage = True
         Else
@@ -403,12 +403,11 @@ Partial Public Class Images
     ''' observation only (Dtype 2), and the language of the texts.
     ''' </summary>
     Private Sub Details_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Details_Button.Click
-        Dim Answer As String = ShowRequest(GetText(356, 0, False), GetText(359, 0, False), GetText(360, 0, False))
-        If Answer = GetText(359, 0, False) Then Dtype = 1
-        If Answer = GetText(360, 0, False) Then Dtype = 2
+        Dim Answer As String = ShowRequest(GetText(359, 0, False), GetText(190, 0, False), GetText(180, 0, False), GetText(334, 0, False))
+        If Answer = GetText(190, 0, False) Then Dtype = 1
+        If Answer = GetText(180, 0, False) Then Dtype = 2
         If LanguageIsOnList() And language <> DefaultLanguage Then
-            Answer = ShowRequest(GetText(356, 0, False), GetText(168, 0, False) & " " & DefaultLanguage, GetText(168, 0, False) & " " & language)
-            UseLanguage = (Answer = GetText(168, 0, False) & " " & language)
+            UseLanguage = ShowRequest(GetText(168, 0, False), DefaultLanguage, language) = language
         End If
         SaveFile(0)
     End Sub

@@ -649,7 +649,7 @@ Partial Public Class Images
     Public Sub DisplayTime(ByVal Seconds As Integer, ByVal Limited As Boolean)
         Dim Time As String = GetText(234, 0, False)
         If Seconds > 0 Then Time = SecondsToMinSec(Seconds)
-        TimeDisplay.Text = GetText(Choose(PhaseNumber, 188, 119, 106), 0, False) & " - " & GetText(9004, 0, False).Replace("$", Time)
+        TimeDisplay.Text = GetText(Choose(PhaseNumber, 188, 119, 106), 0, False) & " - " & GetText(306, 0, False).Replace("$", Time)
         TimeDisplay_Shadow.Size = TimeDisplay.Size
         TimeDisplay.Show()
         TimeDisplay_Shadow.Show()

@@ -518,14 +518,14 @@ Partial Public Class Exploitation
     ''' </summary>
     Public Sub DisableWrite()
         ShowDisabled(3)
-        Label_Write.Text = GetText(9011, 0, True)
+        Label_Write.Text = GetText(311, 1, True)
         CheckBox_Limited_3.Enabled = False
         CheckBox_Unlimited_3.Enabled = False
         Counter_3.Text = Nothing
         Images.Change_Field_Text(Images.Nombre, "wri", Nothing)
     End Sub
     Public Sub EnableWrite()
-        Label_Write.Text = GetText(9010, 0, True)
+        Label_Write.Text = GetText(311, 0, True)
         CheckBox_Limited_3.Enabled = True
         CheckBox_Unlimited_3.Enabled = True
         If IsNumeric(Images.Pdetails(Images.Nombre - 1, 5)) Then
@@ -540,7 +540,7 @@ Partial Public Class Exploitation
         Images.Change_Field_Text(Images.Nombre, "wri", Counter_3.Text)
     End Sub
     Public Sub WritingActivation()
-        If Label_Write.Text = GetText(9010, 0, True) Then
+        If Label_Write.Text = GetText(311, 0, True) Then
             Images.Pdetails(Images.Nombre - 1, 5) = Nothing
             DisableWrite()
         Else
@@ -624,10 +624,10 @@ Partial Public Class Exploitation
             Controls("CheckBox_Limited_" & Phase).Text = GetText(234, 1, True)
             Controls("CheckBox_Unlimited_" & Phase).Text = GetText(234, 0, True)
         Next
-        Button_Resize.Text = GetText(9006, 0, True)
-        Button_Delete.Text = GetText(9007, 0, True)
-        CheckBox_Recording.Text = GetText(9008, 0, True)
-        Button_PlayRecording.Text = GetText(9009, 0, True)
+        Button_Resize.Text = GetText(308, 0, True)
+        Button_Delete.Text = GetText(210, 1, True)
+        CheckBox_Recording.Text = GetText(309, 0, True)
+        Button_PlayRecording.Text = GetText(310, 0, True)
     End Sub
 
     Private Sub PictureUpDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureUp.Click, PictureDown.Click
@@ -651,7 +651,7 @@ Partial Public Class Exploitation
     End Sub
 
     Private Sub Button_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Delete.Click
-        If ShowRequest(GetText(9005), GetText(190), GetText(180)) = GetText(190) Then Images.RemovePicture()
+        If ShowRequest(GetText(307), GetText(190), GetText(180)) = GetText(190) Then Images.RemovePicture()
     End Sub
 
     Private Sub Button_Resize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Resize.Click
