@@ -1,0 +1,104 @@
+Imports System.Drawing
+Imports System.Reflection
+
+' Picture exercises: the Images editor and runner, as the teacher and the student use them.
+Public Class ImagesTests
+
+    Private ReadOnly Answers As New Queue(Of String)
+    Private WithEvents Answerer As New Timer With {.Interval = 100}
+
+    ' Answers the program's dialogs in turn: a caption clicks that button of the request box, "=text"
+    ' types the text in its box and clicks OK, and a path is picked in the picture dialog.
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        If Answers.Count = 0 Then Exit Sub
+        Dim Answer As String = Answers.Peek
+        Dim Picker As FileDialog = Shown(Of Images)().OpenFileDialog2
+        Dim Pick As Button = GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Picker)
+        If Dialogue.Visible Then
+            If Answer.StartsWith("=") Then
+                Dialogue.TextBox1.Text = Answer.Substring(1)
+                Dialogue.Button1.PerformClick()
+            Else
+                For Each Choice As Button In {Dialogue.Button1, Dialogue.Button2, Dialogue.Button3}
+                    If Choice.Text = Answer Then Choice.PerformClick()
+                Next
+            End If
+            Answers.Dequeue()
+        ElseIf Pick.FindForm IsNot Nothing AndAlso Pick.FindForm.Visible Then
+            GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Picker).Text = Answers.Dequeue
+            Pick.PerformClick()
+        End If
+    End Sub
+
+    ' The program's own instance of a form (My.Forms), the one its other forms talk to.
+    Private Shared Function Shown(Of T)() As T
+        Dim Forms As Object = GetType(Images).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return Forms.GetType.GetProperty(GetType(T).Name).GetValue(Forms)
+    End Function
+
+    Private Shared Function NewPicture(ByVal Name As String) As String
+        Name = Path.Combine(Path.GetTempPath, Name)
+        Using Picture As New Bitmap(40, 30)
+            Picture.Save(Name)
+        End Using
+        Return Name
+    End Function
+
+    Public Sub New()
+        saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
+        language = "ENGLISH" : DefaultLanguage = "ENGLISH" : teacher = "Ann Lee" : ScaleW = 1 : ScaleH = 1
+        Directory.CreateDirectory(saverep & language & "\" & teacher)
+        OpenPersoFolder = saverep
+        LoadXML()
+    End Sub
+
+    <Fact>
+    Public Sub TwoPicturesSavedAndReopenedGiveBackTheirItemsAndTimings()
+        Dim Editor As Images = Shown(Of Images)()
+        Answerer.Start()
+        For Each Answer As String In {"Picture", NewPicture("cat.png"), "=Animals"}
+            Answers.Enqueue(Answer)
+        Next
+        Editor.NewImageOrFolder()
+        Answers.Enqueue("Picture") : Answers.Enqueue(NewPicture("dog.png"))
+        Editor.NewImageOrFolder(False)
+        ' The second picture is given no time to look, 45 seconds to speak and no writing, with its text.
+        Editor.Pdetails(1, 3) = "xxxx" : Editor.Pdetails(1, 4) = 45 : Editor.Pdetails(1, 5) = Nothing
+        Editor.Pdetails(1, 7) = "Say it, then" & vbLf & "say it again."
+        Editor.SaveFile(0)
+        Shown(Of Exploitation).Hide()
+        Editor.Pdetails(1, 7) = Nothing
+        Answers.Enqueue("&OK")
+        Editor.OpenFile2("Animals")
+        Assert.Equal(Of Byte)(2, Editor.Total)
+        Assert.Equal({"cat.png", "30", "30", "30"}, {Editor.Pdetails(0, 0), Editor.Pdetails(0, 3), Editor.Pdetails(0, 4), Editor.Pdetails(0, 5)})
+        Assert.Equal({"dog.png", "xxxx", "45", ""}, {Editor.Pdetails(1, 0), Editor.Pdetails(1, 3), Editor.Pdetails(1, 4), Editor.Pdetails(1, 5)})
+        Assert.Equal("Say it, then" & vbCrLf & "say it again.", Editor.Pdetails(1, 7))
+        Assert.Equal("00:45", Editor.rec2.Text)
+        Assert.True(File.Exists(saverep & "ENGLISH\Ann Lee\Animals\dog.png"))
+        Editor.Dispose()
+    End Sub
+
+    ' Item 1 has a second for each phase: the run opens the doors on each phase in turn, records the
+    ' limited recording phase, and gives the editor back at the end of the list.
+    <Fact>
+    Public Sub AnExerciseRunGoesThroughThePhasesOfItsItem()
+        Dim Runner As Images = Shown(Of Images)()
+        Directory.CreateDirectory(saverep & "ENGLISH\Ann Lee\Run")
+        File.Copy(NewPicture("cat.png"), saverep & "ENGLISH\Ann Lee\Run\cat.png")
+        Shown(Of Audio_Video).Timer_Animation.Stop()
+        Runner.Show()
+        Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.png,,,1,1,1,Look.,Speak.,Write."}))
+        Runner.Timer_Counter.Interval = 50
+        Dim Phases As New List(Of String)
+        Runner.Button_Start2.PerformClick()
+        Dim Ends As Date = Now.AddSeconds(30)
+        Do Until Runner.Buttons1.Visible Or Now > Ends
+            Application.DoEvents()
+            If Runner.DoorsAndTextDisplay.Visible AndAlso Not Phases.Contains(Runner.PhaseDisplay.Text) Then Phases.Add(Runner.PhaseDisplay.Text)
+        Loop
+        Runner.Dispose()
+        Assert.Equal({"IMAGE 1 - Observation", "IMAGE 1 - Recording", "IMAGE 1 - Writing"}, Phases)
+        Assert.True(File.Exists(saverep & Temp & ".wav"))
+    End Sub
+End Class
