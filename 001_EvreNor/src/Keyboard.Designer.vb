@@ -38,6 +38,8 @@ Partial Class Exploitation
         Me.FontDialog1 = New System.Windows.Forms.FontDialog()
         Me.Timer_Counters = New System.Windows.Forms.Timer(Me.components)
         Me.Timer_SetText = New System.Windows.Forms.Timer(Me.components)
+        Me.BackgroundWorker_PlayRecord = New System.ComponentModel.BackgroundWorker()
+        Me.BackgroundWorker_DeleteFile = New System.ComponentModel.BackgroundWorker()
         Me.PictureDown = New System.Windows.Forms.Button()
         Me.PictureNumber = New System.Windows.Forms.Label()
         Me.PictureUp = New System.Windows.Forms.Button()

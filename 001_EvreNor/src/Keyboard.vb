@@ -663,26 +663,24 @@ Partial Public Class Exploitation
     End Sub
 
     ''' <summary>
-    ''' The teacher's prompt for the phase shown, FilesHome &amp; RecNameFromImageName(name) &amp;
-    ''' phase &amp; ".mp3", which the run plays: a first click records it (LightOn), the next one
-    ''' keeps it and puts the phase's digit in column 2; a click on a kept prompt deletes it.
+    ''' The teacher's prompt for the phase shown (PromptFile), which the run plays: a first click
+    ''' records it (LightOn), the next one puts the phase's digit in column 2 and has the take
+    ''' played back to be kept or recorded again; a click on a kept prompt deletes it.
     ''' </summary>
     Private Sub CheckBox_Recording_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Recording.Click
         Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text) + 1
-        Dim Prompt As String = FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
         Images.SoundPlayer.URL = Nothing
         If LightOn.Visible Then
             EndRecord()
             LightOn.Hide()
             LightOff.Show()
-            ConvertToMP3(saverep & Temp & ".wav", Prompt)
             Images.Pdetails(Images.Nombre - 1, 2) &= Phase
+            Application.UseWaitCursor = True
+            BackgroundWorker_PlayRecord.RunWorkerAsync()
         ElseIf CheckBox_Recording.Checked Then
-            If IO.File.Exists(Prompt) Then
-                IO.File.SetAttributes(Prompt, IO.FileAttributes.Normal)
-                IO.File.Delete(Prompt)
-            End If
+            BackgroundWorker_DeleteFile.RunWorkerAsync(PromptFile())
             Images.Pdetails(Images.Nombre - 1, 2) = Replace(Images.Pdetails(Images.Nombre - 1, 2), Phase, "")
+            Button_PlayRecording.Enabled = False
         Else
             StartRecord()
             LightOff.Hide()
@@ -690,13 +688,11 @@ Partial Public Class Exploitation
             Exit Sub
         End If
         CheckBox_Recording.Checked = InStr(Images.Pdetails(Images.Nombre - 1, 2), Phase) > 0
-        Button_PlayRecording.Enabled = CheckBox_Recording.Checked
         SaveText()
     End Sub
 
     Private Sub Button_PlayRecording_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PlayRecording.Click
-        Dim Phase As Integer = Array.IndexOf(New String() {GetText(188), GetText(119), GetText(106)}, CurrentPhase.Text) + 1
-        Images.SoundPlayer.URL = FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
+        Images.SoundPlayer.URL = PromptFile()
         Images.SoundPlayer.Ctlcontrols.play()
     End Sub
 
@@ -708,6 +704,44 @@ Partial Public Class Exploitation
         RichTextBox1.SelectAll()
         RichTextBox1.SelectionFont = MyFont
         RichTextBox1.SelectionStart = RichTextBox1.TextLength
+    End Sub
+
+#End Region
+
+#Region "Teacher's prompt"
+
+    ''' <summary>
+    ''' The prompt of the item and phase shown, named as the run plays it (Images.5.vb:167).
+    ''' </summary>
+    Public Function PromptFile() As String
+        Dim Phase As Byte = 1
+        If CurrentPhase.Text = GetText(119) Then Phase = 2
+        If CurrentPhase.Text = GetText(106) Then Phase = 3
+        Return FilesHome & RecNameFromImageName(Images.Pdetails(Images.Nombre - 1, 0)) & Phase & ".mp3"
+    End Function
+
+    ' Started after EndRecord: the take is played back, then kept as the prompt or recorded again.
+    Private Sub BackgroundWorker_PlayRecord_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker_PlayRecord.DoWork
+        PlayRecord()
+    End Sub
+    Private Sub BackgroundWorker_PlayRecord_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_PlayRecord.RunWorkerCompleted
+        Application.UseWaitCursor = False
+        If ShowRequest(GetText(132), GetText(190), GetText(180), "") = GetText(180) Then
+            ShowRequest(GetText(72), "&OK", "", "")
+            LightOn.Show() : LightOff.Hide()
+            StartRecord()
+        Else
+            ConvertToMP3(saverep & Temp & ".wav", PromptFile())
+            Button_PlayRecording.Enabled = True
+        End If
+    End Sub
+
+    ' Started with the prompt file as argument, once the player has let it go.
+    Private Sub BackgroundWorker_DeleteFile_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker_DeleteFile.DoWork
+        If IO.File.Exists(e.Argument) Then
+            IO.File.SetAttributes(e.Argument, IO.FileAttributes.Normal)
+            IO.File.Delete(e.Argument)
+        End If
     End Sub
 
 #End Region
