@@ -376,14 +376,15 @@ Partial Public Class Images
     End Sub
 
     ''' <summary>
-    ''' Shows the page in WebTool: for the teacher over the picture frame, for a run full screen
-    ''' with this form made the strip of the student's controls on top of it.
+    ''' Shows the page in WebTool: for the teacher in the picture frame, above Button_DisplayPage
+    ''' (full screen); for a run full screen, with this form made the strip of the student's
+    ''' controls on top of it.
     ''' </summary>
     Public Sub ShowWebPage(ByVal Address As String, ByVal IsTeacher As Boolean)
         WebTool.Show()
         WebTool.WebBrowser1.Url = New Uri(Address)
         If IsTeacher Then
-            WebTool.Bounds = New Rectangle(Left + ScaleUp(12, False), Top + ScaleUp(40, True), ScaleUp(473, False), ScaleUp(603, True))
+            WebTool.Bounds = New Rectangle(PointToScreen(New Point(ScaleUp(12, False), ScaleUp(6, True))), New Size(ScaleUp(473, False), ScaleUp(465, True)))
         Else
             WebTool.WindowState = FormWindowState.Maximized
             PictureBox1.Hide()

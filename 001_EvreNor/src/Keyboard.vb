@@ -604,7 +604,7 @@ Partial Public Class Exploitation
     ''' are set by Images.DisplayPicture before the form loads, so they are left alone.
     ''' </summary>
     Public Sub SetButtons()
-        Text = GetText(103, 0, True)
+        Text = GetText(103, 0, True).Replace("&", "")
         Edition.Text = GetText(321, 0, True)
         Cutter.Text = GetText(280, 0, True)
         Copier.Text = GetText(348, 0, True)
