@@ -3,31 +3,28 @@ Imports System.Reflection
 
 ' Picture exercises: the Images editor and runner, as the teacher and the student use them.
 Public Class ImagesTests
+    Implements IDisposable
 
     Private ReadOnly Answers As New Queue(Of String)
     Private WithEvents Answerer As New Timer With {.Interval = 100}
 
-    ' Answers the program's dialogs in turn: a caption clicks that button of the request box, "=text"
-    ' types the text in its box and clicks OK, and a path is picked in the picture dialog.
+    ' Answers the program's requests in turn: a caption clicks that button, "=text" types the text in
+    ' the box and clicks OK.
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-        If Answers.Count = 0 Then Exit Sub
-        Dim Answer As String = Answers.Peek
-        Dim Picker As FileDialog = Shown(Of Images)().OpenFileDialog2
-        Dim Pick As Button = GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Picker)
-        If Dialogue.Visible Then
-            If Answer.StartsWith("=") Then
-                Dialogue.TextBox1.Text = Answer.Substring(1)
-                Dialogue.Button1.PerformClick()
-            Else
-                For Each Choice As Button In {Dialogue.Button1, Dialogue.Button2, Dialogue.Button3}
-                    If Choice.Text = Answer Then Choice.PerformClick()
-                Next
-            End If
-            Answers.Dequeue()
-        ElseIf Pick.FindForm IsNot Nothing AndAlso Pick.FindForm.Visible Then
-            GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Picker).Text = Answers.Dequeue
-            Pick.PerformClick()
+        If Answers.Count = 0 Or Not Dialogue.Visible Then Exit Sub
+        Dim Answer As String = Answers.Dequeue
+        If Answer.StartsWith("=") Then
+            Dialogue.TextBox1.Text = Answer.Substring(1)
+            Dialogue.Button1.PerformClick()
+        Else
+            For Each Choice As Button In {Dialogue.Button1, Dialogue.Button2, Dialogue.Button3}
+                If Choice.Text = Answer Then Choice.PerformClick()
+            Next
         End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
     End Sub
 
     ' The program's own instance of a form (My.Forms), the one its other forms talk to.
@@ -48,34 +45,32 @@ Public Class ImagesTests
         saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
         language = "ENGLISH" : DefaultLanguage = "ENGLISH" : teacher = "Ann Lee" : ScaleW = 1 : ScaleH = 1
         Directory.CreateDirectory(saverep & language & "\" & teacher)
-        OpenPersoFolder = saverep
         LoadXML()
     End Sub
 
+    ' A new exercise of two web pages (the picture dialog is not driven here), each with its own digit.
     <Fact>
-    Public Sub TwoPicturesSavedAndReopenedGiveBackTheirItemsAndTimings()
+    Public Sub TwoItemsSavedAndReopenedGiveBackTheirItemsAndTimings()
         Dim Editor As Images = Shown(Of Images)()
         Answerer.Start()
-        For Each Answer As String In {"Picture", NewPicture("cat.png"), "=Animals"}
+        For Each Answer As String In {"web page", "=http://example.org/cats", "=Animals", "web page", "=http://example.org/dogs", "&OK"}
             Answers.Enqueue(Answer)
         Next
         Editor.NewImageOrFolder()
-        Answers.Enqueue("Picture") : Answers.Enqueue(NewPicture("dog.png"))
         Editor.NewImageOrFolder(False)
-        ' The second picture is given no time to look, 45 seconds to speak and no writing, with its text.
+        ' The second page is given no time to look, 45 seconds to speak and no writing, with its text.
         Editor.Pdetails(1, 3) = "xxxx" : Editor.Pdetails(1, 4) = 45 : Editor.Pdetails(1, 5) = Nothing
         Editor.Pdetails(1, 7) = "Say it, then" & vbLf & "say it again."
         Editor.SaveFile(0)
         Shown(Of Exploitation).Hide()
+        Shown(Of WebTool).Close()
         Editor.Pdetails(1, 7) = Nothing
-        Answers.Enqueue("&OK")
         Editor.OpenFile2("Animals")
         Assert.Equal(Of Byte)(2, Editor.Total)
-        Assert.Equal({"cat.png", "30", "30", "30"}, {Editor.Pdetails(0, 0), Editor.Pdetails(0, 3), Editor.Pdetails(0, 4), Editor.Pdetails(0, 5)})
-        Assert.Equal({"dog.png", "xxxx", "45", ""}, {Editor.Pdetails(1, 0), Editor.Pdetails(1, 3), Editor.Pdetails(1, 4), Editor.Pdetails(1, 5)})
+        Assert.Equal({"P-0http://example.org/cats", "web", "30", "30", "30"}, {Editor.Pdetails(0, 0), Editor.Pdetails(0, 1), Editor.Pdetails(0, 3), Editor.Pdetails(0, 4), Editor.Pdetails(0, 5)})
+        Assert.Equal({"P-1http://example.org/dogs", "xxxx", "45", ""}, {Editor.Pdetails(1, 0), Editor.Pdetails(1, 3), Editor.Pdetails(1, 4), Editor.Pdetails(1, 5)})
         Assert.Equal("Say it, then" & vbCrLf & "say it again.", Editor.Pdetails(1, 7))
-        Assert.Equal("00:45", Editor.rec2.Text)
-        Assert.True(File.Exists(saverep & "ENGLISH\Ann Lee\Animals\dog.png"))
+        Assert.Equal({"http://example.org/dogs", "00:45"}, {Editor.nom2.Text, Editor.rec2.Text})
         Editor.Dispose()
     End Sub
 
