@@ -580,10 +580,12 @@ DoNext:
         ' loaded here, type 2 is opened without video and any other type with video.
         If Targets(1) = 0 Then
             ShowRequest(GetText(535, 0, False), "&OK", "", "", False, 0)
+            FrontDoor.Hide()
             Exit Sub
         Else
             If Targets(1) > 1 Then
                 ShowRequest(GetText(236, 1, False), "&OK", "", "", False, 0)
+                FrontDoor.Hide()
             Else
                 If Targets(0) = 1 Then
                     Call ClearAll()

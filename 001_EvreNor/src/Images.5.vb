@@ -416,6 +416,7 @@ Partial Public Class Images
                                     Pad.Top = ScaleUp(250, True)
                                     Pad.Height = ScaleUp(390, True)
                                     Pad.NoConfirmation = True
+                                    Pad.Button_ClosePad.Hide()
                                     Pad.Opacity = 1
                                     Pad.Show()
                                 End If
@@ -816,6 +817,7 @@ Partial Public Class Images
             If WebTool.Visible Then Pad.TopMost = True Else Pad.Top = ScaleUp(250, True)
             Pad.Height = ScaleUp(If(Timing = "xxxx", 466, 390), True)
             Pad.NoConfirmation = Timing <> "xxxx"
+            Pad.Button_ClosePad.Visible = Timing = "xxxx"
             Pad.Opacity = 1
             Pad.Show()
         End If
