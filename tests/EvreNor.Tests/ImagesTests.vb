@@ -25,6 +25,7 @@ Public Class ImagesTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
+        Shown(Of Images).Dispose()
     End Sub
 
     ' The program's own instance of a form (My.Forms), the one its other forms talk to.
@@ -53,7 +54,7 @@ Public Class ImagesTests
     Public Sub TwoItemsSavedAndReopenedGiveBackTheirItemsAndTimings()
         Dim Editor As Images = Shown(Of Images)()
         Answerer.Start()
-        For Each Answer As String In {"web page", "=http://example.org/cats", "=Animals", "web page", "=http://example.org/dogs", "&OK"}
+        For Each Answer As String In {"web page", "=http://example.org/cats", "=Animals", "web page", "=http://example.org/dogs"}
             Answers.Enqueue(Answer)
         Next
         Editor.NewImageOrFolder()
@@ -65,13 +66,15 @@ Public Class ImagesTests
         Shown(Of Exploitation).Hide()
         Shown(Of WebTool).Close()
         Editor.Pdetails(1, 7) = Nothing
-        Editor.OpenFile2("Animals")
+        ' Read back as the console opens it (the licence check, which refuses a code made here with no
+        ' key, is not passed by).
+        Assert.StartsWith("1,", OpenExercise(FileInDirectory(saverep & "ENGLISH\Ann Lee\Animals")))
+        Editor.LoadFile(HoldEx)
         Assert.Equal(Of Byte)(2, Editor.Total)
         Assert.Equal({"P-0http://example.org/cats", "web", "30", "30", "30"}, {Editor.Pdetails(0, 0), Editor.Pdetails(0, 1), Editor.Pdetails(0, 3), Editor.Pdetails(0, 4), Editor.Pdetails(0, 5)})
         Assert.Equal({"P-1http://example.org/dogs", "xxxx", "45", ""}, {Editor.Pdetails(1, 0), Editor.Pdetails(1, 3), Editor.Pdetails(1, 4), Editor.Pdetails(1, 5)})
         Assert.Equal("Say it, then" & vbCrLf & "say it again.", Editor.Pdetails(1, 7))
         Assert.Equal({"http://example.org/dogs", "00:45"}, {Editor.nom2.Text, Editor.rec2.Text})
-        Editor.Dispose()
     End Sub
 
     ' Item 1 has a second for each phase: the run opens the doors on each phase in turn, records the
@@ -92,7 +95,6 @@ Public Class ImagesTests
             Application.DoEvents()
             If Runner.DoorsAndTextDisplay.Visible AndAlso Not Phases.Contains(Runner.PhaseDisplay.Text) Then Phases.Add(Runner.PhaseDisplay.Text)
         Loop
-        Runner.Dispose()
         Assert.Equal({"IMAGE 1 - Observation", "IMAGE 1 - Recording", "IMAGE 1 - Writing"}, Phases)
         Assert.True(File.Exists(saverep & Temp & ".wav"))
     End Sub
