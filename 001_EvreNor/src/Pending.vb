@@ -1,18 +1,6 @@
 ' Declarations whose behaviour a later issue writes; each throws NotImplementedException naming its issue.
 Imports System.Xml
 
-Partial Public Class Teacher_Console
-    Public Sub SetButtons2()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub HideGradeLabels()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-    Public Sub UpdateGradesFile()
-        Throw New NotImplementedException("[marking]")
-    End Sub
-End Class
-
 Partial Public Class Volume_Setup
     Public Function GetVolText(ByVal LineNo As Integer, Optional ByVal ItemNo As Integer = 0, Optional ByVal IsDefaultLanguage As Boolean = False) As String
         Throw New NotImplementedException("[audio-setup]")
@@ -45,17 +33,5 @@ Public Class ShowActions
     End Sub
     Public Sub PrepareText()
         Throw New NotImplementedException("[audio-video]")
-    End Sub
-End Class
-
-Public Class Teacher_Viewer
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents RichTextBox1 As RichTextBox
-    Friend WithEvents TextBox1 As TextBox
-    Friend WithEvents StudentName As Label
-    Friend WithEvents ClassName As Label
-    Friend WithEvents PreviousStudent, NextStudent, PreviousClass, NextClass As Button
-    Public Sub New()
-        Throw New NotImplementedException("[marking]")
     End Sub
 End Class

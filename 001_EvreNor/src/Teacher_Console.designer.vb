@@ -1198,6 +1198,7 @@ Partial Class Teacher_Console
         '
         'ListBox_ConverterLetters
         '
+        Me.ListBox_ConverterLetters.Items.AddRange(New Object() {"F", "E-", "E", "E+", "D-", "D", "D+", "C-", "C", "C+", "B-", "B", "B+", "A-", "A", "A+"})
         Me.ListBox_ConverterLetters.Location = New System.Drawing.Point(0, 0)
         Me.ListBox_ConverterLetters.Name = "ListBox_ConverterLetters"
         Me.ListBox_ConverterLetters.Size = New System.Drawing.Size(120, 95)
@@ -1205,6 +1206,7 @@ Partial Class Teacher_Console
         '
         'ListBox_ConverterGerman
         '
+        Me.ListBox_ConverterGerman.Items.AddRange(New Object() {"6", "5+", "5", "5-", "4+", "4", "4-", "3+", "3", "3-", "2+", "2", "2-", "1+", "1"})
         Me.ListBox_ConverterGerman.Location = New System.Drawing.Point(0, 0)
         Me.ListBox_ConverterGerman.Name = "ListBox_ConverterGerman"
         Me.ListBox_ConverterGerman.Size = New System.Drawing.Size(120, 95)
@@ -1212,6 +1214,7 @@ Partial Class Teacher_Console
         '
         'ListBox_ConverterUS
         '
+        Me.ListBox_ConverterUS.Items.AddRange(New Object() {"F", "D-", "D", "D+", "C-", "C", "C+", "B-", "B", "B+", "A-", "A", "A+"})
         Me.ListBox_ConverterUS.Location = New System.Drawing.Point(0, 0)
         Me.ListBox_ConverterUS.Name = "ListBox_ConverterUS"
         Me.ListBox_ConverterUS.Size = New System.Drawing.Size(120, 95)
