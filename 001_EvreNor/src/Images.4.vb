@@ -424,9 +424,15 @@ Partial Public Class Images
         SaveFile(0)
     End Sub
 
+    ''' <summary>
+    ''' The form that opened this one has closed by now, so the switch is over: a later close of
+    ''' this form also closes Start (Images_FormClosing). Timer_LoadExercise ends a switch the same
+    ''' way.
+    ''' </summary>
     Private Sub Timer_HideDoor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_HideDoor.Tick
         Timer_HideDoor.Stop()
         FrontDoor.Hide()
+        Transitioning = False
     End Sub
 
     ''' <summary>
@@ -435,6 +441,7 @@ Partial Public Class Images
     ''' </summary>
     Private Sub Timer_LoadExercise_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_LoadExercise.Tick
         Timer_LoadExercise.Stop()
+        Transitioning = False
         If NewExercise Then
             NewExercise = False
             ExName = Nothing
