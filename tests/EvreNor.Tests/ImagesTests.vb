@@ -23,9 +23,12 @@ Public Class ImagesTests
         End If
     End Sub
 
+    ' As Images_Load and Images_FormClosed would, for the texts of the tests that follow.
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
         Shown(Of Images).Dispose()
+        IsImages = False
+        UseLanguage = False
     End Sub
 
     ' The program's own instance of a form (My.Forms), the one its other forms talk to.
@@ -85,8 +88,8 @@ Public Class ImagesTests
         Directory.CreateDirectory(saverep & "ENGLISH\Ann Lee\Run")
         File.Copy(NewPicture("cat.png"), saverep & "ENGLISH\Ann Lee\Run\cat.png")
         Shown(Of Audio_Video).Timer_Animation.Stop()
-        Runner.Show()
         Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.png,,,1,1,1,Look.,Speak.,Write."}))
+        Runner.Show()
         Runner.Timer_Counter.Interval = 50
         Dim Phases As New List(Of String)
         Runner.Button_Start2.PerformClick()
