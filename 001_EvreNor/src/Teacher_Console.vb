@@ -418,9 +418,6 @@ Partial Public Class Teacher_Console
     Private Sub Teacher_Console_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim WindowLocation As Point
 
-        ' The switch that showed this form is over, so a later close also closes Start.
-        Transitioning = False
-
         WindowLocation = New Point(TheLeft, TheTop) 'Set new window to previous location
         Location = WindowLocation
 
@@ -482,6 +479,14 @@ Partial Public Class Teacher_Console
 
     End Sub
 
+    ''' <summary>
+    ''' The switch that showed this form ends once the form that showed it has closed, so a later
+    ''' close also closes Start. Mono raises Shown inside Show(), before that close.
+    ''' </summary>
+    Private Sub Teacher_Console_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        BeginInvoke(New MethodInvoker(Sub() Transitioning = False))
+    End Sub
+
     Private Sub GetUSBFiles()
         Try
             ' The list is cleared first, so any failure below, such as a missing drive or folder,
@@ -516,11 +521,12 @@ Partial Public Class Teacher_Console
     End Sub
 
     ''' <summary>
-    ''' The classes are the folders of the school year on the portable drive. The class chosen
-    ''' before stays chosen, otherwise the first one is.
+    ''' The classes are the folders of the school year on the portable drive; with no school
+    ''' year known there are none. The class chosen before stays chosen, otherwise the first one is.
     ''' </summary>
     Public Sub GetClasses()
         ListBox_Classes.Items.Clear()
+        If CurrentYear = Nothing Then Exit Sub
         Try
             For Each Folder As String In IO.Directory.GetDirectories(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear)
                 ListBox_Classes.Items.Add(System.IO.Path.GetFileName(Folder))
