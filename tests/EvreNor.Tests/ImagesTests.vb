@@ -87,7 +87,6 @@ Public Class ImagesTests
         Dim Runner As Images = Shown(Of Images)()
         Directory.CreateDirectory(saverep & "ENGLISH\Ann Lee\Run")
         File.Copy(NewPicture("cat.png"), saverep & "ENGLISH\Ann Lee\Run\cat.png")
-        Shown(Of Audio_Video).Timer_Animation.Stop()
         Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.png,,,1,1,1,Look.,Speak.,Write."}))
         Runner.Show()
         Runner.Timer_Counter.Interval = 50
