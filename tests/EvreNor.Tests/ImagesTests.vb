@@ -37,14 +37,6 @@ Public Class ImagesTests
         Return Forms.GetType.GetProperty(GetType(T).Name).GetValue(Forms)
     End Function
 
-    Private Shared Function NewPicture(ByVal Name As String) As String
-        Name = Path.Combine(Path.GetTempPath, Name)
-        Using Picture As New Bitmap(40, 30)
-            Picture.Save(Name)
-        End Using
-        Return Name
-    End Function
-
     Public Sub New()
         saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
         language = "ENGLISH" : DefaultLanguage = "ENGLISH" : teacher = "Ann Lee" : ScaleW = 1 : ScaleH = 1
@@ -85,8 +77,11 @@ Public Class ImagesTests
     <Fact>
     Public Sub AnExerciseRunGoesThroughThePhasesOfItsItem()
         Dim Runner As Images = Shown(Of Images)()
-        Directory.CreateDirectory(saverep & "ENGLISH\Ann Lee\Run")
-        File.Copy(NewPicture("cat.png"), saverep & "ENGLISH\Ann Lee\Run\cat.png")
+        Dim Folder As String = saverep.TrimEnd("\"c) & "/ENGLISH/Ann Lee/Run"
+        Directory.CreateDirectory(Folder)
+        Using Picture As New Bitmap(40, 30)
+            Picture.Save(Folder & "/cat.png")
+        End Using
         Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.png,,,1,1,1,Look.,Speak.,Write."}))
         Runner.Show()
         Runner.Timer_Counter.Interval = 50
