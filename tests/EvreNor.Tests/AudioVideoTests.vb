@@ -28,12 +28,6 @@ Public Class AudioVideoTests
         Instance(Of Images)().Dispose()
     End Sub
 
-    ' The form's default instance (My.Forms), the one the program's code uses.
-    Private Shared Function Instance(Of T)() As T
-        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Return Forms.GetType().GetProperty(GetType(T).Name).GetValue(Forms)
-    End Function
-
     ' The dialog awaited next gets its answer once it is open (the timer ticks in its modal loop).
     Private Sub Answering_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answering.Tick
         If Answers.Count > 0 AndAlso Answers.Peek.Key.Invoke().Visible Then Answers.Dequeue.Value.Invoke()

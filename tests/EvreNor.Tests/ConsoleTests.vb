@@ -29,23 +29,6 @@ Public Class ConsoleTests
         Instance(Of Images)().Dispose()
     End Sub
 
-    ' The form's default instance (My.Forms), the one the program's code uses.
-    Private Shared Function Instance(Of T)() As T
-        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Return Forms.GetType().GetProperty(GetType(T).Name).GetValue(Forms)
-    End Function
-
-    ' Runs Action inside the modal loop of Form's next showing.
-    Private Shared Sub WhenShown(ByVal Form As Form, ByVal Action As Action)
-        Dim Handler As EventHandler = Nothing
-        Handler = Sub()
-                      If Not Form.Visible Then Exit Sub
-                      RemoveHandler Form.VisibleChanged, Handler
-                      Form.BeginInvoke(Action)
-                  End Sub
-        AddHandler Form.VisibleChanged, Handler
-    End Sub
-
     <Fact>
     Public Sub AccessLeadsThroughTheSubjectChoiceToTheConsole()
         Directory.CreateDirectory(saverep & "DEUTSCH")

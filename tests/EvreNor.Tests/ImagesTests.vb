@@ -26,16 +26,10 @@ Public Class ImagesTests
     ' As Images_Load and Images_FormClosed would, for the texts of the tests that follow.
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
-        Shown(Of Images).Dispose()
+        Instance(Of Images).Dispose()
         IsImages = False
         UseLanguage = False
     End Sub
-
-    ' The program's own instance of a form (My.Forms), the one its other forms talk to.
-    Private Shared Function Shown(Of T)() As T
-        Dim Forms As Object = GetType(Images).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Return Forms.GetType.GetProperty(GetType(T).Name).GetValue(Forms)
-    End Function
 
     Public Sub New()
         saverep = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString) & "\"
@@ -47,7 +41,7 @@ Public Class ImagesTests
     ' A new exercise of two web pages (the picture dialog is not driven here), each with its own digit.
     <Fact>
     Public Sub TwoItemsSavedAndReopenedGiveBackTheirItemsAndTimings()
-        Dim Editor As Images = Shown(Of Images)()
+        Dim Editor As Images = Instance(Of Images)()
         Answerer.Start()
         For Each Answer As String In {"web page", "=http://example.org/cats", "=Animals", "web page", "=http://example.org/dogs"}
             Answers.Enqueue(Answer)
@@ -58,8 +52,8 @@ Public Class ImagesTests
         Editor.Pdetails(1, 3) = "xxxx" : Editor.Pdetails(1, 4) = 45 : Editor.Pdetails(1, 5) = Nothing
         Editor.Pdetails(1, 7) = "Say it, then" & vbLf & "say it again."
         Editor.SaveFile(0)
-        Shown(Of Exploitation).Hide()
-        Shown(Of WebTool).Close()
+        Instance(Of Exploitation).Hide()
+        Instance(Of WebTool).Close()
         Editor.Pdetails(1, 7) = Nothing
         ' Read back as the console opens it (the licence check, which refuses a code made here with no
         ' key, is not passed by).
@@ -76,7 +70,7 @@ Public Class ImagesTests
     ' limited recording phase, and gives the editor back at the end of the list.
     <Fact>
     Public Sub AnExerciseRunGoesThroughThePhasesOfItsItem()
-        Dim Runner As Images = Shown(Of Images)()
+        Dim Runner As Images = Instance(Of Images)()
         Dim Folder As String = saverep.TrimEnd("\"c) & "/ENGLISH/Ann Lee/Run"
         Directory.CreateDirectory(Folder)
         Using Picture As New Bitmap(40, 30)

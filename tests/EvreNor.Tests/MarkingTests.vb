@@ -31,23 +31,6 @@ Public Class MarkingTests
         Instance(Of Images)().Dispose()
     End Sub
 
-    ' The form's default instance (My.Forms), the one the program's code uses.
-    Private Shared Function Instance(Of T)() As T
-        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Return Forms.GetType().GetProperty(GetType(T).Name).GetValue(Forms)
-    End Function
-
-    ' Runs Action inside the modal loop of Form's next showing.
-    Private Shared Sub WhenShown(ByVal Form As Form, ByVal Action As Action)
-        Dim Handler As EventHandler = Nothing
-        Handler = Sub()
-                      If Not Form.Visible Then Exit Sub
-                      RemoveHandler Form.VisibleChanged, Handler
-                      Form.BeginInvoke(Action)
-                  End Sub
-        AddHandler Form.VisibleChanged, Handler
-    End Sub
-
     Private Shared Function Run(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
         Return Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, Args)
     End Function

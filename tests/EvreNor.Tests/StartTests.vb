@@ -12,8 +12,7 @@ Public Class StartTests
         Dim Ini As New IniFile(Home & "\branelio\branelio.ini")
         Ini.WriteString("Settings", "DefaultLanguage", "ENGLISH")
         Ini.WriteString("Settings", "Teacher", "Muster Max")
-        Dim Forms As Object = GetType(Start).Assembly.GetType("EvreNor.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim F As Start = Forms.Start
+        Dim F As Start = Instance(Of Start)()
         F.Show()
         Return F
     End Function
