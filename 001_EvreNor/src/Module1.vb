@@ -458,6 +458,7 @@ exitdo:
         Dialogue.TextBox1.Show()
         If IsPassword Then Dialogue.TextBox1.PasswordChar = "●"c Else Dialogue.TextBox1.PasswordChar = ""
         Dialogue.Label1.Text = Question
+        Dialogue.Label1.MinimumSize = New Size(Dialogue.Label1.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
         If Answer <> Nothing Then Dialogue.TextBox1.Text = Answer
         Dialogue.Button1.Text = "&OK"
         Dialogue.Button2.Show()
@@ -553,6 +554,7 @@ exitdo:
         Dialogue.TextBox1.Hide()
         Dialogue.Label1.MaximumSize = LabelWidth
         Dialogue.Label1.Text = Question
+        Dialogue.Label1.MinimumSize = New Size(Dialogue.Label1.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
         If text1 <> Nothing Then
             Dialogue.Button1.Text = text1
         Else
@@ -650,6 +652,7 @@ exitdo:
     Public Sub ResetDialogue()
         Dialogue.TextBox1.Text = Nothing
         Dialogue.Label1.Text = Nothing
+        Dialogue.Label1.MinimumSize = Nothing
         Dialogue.Button1.Text = "&Yes"
         Dialogue.Button1.Width = ScaleUp(75, False)
         Dialogue.Button1.Height = ScaleUp(23, True)
