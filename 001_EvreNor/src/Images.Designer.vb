@@ -1555,12 +1555,13 @@ Partial Class Images
         Me.Instructions.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Instructions.Location = New System.Drawing.Point(450, 350)
         Me.Instructions.MaximumSize = New System.Drawing.Size(200, 10000)
-        Me.Instructions.MinimumSize = New System.Drawing.Size(2, 23)
+        Me.Instructions.MinimumSize = New System.Drawing.Size(0, 23)
         Me.Instructions.Name = "Instructions"
         Me.Instructions.Size = New System.Drawing.Size(100, 23)
         Me.Instructions.TabIndex = 108
         Me.Instructions.Text = "Instructions"
         Me.Instructions.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Instructions.UseCompatibleTextRendering = True
         Me.Instructions.Visible = False
         '
         'Group1
