@@ -292,7 +292,7 @@ Partial Public Class Exploitation
     End Sub
 
     Private Sub Exploitation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyValue = Keys.ControlKey Then
+        If e.KeyCode = Keys.ControlKey Then
             MyFont = RichTextBox1.Font
             ControlDown = True
         End If
