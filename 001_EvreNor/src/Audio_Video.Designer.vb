@@ -1042,12 +1042,13 @@ Partial Class Audio_Video
         Me.Instructions.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Instructions.Location = New System.Drawing.Point(542, 495)
         Me.Instructions.MaximumSize = New System.Drawing.Size(200, 10000)
-        Me.Instructions.MinimumSize = New System.Drawing.Size(2, 23)
+        Me.Instructions.MinimumSize = New System.Drawing.Size(0, 23)
         Me.Instructions.Name = "Instructions"
         Me.Instructions.Size = New System.Drawing.Size(100, 23)
         Me.Instructions.TabIndex = 174
         Me.Instructions.Text = "Instructions"
         Me.Instructions.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Instructions.UseCompatibleTextRendering = True
         Me.Instructions.Visible = False
         '
         'Instructions_Shadow
