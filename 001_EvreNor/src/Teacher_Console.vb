@@ -95,6 +95,7 @@ Partial Public Class Teacher_Console
             If LoadEx = True Then
                 Audio_Video.LoadFile(HoldEx)
             Else
+                Audio_Video.SetToAudioOrVideo()
                 Audio_Video.Panel_RoundShape.Show()
                 Audio_Video.VideoBase.Hide()
                 Audio_Video.MyPlayer.Hide()
