@@ -494,22 +494,19 @@ Partial Public Class Exploitation
     ''' check boxes are left to the callers.
     ''' </summary>
     Public Sub ShowEnabled(ByVal Phase As Byte)
-        For Each Arrow As Button In New Control() {Controls("Button_CounterUp_" & Phase), Controls("Button_CounterDown_" & Phase)}
-            Arrow.Enabled = True
-            Arrow.Cursor = Cursors.Hand
-        Next
-        Controls("Button_CounterUp_" & Phase).BackgroundImage = My.Resources.counterUp
-        Controls("Button_CounterDown_" & Phase).BackgroundImage = My.Resources.counterdown
-        Controls("Counter_" & Phase).Enabled = True
+        ShowCounter(Phase, True)
     End Sub
     Public Sub ShowDisabled(ByVal Phase As Byte)
+        ShowCounter(Phase, False)
+    End Sub
+    Private Sub ShowCounter(ByVal Phase As Byte, ByVal IsEnabled As Boolean)
         For Each Arrow As Button In New Control() {Controls("Button_CounterUp_" & Phase), Controls("Button_CounterDown_" & Phase)}
-            Arrow.Enabled = False
-            Arrow.Cursor = Cursors.Default
+            Arrow.Enabled = IsEnabled
+            Arrow.Cursor = If(IsEnabled, Cursors.Hand, Cursors.Default)
         Next
-        Controls("Button_CounterUp_" & Phase).BackgroundImage = My.Resources.counterUpD
-        Controls("Button_CounterDown_" & Phase).BackgroundImage = My.Resources.counterdownD
-        Controls("Counter_" & Phase).Enabled = False
+        Controls("Button_CounterUp_" & Phase).BackgroundImage = If(IsEnabled, My.Resources.counterUp, My.Resources.counterUpD)
+        Controls("Button_CounterDown_" & Phase).BackgroundImage = If(IsEnabled, My.Resources.counterdown, My.Resources.counterdownD)
+        Controls("Counter_" & Phase).Enabled = IsEnabled
     End Sub
 
     ''' <summary>
