@@ -347,6 +347,8 @@ Else
 End If
 End Sub
 Private Sub ShowTest() 'show test
+' A test starts from a stopped player at the start, with no trigger passed yet.
+ResetToStart()
 Test = True
 HideAll(False)
 Label_ActionsShadow.Hide()

@@ -292,6 +292,7 @@ Partial Public Class Images
         ElseIf Answer = GetText(515, 0, False) Then
             ItemName = ShowAsk(GetText(305, 0, False), GetText(334, 0, False), "http://")
             If ItemName = "Cancel" Or ItemName = Nothing Then Exit Sub
+            If Not ItemName.StartsWith("http") OrElse Not Uri.IsWellFormedUriString(ItemName, UriKind.Absolute) Then ShowRequest(GetText(116, 0, False), "&OK") : Exit Sub
             IsPage = True
         Else
             Exit Sub

@@ -447,7 +447,7 @@ exitdo:
     End Function
 
     Public Function IsWhole(ByVal Value As String) As Boolean
-        IsWhole = (Value = Int(Value))
+        IsWhole = IsNumeric(Value) AndAlso (Value = Int(Value))
     End Function
 
     Public Function ShowAsk(ByVal Question As String, Optional ByVal ButtonText2 As String = "", Optional ByVal Answer As String = "", Optional ByVal ShowCheckBox As Boolean = False, Optional ByVal IsPassword As Boolean = False)

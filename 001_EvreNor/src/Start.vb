@@ -365,9 +365,9 @@ Partial Public Class Start
             UserSelectList.ListBox_UserSelect.Items.Clear()
         End If
 
-        ' Entries in the list may read "E:\ (LABEL)", and cutting after the last separator strips
-        ' the label so only the root remains.
-        Drive_Name = Drive_Name.Substring(0, InStrRev(Drive_Name, IO.Path.DirectorySeparatorChar))
+        ' Entries in the list may read "E:\ (LABEL)" (under Mono the label is the mount path), and
+        ' cutting before the " (" that follows the root strips the label so only the root remains.
+        Drive_Name = Drive_Name.Substring(0, InStr(Drive_Name & " (", IO.Path.DirectorySeparatorChar & " ("))
         Cursor.Current = Cursors.WaitCursor
 
         If Not System.IO.Directory.Exists(Drive_Name & "Branelio") Then

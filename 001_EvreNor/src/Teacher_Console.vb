@@ -230,6 +230,14 @@ Partial Public Class Teacher_Console
         End If
     End Sub
 
+    ''' <summary>
+    ''' On the marking page a plain letter is a grade for KeyPress, not a button's accelerator.
+    ''' </summary>
+    Protected Overrides Function ProcessMnemonic(ByVal charCode As Char) As Boolean
+        If Panel_Overlay4.Visible And ModifierKeys = Keys.None Then Return False
+        Return MyBase.ProcessMnemonic(charCode)
+    End Function
+
     Private Sub Teacher_Console_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim Label_Mark As Label
         Dim RawInfos As String

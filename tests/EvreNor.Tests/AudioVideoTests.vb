@@ -58,7 +58,7 @@ Public Class AudioVideoTests
 
     ' A new exercise from a 10 s WAV (the part after the file dialog): copied, measured and saved;
     ' then, while it plays, Ctrl opens a text zone at 2 s and Ctrl closes it at 4 s with a
-    ' recording task for the student.
+    ' recording task for the student; the media plays on.
     Private Sub MakeExercise()
         FilesHome = saverep & "ENGLISH\T\Lesson\"
         Directory.CreateDirectory(FilesHome)
@@ -86,12 +86,12 @@ Public Class AudioVideoTests
         Reply(Actions.Button3, Dialogue.Button2, Dialogue.Button2, Dialogue.Button1)
         CtrlKey()
         WaitFor(Function() Answers.Count = 0 AndAlso AV.ObjectList.Items.Count = 2 AndAlso AV.Button_GoStart.Enabled)
-        AV.Button_GoStart.PerformClick()
     End Sub
 
     <Fact>
     Public Sub ExerciseSavedAndReopenedKeepsItsTriggersAndObjects()
         MakeExercise()
+        AV.Button_GoStart.PerformClick()
         Dim Saved As String() = Snapshot()
         Assert.Equal({"1", "Listen and answer.", "4", "R1$2;;Fr2;", "Fr2;R1$2;;3"}, {AV.GetTrigger(1, 2), AV.GetTrigger(1, 3), AV.GetTrigger(2, 2), AV.ObjectList.Items(0), AV.ObjectList.Items(1)})
         ' As Open does once the exercise's code is accepted (the code made here is not: its keys are
@@ -113,6 +113,7 @@ Public Class AudioVideoTests
         Return Lines.ToArray
     End Function
 
+    ' Test is clicked while the media still plays: the run starts from the start all the same.
     <Fact>
     Public Sub TestModeRecordsTheStudentsTake()
         MakeExercise()

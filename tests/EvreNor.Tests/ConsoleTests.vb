@@ -56,6 +56,15 @@ Public Class ConsoleTests
         Assert.True(File.Exists(saverep & "DEUTSCH\T\Nur Aufnahme\Nur Aufnahme.jrd"))
     End Sub
 
+    ' Under Mono a drive's label is its mount path, so the drive list reads "/media/KEY/ (/media/KEY)".
+    <Fact>
+    Public Sub DriveListedWithItsLabelGetsBranelioAtItsRoot()
+        Dim Root As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString, "KEY") & "/"
+        Instance(Of UserSelectList)().ListBox_UserSelect.Items.Add(Root & " (" & Root.TrimEnd("/"c) & ")")
+        GetType(Start).GetMethod("Choose_USBDrive", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Instance(Of Start)(), {True})
+        Assert.True(Directory.Exists(Root & "Branelio/T/ENGLISH/2026"))
+    End Sub
+
     ' The licence check still refuses the copy (",0"): its code is made for its new name, with no key.
     <Fact>
     Public Sub ExerciseCopiedUnderANewNameReopensUnderThatName()

@@ -35,11 +35,12 @@ Public Class MarkingTests
         Return Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, Args)
     End Function
 
-    ' The recording is clicked in the exercise's page, 15 typed on its grade row and Return pressed;
-    ' the exercise list and the task list then read both files with no warning.
+    ' The recording is clicked in the exercise's page, "b", "g" (no grade) and "+" typed on its grade
+    ' row as keys reach the focused button, and Return pressed; the exercise list and the task list
+    ' then read both files with no warning.
     <Fact>
     Public Sub GradeTypedForATaskIsSavedAndReadBackWithoutWarning()
-        GradeSystem = 1
+        GradeSystem = 2
         ' The marking scheme gives the task's rows.
         Directory.CreateDirectory(ProgDataFolder & "\branelio")
         File.WriteAllText(ProgDataFolder & "\branelio\rscheme.hen", "Pronunciation" & vbCrLf)
@@ -69,13 +70,16 @@ Public Class MarkingTests
         While Not Console.Panel1.Visible
             Application.DoEvents()
         End While
-        Run(Console, "OnKeyPress", New KeyPressEventArgs("1"c))
-        Run(Console, "OnKeyPress", New KeyPressEventArgs("5"c))
+        ' As the message loop does: the button may take a key as its accelerator, else it is typed.
+        For Each Key As Char In "bg+"
+            Dim Msg As Message = Message.Create(Console.Button_Update.Handle, &H102, New IntPtr(AscW(Key)), IntPtr.Zero)
+            If Not Console.Button_Update.PreProcessMessage(Msg) Then Run(Console.Button_Update, "WndProc", Msg)
+        Next
         Run(Console, "OnKeyUp", New KeyEventArgs(Keys.Return))
 
-        Assert.Equal({"e,15", "Pronunciation,15,20"}, File.ReadAllText(Work & "\sol.hen").Split({vbCrLf}, 0).Skip(9).Take(2))
-        Assert.Contains(vbCrLf & Exercise & ",15" & vbCrLf, File.ReadAllText(ClassFolder & "Alice Martin\do.hen"))
-        Assert.Equal("15", Console.Label_Mark.Text)
+        Assert.Equal({"e,B+", "Pronunciation,B+,"}, File.ReadAllText(Work & "\sol.hen").Split({vbCrLf}, 0).Skip(9).Take(2))
+        Assert.Contains(vbCrLf & Exercise & ",B+" & vbCrLf, File.ReadAllText(ClassFolder & "Alice Martin\do.hen"))
+        Assert.Equal("B+", Console.Label_Mark.Text)
         Dim Listed As String = Nothing
         WhenShown(Viewer, Sub()
                               Listed = Viewer.ListView_Exercises.Items(0).SubItems(1).Text
@@ -85,7 +89,7 @@ Public Class MarkingTests
                           End Sub)
         Run(Console, "ShowExercises")
         RemoveHandler Dialogue.VisibleChanged, Warn
-        Assert.Equal({"15", "15"}, {Listed, Take.Items(0).SubItems(1).Text})
+        Assert.Equal({"B+", "B+"}, {Listed, Take.Items(0).SubItems(1).Text})
         Assert.Empty(Warnings)
     End Sub
 

@@ -13,6 +13,14 @@ Public Class Module1Tests
         Assert.Equal((Year - 2) & "_" & ((Year - 1) Mod 100).ToString("00"), GetLastYear())
     End Sub
 
+    ' The editors ask again until a whole number is typed; text is no number.
+    <Fact>
+    Public Sub OnlyWholeNumbersAreWhole()
+        Assert.True(IsWhole("3"))
+        Assert.False(IsWhole("2.5"))
+        Assert.False(IsWhole("abc"))
+    End Sub
+
     <Fact>
     Public Sub SecondsAreShownAsMinutesAndSeconds()
         Assert.Equal("02:05", SecondsToMinSec(125))
