@@ -142,7 +142,7 @@ Partial Public Class Start
         Dim Ar() As String = TextBox_Help.Text.Split("§"c)
         Dim txt As String
         If DefaultLanguage = "FRANÇAIS" Then txt = Ar(0) Else If DefaultLanguage = "ITALIANO" Then txt = Ar(2) Else If DefaultLanguage = "ESPAÑOL" Then txt = Ar(3) Else If DefaultLanguage = "DEUTSCH" Then txt = Ar(4) Else txt = Ar(1)
-        If DefaultLanguage = "ENGLISH_US" Then txt = txt.Replace("mark", "grade")
+        If DefaultLanguage = "ENGLISH_US" Then txt = txt.Replace("mark", "grade").Replace("Mark", "Grade")
         Help.Label_Txt.Text = txt.Trim
         Help.Button_OK.Top = Help.Label_Txt.Height + ScaleUp(30, True)
         Help.Height = Help.Label_Txt.Height + ScaleUp(130, True)

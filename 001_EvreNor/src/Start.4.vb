@@ -29,7 +29,7 @@ Partial Public Class Start
             For Each Folder As String In Directory.GetDirectories(saverep & language & "\" & teacher)
                 UserSelectList.ListBox_UserSelect.Items.Add(Path.GetFileName(Folder))
             Next
-            UserSelectList.Text = GetText(520)
+            UserSelectList.Text = GetText(520).Replace(vbCrLf, " ")
             UserSelectList.ShowDialog()
             Dim Chosen As New List(Of String)(UserSelectList.ListBox_UserSelect.SelectedItems.Cast(Of String))
             UserSelectList.ListBox_UserSelect.SelectionMode = SelectionMode.One
@@ -167,7 +167,7 @@ Partial Public Class Start
             If OpenExercise(FileInDirectory(Home & Ex(2))).Split(",")(1) = "1" Then Licensed = GetText(190)
             Exercise_Viewer.ListView_Exercises2.Items.Add(New ListViewItem({Ex(2), Ex(3), Licensed.Replace("&", ""), Ex(4)}))
         Next
-        Exercise_Viewer.Text = GetText(520)
+        Exercise_Viewer.Text = GetText(520).Replace(vbCrLf, " ")
         Exercise_Viewer.Width = ScaleUp(1022)
         Exercise_Viewer.Height = ScaleUp(500, True)
         Exercise_Viewer.Panel_Imports.Show()
