@@ -309,7 +309,7 @@ Partial Public Class Images
             HoldCode = ExName & "|" & CreateDistributionCode(ExName, False, Nothing)
             Total = 0 : R2L = 0 : Dtype = 1 : Previews = 2 : Attempts = 1 : UseLanguage = False
             Dcounter.Text = Previews : Tcounter.Text = Attempts
-            Text = "Médiacours - " & ExName
+            Text = Label_Branelio.Text & " - " & ExName
         End If
         If IsPage Then
             Dim Used As String = ""

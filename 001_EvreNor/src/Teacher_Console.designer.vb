@@ -1342,7 +1342,6 @@ Partial Class Teacher_Console
         Me.KeyPreview = True
         Me.Name = "Teacher_Console"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "Médiacours"
         CType(Me.SoundPlayer, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()

@@ -567,7 +567,7 @@ Partial Public Class Teacher_Console
     ''' The texts of the lists' page (Overlay2) in the interface language.
     ''' </summary>
     Public Sub SetButtons1()
-        Text = "Médiacours - " & language
+        Text = Start.Label_Branelio.Text & " - " & language
         Label_Classes.Text = GetText(437, 0, False)
         Label_ClassList.Text = GetText(440, 0, False)
         Label_USB.Text = GetText(699, 0, False)

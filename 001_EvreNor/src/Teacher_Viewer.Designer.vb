@@ -149,7 +149,6 @@ Partial Class Teacher_Viewer
         Me.Name = "Teacher_Viewer"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "Médiacours"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
