@@ -448,12 +448,12 @@ Partial Class Audio_Video
         Me.QuarterTime.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.QuarterTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.QuarterTime.Location = New System.Drawing.Point(204, 547)
-        Me.QuarterTime.MinimumSize = New System.Drawing.Size(42, 0)
         Me.QuarterTime.Name = "QuarterTime"
         Me.QuarterTime.Size = New System.Drawing.Size(42, 22)
         Me.QuarterTime.TabIndex = 82
         Me.QuarterTime.Text = "1/4"
         Me.QuarterTime.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.QuarterTime.UseCompatibleTextRendering = True
         '
         'HalfTime
         '
@@ -462,12 +462,12 @@ Partial Class Audio_Video
         Me.HalfTime.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.HalfTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.HalfTime.Location = New System.Drawing.Point(370, 547)
-        Me.HalfTime.MinimumSize = New System.Drawing.Size(42, 0)
         Me.HalfTime.Name = "HalfTime"
         Me.HalfTime.Size = New System.Drawing.Size(42, 22)
         Me.HalfTime.TabIndex = 83
         Me.HalfTime.Text = "1/2"
         Me.HalfTime.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.HalfTime.UseCompatibleTextRendering = True
         '
         'ThreeQuarterTime
         '
@@ -481,6 +481,7 @@ Partial Class Audio_Video
         Me.ThreeQuarterTime.TabIndex = 84
         Me.ThreeQuarterTime.Text = "3/4"
         Me.ThreeQuarterTime.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ThreeQuarterTime.UseCompatibleTextRendering = True
         '
         'FullTime
         '
@@ -489,12 +490,12 @@ Partial Class Audio_Video
         Me.FullTime.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.FullTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FullTime.Location = New System.Drawing.Point(697, 547)
-        Me.FullTime.MinimumSize = New System.Drawing.Size(42, 0)
         Me.FullTime.Name = "FullTime"
         Me.FullTime.Size = New System.Drawing.Size(42, 22)
         Me.FullTime.TabIndex = 85
         Me.FullTime.Text = "1"
         Me.FullTime.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.FullTime.UseCompatibleTextRendering = True
         '
         'Label_Seconds
         '
@@ -548,6 +549,7 @@ Partial Class Audio_Video
         Me.CountDown.TabIndex = 127
         Me.CountDown.Text = "0"
         Me.CountDown.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.CountDown.UseCompatibleTextRendering = True
         '
         'Ready
         '
@@ -627,6 +629,7 @@ Partial Class Audio_Video
         Me.Label_Record.Size = New System.Drawing.Size(193, 29)
         Me.Label_Record.TabIndex = 125
         Me.Label_Record.Text = "Enregistrement !"
+        Me.Label_Record.UseCompatibleTextRendering = True
         Me.Label_Record.Visible = False
         '
         'Label_Record_Shadow
@@ -1089,6 +1092,7 @@ Partial Class Audio_Video
         Me.Label_Actions.TabIndex = 197
         Me.Label_Actions.Text = "Appuyez sur la touche Ctrl pendant la lecture du fichier média pour ajouter une ac" & _
             "tion."
+        Me.Label_Actions.UseCompatibleTextRendering = True
         Me.Label_Actions.Visible = False
         '
         'Label_ActionsShadow
@@ -1892,6 +1896,7 @@ Partial Class Audio_Video
         Me.Label1.Padding = New System.Windows.Forms.Padding(3)
         Me.Label1.Size = New System.Drawing.Size(414, 35)
         Me.Label1.TabIndex = 19
+        Me.Label1.UseCompatibleTextRendering = True
         Me.Label1.Visible = False
         '
         'Button_Base

@@ -420,6 +420,7 @@ Partial Class Exercise_Viewer
         Me.Label_Imports.Size = New System.Drawing.Size(986, 44)
         Me.Label_Imports.TabIndex = 5
         Me.Label_Imports.Text = resources.GetString("Label_Imports.Text")
+        Me.Label_Imports.UseCompatibleTextRendering = True
         '
         'ListView_Exercises2
         '

@@ -376,6 +376,7 @@ Public Class Exercise_Viewer
             TheLanguages = ArrayLanguages(1)
         End If
         Label_Explanation.Text = TheLanguages
+        Label_Explanation.MinimumSize = New Size(Label_Explanation.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
         Button_Cancel.Text = GetText(334)
         Button_Images.Text = GetText(274).ToUpper & " " & GetText(697)
         Label_ExType.Text = GetText(210)

@@ -358,10 +358,10 @@ Partial Public Class Images
     ''' <summary>
     ''' Shows the picture of item Nombre at its stored size (field 1 "W,H", unscaled), or at its
     ''' own size made to fit the 455 x 600 frame of Bigger_Click. The file is read through memory
-    ''' so that it is not held open.
+    ''' so that it is not held open, into a Bitmap, which Mono paints for a JPEG too.
     ''' </summary>
     Public Sub ShowPicture()
-        PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FilesHome & Pdetails(Nombre - 1, 0))))
+        PictureBox1.Image = New Bitmap(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FilesHome & Pdetails(Nombre - 1, 0)))))
         Dim Size() As String = Split(Pdetails(Nombre - 1, 1), ",")
         If Size.Length = 2 Then
             PictureBox1.Width = Size(0) * ScaleW

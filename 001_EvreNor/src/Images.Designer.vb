@@ -2511,6 +2511,7 @@ Partial Class Images
         Me.Label_AttemptsNo.TabIndex = 80
         Me.Label_AttemptsNo.Text = "Tentatives"
         Me.Label_AttemptsNo.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_AttemptsNo.UseCompatibleTextRendering = True
         '
         'Label_PreviewsNo
         '
@@ -2526,6 +2527,7 @@ Partial Class Images
         Me.Label_PreviewsNo.TabIndex = 79
         Me.Label_PreviewsNo.Text = "Découvertes"
         Me.Label_PreviewsNo.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_PreviewsNo.UseCompatibleTextRendering = True
         '
         'Line_Toolbase
         '
@@ -2736,6 +2738,7 @@ Partial Class Images
         Me.Label1.Padding = New System.Windows.Forms.Padding(3)
         Me.Label1.Size = New System.Drawing.Size(414, 35)
         Me.Label1.TabIndex = 19
+        Me.Label1.UseCompatibleTextRendering = True
         Me.Label1.Visible = False
         '
         'Button_Base

@@ -63,7 +63,7 @@ Partial Public Class MoveObjects
         Button_Earlier1FO.Text = " -  " & GetText(365)
         Button_Later10FO.Text = "+ + " & GetText(366)
         Button_Later1FO.Text = " +  " & GetText(366)
-        Label_TitleFO.Text = GetText(320)
+        Label_TitleFO.Text = GetText(370)
 
         Label_Attempts.Text = GetText(347)
         Button_NoLimit.Text = GetText(234)

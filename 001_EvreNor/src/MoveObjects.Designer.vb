@@ -111,6 +111,7 @@ Partial Class MoveObjects
         Me.Time_DisplayMR.TabIndex = 15
         Me.Time_DisplayMR.Text = "00,00 secondes"
         Me.Time_DisplayMR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Time_DisplayMR.UseCompatibleTextRendering = True
         '
         'Label_TitleMR
         '
@@ -125,6 +126,7 @@ Partial Class MoveObjects
         Me.Label_TitleMR.TabIndex = 14
         Me.Label_TitleMR.Text = "Position approximative de l'enregistrement :"
         Me.Label_TitleMR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_TitleMR.UseCompatibleTextRendering = True
         '
         'Button_Later1MR
         '
@@ -243,6 +245,7 @@ Partial Class MoveObjects
         Me.Label_TitleZB.TabIndex = 22
         Me.Label_TitleZB.Text = "Fin approximative de la zone :"
         Me.Label_TitleZB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_TitleZB.UseCompatibleTextRendering = True
         '
         'Time_DisplayZB
         '
@@ -257,6 +260,7 @@ Partial Class MoveObjects
         Me.Time_DisplayZB.TabIndex = 20
         Me.Time_DisplayZB.Text = "00,00 secondes"
         Me.Time_DisplayZB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Time_DisplayZB.UseCompatibleTextRendering = True
         '
         'Button_Later1ZB
         '
@@ -335,6 +339,7 @@ Partial Class MoveObjects
         Me.Time_DisplayZF.TabIndex = 15
         Me.Time_DisplayZF.Text = "00,00 secondes"
         Me.Time_DisplayZF.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Time_DisplayZF.UseCompatibleTextRendering = True
         '
         'Label_TitleZF
         '
@@ -349,6 +354,7 @@ Partial Class MoveObjects
         Me.Label_TitleZF.TabIndex = 14
         Me.Label_TitleZF.Text = "Début approximatif de la zone :"
         Me.Label_TitleZF.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_TitleZF.UseCompatibleTextRendering = True
         '
         'Button_Later1ZF
         '
@@ -516,6 +522,7 @@ Partial Class MoveObjects
         Me.Attempts_Display.Size = New System.Drawing.Size(21, 23)
         Me.Attempts_Display.TabIndex = 24
         Me.Attempts_Display.Text = "2"
+        Me.Attempts_Display.UseCompatibleTextRendering = True
         '
         'Label_Attempts
         '
@@ -530,6 +537,7 @@ Partial Class MoveObjects
         Me.Label_Attempts.TabIndex = 23
         Me.Label_Attempts.Text = "Tentatives :"
         Me.Label_Attempts.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_Attempts.UseCompatibleTextRendering = True
         '
         'Label_TitleFO
         '
@@ -544,6 +552,7 @@ Partial Class MoveObjects
         Me.Label_TitleFO.TabIndex = 22
         Me.Label_TitleFO.Text = "Position approximative de la pause :"
         Me.Label_TitleFO.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_TitleFO.UseCompatibleTextRendering = True
         '
         'Time_DisplayFO
         '
@@ -558,6 +567,7 @@ Partial Class MoveObjects
         Me.Time_DisplayFO.TabIndex = 20
         Me.Time_DisplayFO.Text = "00,00 secondes"
         Me.Time_DisplayFO.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Time_DisplayFO.UseCompatibleTextRendering = True
         '
         'Button_Later1FO
         '
@@ -636,6 +646,7 @@ Partial Class MoveObjects
         Me.Duration_Display.TabIndex = 15
         Me.Duration_Display.Text = "sans limite"
         Me.Duration_Display.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Duration_Display.UseCompatibleTextRendering = True
         '
         'Label_Title_Duration
         '
@@ -650,6 +661,7 @@ Partial Class MoveObjects
         Me.Label_Title_Duration.TabIndex = 14
         Me.Label_Title_Duration.Text = "Durée de la pause :"
         Me.Label_Title_Duration.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_Title_Duration.UseCompatibleTextRendering = True
         '
         'Button_Less0_5PA
         '

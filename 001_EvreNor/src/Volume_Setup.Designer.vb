@@ -354,6 +354,7 @@ Partial Class Volume_Setup
         Me.Label_Selection.Size = New System.Drawing.Size(85, 15)
         Me.Label_Selection.TabIndex = 118
         Me.Label_Selection.Text = "Label_Selection"
+        Me.Label_Selection.UseCompatibleTextRendering = True
         Me.Label_Selection.Visible = False
         '
         'Panel_Inputs
@@ -599,6 +600,7 @@ Partial Class Volume_Setup
         Me.Label_Device.Size = New System.Drawing.Size(75, 15)
         Me.Label_Device.TabIndex = 132
         Me.Label_Device.Text = "Label_Device"
+        Me.Label_Device.UseCompatibleTextRendering = True
         Me.Label_Device.Visible = False
         '
         'Label_DeviceToSelect

@@ -132,6 +132,7 @@ Public Class Start_Form
             Button_Install.Text = "Install"
             Button_Quit.Text = "Quit"
         End If
+        Label_Install.MinimumSize = New Size(Label_Install.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
 
         ' Centrage exacte //
         Dim intmyTop As Double

@@ -66,27 +66,33 @@ Public Class ImagesTests
         Assert.Equal({"http://example.org/dogs", "00:45"}, {Editor.nom2.Text, Editor.rec2.Text})
     End Sub
 
-    ' Item 1 has a second for each phase: the run opens the doors on each phase in turn, records the
-    ' limited recording phase, and gives the editor back at the end of the list.
+    ' Item 1, a JPEG picture, has a second for each phase: the run shows it on screen, opens the doors
+    ' on each phase in turn, records the limited recording phase, and gives the editor back at the end
+    ' of the list.
     <Fact>
     Public Sub AnExerciseRunGoesThroughThePhasesOfItsItem()
         Dim Runner As Images = Instance(Of Images)()
         Dim Folder As String = saverep.TrimEnd("\"c) & "/ENGLISH/Ann Lee/Run"
         Directory.CreateDirectory(Folder)
         Using Picture As New Bitmap(40, 30)
-            Picture.Save(Folder & "/cat.png")
+            Graphics.FromImage(Picture).Clear(Color.Red)
+            Picture.Save(Folder & "/cat.jpg", Imaging.ImageFormat.Jpeg)
         End Using
-        Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.png,,,1,1,1,Look.,Speak.,Write."}))
+        Runner.LoadFile(String.Join(vbLf, {"#File NewProperties ENGLISH", "images", "1", "Run", "Ann Lee", "1", "2", "1", "#Pdetails,x", "cat.jpg,,,1,1,1,Look.,Speak.,Write."}))
         Runner.Show()
         Runner.Timer_Counter.Interval = 50
         Dim Phases As New List(Of String)
+        Dim Shot As New Bitmap(1, 1)
         Runner.Button_Start2.PerformClick()
         Dim Ends As Date = Now.AddSeconds(30)
         Do Until Runner.Buttons1.Visible Or Now > Ends
             Application.DoEvents()
             If Runner.DoorsAndTextDisplay.Visible AndAlso Not Phases.Contains(Runner.PhaseDisplay.Text) Then Phases.Add(Runner.PhaseDisplay.Text)
+            ' What the screen shows in the middle of the picture.
+            If Runner.PictureBox1.Visible And Phases.Count = 1 Then Runner.Refresh() : Graphics.FromImage(Shot).CopyFromScreen(Runner.PictureBox1.PointToScreen(New Point(Runner.PictureBox1.Width \ 2, Runner.PictureBox1.Height \ 2)), Point.Empty, Shot.Size)
         Loop
         Assert.Equal({"IMAGE 1 - Observation", "IMAGE 1 - Recording", "IMAGE 1 - Writing"}, Phases)
+        Assert.InRange(Shot.GetPixel(0, 0).R - Shot.GetPixel(0, 0).G, 200, 255)
         Assert.True(File.Exists(saverep & Temp & ".wav"))
     End Sub
 End Class
