@@ -53,9 +53,7 @@ Partial Public Class Audio_Video
         ' The second field of the "Name;id" entry is a text number, so it must parse with CInt.
         Instrtxt = GetText(CInt(Instrtxt), 1, False)
 
-        Instructions.MinimumSize = New Size(0, Instructions.MinimumSize.Height)
-        Instructions.Text = Instrtxt
-        Instructions.MinimumSize = New Size(Instructions.Width, Instructions.MinimumSize.Height) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Instructions, Instrtxt)
         Instructions.Top = TopPos
         If ToLeft = False Then
             Instructions.Left = LeftPos
@@ -113,8 +111,7 @@ Partial Public Class Audio_Video
             If IsVideo = True Then Me.Text = "Ixnelin - " & GetText(144, 0, False) Else Me.Text = "Ixnelin - " & GetText(143, 0, False)
         End If
 
-        Label_Actions.Text = GetText(12, 0, False)
-        Label_Actions.MinimumSize = New Size(Label_Actions.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Label_Actions, GetText(12, 0, False))
         Label_SetLength.Text = GetText(100, 0, False)
         Label_Seconds.Text = GetText(413, 0, False)
         Label_System.Text = GetText(244, 0, False)

@@ -230,9 +230,7 @@ Partial Public Class Audio_Video
 
     Private Sub ShowInstructions3(ByVal txt As String, ByVal TopPos As Integer, ByVal LeftPos As Integer)
         InstMax(200)
-        Instructions.MinimumSize = New Size(0, Instructions.MinimumSize.Height)
-        Instructions.Text = txt
-        Instructions.MinimumSize = New Size(Instructions.Width, Instructions.MinimumSize.Height) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Instructions, txt)
 
         'Check if the text will show under the screen
         Instructions.Top = TopPos
@@ -270,9 +268,7 @@ Partial Public Class Audio_Video
             Instructions.BackColor = Color.White
         End If
 
-        Instructions.MinimumSize = New Size(0, Instructions.MinimumSize.Height)
-        Instructions.Text = txt
-        Instructions.MinimumSize = New Size(Instructions.Width, Instructions.MinimumSize.Height) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Instructions, txt)
         ' This position is fixed and not scaled.
         Dim MyPos As New System.Drawing.Point(365, 500)
         Instructions.Location = MyPos

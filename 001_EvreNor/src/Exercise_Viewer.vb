@@ -375,8 +375,7 @@ Public Class Exercise_Viewer
         Else
             TheLanguages = ArrayLanguages(1)
         End If
-        Label_Explanation.Text = TheLanguages
-        Label_Explanation.MinimumSize = New Size(Label_Explanation.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Label_Explanation, TheLanguages)
         Button_Cancel.Text = GetText(334)
         Button_Images.Text = GetText(274).ToUpper & " " & GetText(697)
         Label_ExType.Text = GetText(210)

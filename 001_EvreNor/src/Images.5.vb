@@ -50,9 +50,7 @@ Partial Public Class Images
     End Sub
     Private Sub ShowInstructions3(ByVal txt As String, ByVal TopPos As Integer, ByVal LeftPos As Integer)
 
-        Instructions.MinimumSize = New Size(0, Instructions.MinimumSize.Height)
-        Instructions.Text = txt
-        Instructions.MinimumSize = New Size(Instructions.Width, Instructions.MinimumSize.Height) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Instructions, txt)
         Instructions.Top = TopPos
         ' When placed to the left, the box is moved one pixel at a time until its right edge is at
         ' least 10 scaled units short of LeftPos.

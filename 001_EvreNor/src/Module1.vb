@@ -450,6 +450,16 @@ exitdo:
         IsWhole = IsNumeric(Value) AndAlso (Value = Int(Value))
     End Function
 
+    ''' <summary>
+    ''' Gives an AutoSize label its text, wrapped at the width the text takes up to the label's
+    ''' MaximumSize: Mono wraps such a label at its minimum width only.
+    ''' </summary>
+    Public Sub SetWrappedText(ByVal TheLabel As Label, ByVal Text As String)
+        TheLabel.MinimumSize = New Size(0, TheLabel.MinimumSize.Height)
+        TheLabel.Text = Text
+        TheLabel.MinimumSize = New Size(TheLabel.Width, TheLabel.MinimumSize.Height)
+    End Sub
+
     Public Function ShowAsk(ByVal Question As String, Optional ByVal ButtonText2 As String = "", Optional ByVal Answer As String = "", Optional ByVal ShowCheckBox As Boolean = False, Optional ByVal IsPassword As Boolean = False)
         If Dialogue.Visible Then Exit Function
         Dim LabelWidth As Point = New System.Drawing.Point(ScaleUp(255, False), ScaleUp(10000, True))
@@ -457,8 +467,7 @@ exitdo:
         Dialogue.Label1.MaximumSize = LabelWidth
         Dialogue.TextBox1.Show()
         If IsPassword Then Dialogue.TextBox1.PasswordChar = "●"c Else Dialogue.TextBox1.PasswordChar = ""
-        Dialogue.Label1.Text = Question
-        Dialogue.Label1.MinimumSize = New Size(Dialogue.Label1.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Dialogue.Label1, Question)
         If Answer <> Nothing Then Dialogue.TextBox1.Text = Answer
         Dialogue.Button1.Text = "&OK"
         Dialogue.Button2.Show()
@@ -553,8 +562,7 @@ exitdo:
         Dim ButtonsLeft As Integer, ButtonsRight As Integer
         Dialogue.TextBox1.Hide()
         Dialogue.Label1.MaximumSize = LabelWidth
-        Dialogue.Label1.Text = Question
-        Dialogue.Label1.MinimumSize = New Size(Dialogue.Label1.Width, 0) ' Mono wraps an AutoSize label at its minimum width only
+        SetWrappedText(Dialogue.Label1, Question)
         If text1 <> Nothing Then
             Dialogue.Button1.Text = text1
         Else
@@ -652,7 +660,6 @@ exitdo:
     Public Sub ResetDialogue()
         Dialogue.TextBox1.Text = Nothing
         Dialogue.Label1.Text = Nothing
-        Dialogue.Label1.MinimumSize = Nothing
         Dialogue.Button1.Text = "&Yes"
         Dialogue.Button1.Width = ScaleUp(75, False)
         Dialogue.Button1.Height = ScaleUp(23, True)
