@@ -16,10 +16,10 @@ Partial Public Class Audio_Video
 
     Sub SaveFile(ByVal NextAction As Byte)
         Dim i, j As Integer
-        Dim ObjectCount As SByte
+        Dim ObjectCount As Integer
         Dim TrimsOnly() As String
         Dim Code As String
-        Dim Control As Byte
+        Dim Control As Integer
         Dim ObjString, SaveText, TrimsLine, Stretch As String
         Dim TextLine() As String
         Dim CharsPerSec As Single
@@ -29,7 +29,7 @@ Partial Public Class Audio_Video
         Dim Left As Integer
         Dim ObjectWidth As Integer
         Dim Forecolour As String
-        Dim StartObject As Byte
+        Dim StartObject As Integer
 
         If ExName = vbNullString Then Exit Sub
         If Button_Help.Visible Then Exit Sub
@@ -505,7 +505,7 @@ Partial Public Class Audio_Video
             WordSplit2 = Words(0).Trim
             ' Two type-1 triggers at the end are removed together but have only one ObjectList
             ' entry. The TriggerTotal > 1 test keeps TriggerTotal - 1 from reaching trigger 0.
-            If TriggerTotal > 1 And GetTrigger(TriggerTotal, 2) = 1 And GetTrigger(TriggerTotal - 1, 2) = 1 Then
+            If TriggerTotal > 1 AndAlso GetTrigger(TriggerTotal, 2) = 1 AndAlso GetTrigger(TriggerTotal - 1, 2) = 1 Then
                 For Count = 1 To 5
                     SetTrigger(TriggerTotal, Count, Nothing)
                     SetTrigger(TriggerTotal - 1, Count, Nothing)
