@@ -148,7 +148,7 @@ Partial Public Class Audio_Video
 
     Private Sub Button_Volume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Volume.Click
         If Volume_Controls.Visible = False Then
-            Button_Reception.Cursor = Cursors.WaitCursor
+            Button_Volume.Cursor = Cursors.WaitCursor
             ' Owner keeps the volume window above this form and minimises it with it.
             Volume_Controls.Owner = Me
             Volume_Controls.BackColor = Button_New.BackColor
@@ -158,6 +158,7 @@ Partial Public Class Audio_Video
                 Volume_Controls.VolPic.BackgroundImage = My.Resources.Volume_Yellow
             End If
             Volume_Controls.Show()
+            Button_Volume.Cursor = Cursors.Hand
         Else
             Volume_Controls.Close()
         End If
@@ -269,7 +270,7 @@ Partial Public Class Audio_Video
             Text = GetText(50, 0, False)
             Text = Text.Replace("$", Attempts)
         End If
-        If Attempts = 1 Or Previews = 1 Then
+        If (InStr(sender.name, "1") > 0 And Previews = 1) Or (InStr(sender.name, "1") = 0 And Attempts = 1) Then
             ' These replacements depend on the exact phrases in the translated text.
             If InStr(ActualLanguage, "ENGLISH") > 0 Then Text = Text.Replace("1 times", "once") Else If ActualLanguage = "ITALIANO" Then Text = Text.Replace("volte", "volta") Else If ActualLanguage = "ESPAÑOL" Then Text = Text.Replace("veces", "vez")
         End If
