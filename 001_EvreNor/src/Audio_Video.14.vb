@@ -656,8 +656,8 @@ Partial Public Class Audio_Video
             Instructions.Hide()
             Instructions_Shadow.Hide()
             MSecs = 0
-            Marker.Left = 70
-            Button_ChangePos.Left = 40
+            Marker.Left = ScaleUp(70)
+            Button_ChangePos.Left = ScaleUp(40)
             ShowButtonHide(True)
             EnableButtons()
             MyStartTime = 0
