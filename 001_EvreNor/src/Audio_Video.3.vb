@@ -22,7 +22,7 @@ Partial Public Class Audio_Video
     ''' <summary>
     ''' -1 stands for unlimited attempts.
     ''' </summary>
-    Dim TimesAllowed As SByte
+    Dim TimesAllowed As Integer
 
     Private Sub Action3B(ByVal RecordingLength As Integer)
         ' This recording trigger becomes the last one, so TriggerTotal equals its number.
@@ -355,8 +355,7 @@ Partial Public Class Audio_Video
             If GetTrigger(Counter + 1, 2) = 4 Then
                 Recording = True
                 Dim theCount As String = GetTrigger(Counter + 1, 5)
-                ' An empty count means unlimited attempts (-1). TimesAllowed is an SByte, so a
-                ' stored count above 127 fails to convert.
+                ' An empty count means unlimited attempts (-1).
                 If theCount = Nothing Then TimesAllowed = -1 Else TimesAllowed = theCount
                 theText = GetTrigger(Counter + 1, 3)
                 If theText <> Nothing Then
