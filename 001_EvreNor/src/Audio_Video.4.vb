@@ -494,7 +494,7 @@ Partial Public Class Audio_Video
             ' The browser player takes milliseconds, whereas the ActiveX player takes seconds.
             MyPos = EndPos - 2000
             Marker.Left = PositionFromTime(MyPos)
-            Button_ChangePos.Left = MyPos - ScaleUp(30, False)
+            Button_ChangePos.Left = Marker.Left - ScaleUp(30, False)
             BrowserExecute("tbfunction_htmlVideoControl('screen', 'seek', " & MyPos & ");" & _
                 "tbfunction_htmlVideoControl('screen', 'pause')")
         End If
@@ -637,6 +637,7 @@ Partial Public Class Audio_Video
             S = TotalLength - 20000
             If MSecs >= S Then    'last 20 seconds
                 MSecs = S
+                If IsYT = False Then MyPlayer.Ctlcontrols.currentPosition = MSecs / 1000
                 Marker.Left = PositionFromTime(MSecs)
                 Button_ChangePos.Left = Marker.Left - ScaleUp(30, False)
                 Beep()
@@ -650,6 +651,9 @@ Partial Public Class Audio_Video
         ElseIf SettingMediaEnd = True Then
             If MSecs > TotalLength - 2000 Then  'last 2 seconds
                 MSecs = TotalLength - 2000
+                If IsYT = False Then MyPlayer.Ctlcontrols.currentPosition = MSecs / 1000
+                Marker.Left = PositionFromTime(MSecs)
+                Button_ChangePos.Left = Marker.Left - ScaleUp(30, False)
                 Beep()
             End If
         End If
