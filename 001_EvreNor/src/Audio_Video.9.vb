@@ -28,7 +28,7 @@ Partial Public Class Audio_Video
             MoveObjects.Button_NoLimit.Hide()
         End If
         If ShowTimes = True Then
-            MoveObjects.Button_CounterUp.Show()
+            MoveObjects.Button_AttemptsLimit.Show()
             ' Time_DisplayFO sits higher when the attempt controls are shown, to make room for
             ' them.
             MoveObjects.Time_DisplayFO.Top = ScaleUp(272, True)
