@@ -813,8 +813,8 @@ Partial Class Audio_Video
         'OpenFileDialog2
         '
         Me.OpenFileDialog2.FileName = "*.mp4;*.wmv"
-        Me.OpenFileDialog2.Filter = "Fichiers vidéo (*.mp4;*.wmv;*.mpg;*.avi;*.mts,*.flv)|*.mp4;*.wmv;*.mpg;*.avi;*.m" & _
-            "ts,*.flv|Tous les fichiers (*.*)|*.*"
+        Me.OpenFileDialog2.Filter = "Fichiers vidéo (*.mp4;*.wmv;*.mpg;*.avi;*.mts;*.flv)|*.mp4;*.wmv;*.mpg;*.avi;*.m" & _
+            "ts;*.flv|Tous les fichiers (*.*)|*.*"
         Me.OpenFileDialog2.Title = """Cliquez sur un fichier vidéo (MPG, MP4, FLV, MTS, ETC) ..."""
         '
         'SetLength_Shadow
