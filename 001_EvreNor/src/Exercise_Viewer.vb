@@ -143,7 +143,6 @@ Public Class Exercise_Viewer
                             ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "00")
                         End If
                         Item.SubItems(1) = ListViewItemOld
-                        ListView_Exercises.Items(SelectedIndex) = Item
                         ListView_Exercises.Update()
 
                         Sb = New Text.StringBuilder
@@ -177,8 +176,17 @@ Public Class Exercise_Viewer
                             Temp2 = "00"
                             Temp3 = Temp3.Replace("0", Temp2)
                         End If
+                        Sb = New Text.StringBuilder
+                        Sb.Append(Param & vbCrLf)
+                        If Temp2 <> "00" Then
+                            Sb.Append(TheText & ",(" & Temp2 & ")" & vbCrLf)
+                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "(" & Temp2 & ")")
+                        Else
+                            Sb.Append(TheText & ",00" & vbCrLf)
+                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "00")
+                        End If
+                        WriteThisFile(O, Sb.ToString, False)
                         Item.SubItems(1) = ListViewItemOld
-                        ListView_Exercises.Items(SelectedIndex) = Item
                         ListView_Exercises.Update()
                     End If
                     Exit Sub
