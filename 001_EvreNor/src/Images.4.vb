@@ -45,6 +45,7 @@ Partial Public Class Images
         Volume_Controls.BackColor = Me.BackColor
         Volume_Controls.VolPic.BackgroundImage = My.Resources.Volume_Green
         Volume_Controls.Show()
+        Button_Volume.Cursor = Cursors.Hand
     End Sub
 
     Private Sub Button_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_New.Click
@@ -196,7 +197,7 @@ Partial Public Class Images
                 If SoundPlayer.playState = 3 Then SoundPlayer.Ctlcontrols.stop()
 
                 Dim Answer As String
-                If WebTool.Visible Then
+                If Not WebTool.Visible Then
                     Answer = ShowRequest(GetText(377, , False), "&OK", GetText(334, , False))
                 Else
                     Answer = ShowRequest(GetText(377, , False), "&OK", GetText(334, , False), , , 2)
