@@ -20,8 +20,8 @@ Partial Public Class Images
             theText = theText.Replace("$", CStr(Attempts))
         End If
 
-        ' The singular wording is used when either counter is 1, whichever counter the text holds.
-        If Attempts = 1 Or Previews = 1 Then
+        ' The singular wording is used when the counter the text holds is 1.
+        If (InStr(sender.name, "1") > 0 And Previews = 1) Or (InStr(sender.name, "1") = 0 And Attempts = 1) Then
             If InStr(theLang, "ENGLISH") > 0 Then
                 theText = theText.Replace("1 times", "once")
             Else
@@ -45,7 +45,7 @@ Partial Public Class Images
         ' Cleared so ShowInstructions3 places the tip at the given left position without shifting
         ' it.
         ToLeft = False
-        ShowInstructions3(theText, ScaleUp(HorizontalPosition, True), sender.Left + ScaleUp(100, False))
+        ShowInstructions3(theText, HorizontalPosition, sender.Left + ScaleUp(100, False))
 
     End Sub
     Private Sub ShowInstructions3(ByVal txt As String, ByVal TopPos As Integer, ByVal LeftPos As Integer)
