@@ -1725,7 +1725,7 @@ Partial Class Images
         Me.obs2.ReadOnly = True
         Me.obs2.Size = New System.Drawing.Size(36, 20)
         Me.obs2.TabIndex = 16
-        Me.obs2.Text = "20:30"
+        Me.obs2.Text = "00:30"
         Me.obs2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Group3
@@ -2327,6 +2327,7 @@ Partial Class Images
         Me.nom10.Cursor = System.Windows.Forms.Cursors.Hand
         Me.nom10.Location = New System.Drawing.Point(47, 17)
         Me.nom10.Name = "nom10"
+        Me.nom10.ReadOnly = True
         Me.nom10.Size = New System.Drawing.Size(126, 20)
         Me.nom10.TabIndex = 21
         '
