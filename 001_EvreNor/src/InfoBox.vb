@@ -34,6 +34,8 @@ Public Class InfoBox
             ' stays False.
             Application.UseWaitCursor = False
             Exit Sub
+        Finally
+            p.Dispose()
         End Try
 
         ' The designer sets the interval to 5000 ms, so the wait cursor is cleared about 5 seconds
