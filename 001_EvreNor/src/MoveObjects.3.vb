@@ -213,6 +213,7 @@ Partial Public Class MoveObjects
     End Sub
 
     Private Sub StartTimer_Counter()
+        ChangePause = False
         CounterValue = Attempts_Display.Text
 
         Timer_Counter.Enabled = True
@@ -595,11 +596,11 @@ Partial Public Class MoveObjects
     End Sub
 
     ''' <summary>
-    ''' Both boxes pass focus to Button_CounterUp3, so their text cannot be typed into and only the
-    ''' arrows change them.
+    ''' Both boxes pass focus to Button_CounterUp3, or to Button_CounterUp2 when it cannot take
+    ''' focus, so their text cannot be typed into and only the arrows change them.
     ''' </summary>
     Private Sub Shared_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tcounter.GotFocus, Dcounter.GotFocus
-        Button_CounterUp3.Focus()
+        If Not Button_CounterUp3.Focus() Then Button_CounterUp2.Focus()
     End Sub
 
 End Class
