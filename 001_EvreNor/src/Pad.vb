@@ -97,15 +97,15 @@ Public Class Pad
     ''' <summary>
     ''' R2L is 0 for left-to-right, and 1 or 2 for right-to-left. Pad_Load applies 2 in every mode
     ''' but applies 1 only on the Teacher_Console or when ActionCode is non-zero. When
-    ''' Teacher_Console is visible both menu items set R2L to 1 without asking, so the box ends
-    ''' right-to-left.
+    ''' Teacher_Console is visible the left-to-right item sets R2L to 0 and the right-to-left item
+    ''' sets it to 1, without asking.
     ''' </summary>
     Private Sub LeftRight_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LeftRight.Click
         Dim Result As String
         If Not Teacher_Console.Visible Then
             If R2L > 0 Then
                 If DefaultLanguage = "ESPAÑOL" Then
-                    Result = ShowRequest("¿" & GetText(9) & " " & GetText(696) & " " & GetText(59) & GetText(492), GetText(190), GetText(180))
+                    Result = ShowRequest("¿" & GetText(9) & " " & GetText(696) & " " & GetText(59) & GetText(492), GetText(9), GetText(59))
                 Else
                     Result = ShowRequest(GetText(59) & " " & GetText(696) & " " & GetText(9) & GetText(492), GetText(9), GetText(59))
                 End If
@@ -126,7 +126,7 @@ Public Class Pad
                 End If
             End If
         Else
-            R2L = 1
+            R2L = 0
         End If
         If R2L > 0 Then
             RichTextBox1.RightToLeft = RightToLeft.Yes
@@ -397,6 +397,8 @@ Public Class Pad
                 Question = GetText(313)
                 Result = ShowRequest(Question, GetText(190), GetText(180))
                 If Not Result = GetText(190) Then
+                    Opacity = 1
+                    e.Cancel = True
                     RichTextBox1.Focus()
                     Exit Sub
                 End If
@@ -445,8 +447,8 @@ Public Class Pad
                         teacher2 = tempArray(1)
                         teacher2 = teacher2.Trim
                         teacher2 = teacher2.Chars(0)
-                        If InStr(teacher2, "-") > 0 Then
-                            tempArray = teacher2.Split("-")
+                        If InStr(tempArray(1), "-") > 0 Then
+                            tempArray = tempArray(1).Split("-")
                             teacher3 = tempArray(1)
                             teacher3 = teacher3.Chars(0)
                             teacher3 = "-" & teacher3
