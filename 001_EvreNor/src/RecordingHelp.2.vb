@@ -135,6 +135,7 @@ Partial Public Class RecordingHelp
         Volume_Setup.ListBox_DestLines.Show()
         Volume_Setup.Label_Box1.Show()
         Volume_Setup.Label_Box2.Show()
+        Volume_Setup.Label_DeviceToSelect.Show()
         Volume_Setup.Label_Instructions2.Hide()
         Volume_Setup.Button_Examples.Show()
         Volume_Setup.Button_Fail.Show()
