@@ -144,6 +144,7 @@ Partial Public Class Start
             Dim dr As DriveInfo
             Dim Partition_Found As Boolean
             Dim Folder_Found As Boolean
+            Dim Folder_Drive As String = Nothing
             For Each dr In allMyDrives
                 ' Under Linux a removable drive is mounted under /media or /run/media, and Mono
                 ' reports it as fixed.
@@ -154,12 +155,13 @@ Partial Public Class Start
                         Try
                             Partition_Found = True
                             'get volume label
+                            label = Nothing
                             If dr.VolumeLabel <> Nothing Then
                                 label = dr.VolumeLabel
                             End If
-                            ' After the loop, Drive_Name holds the last qualifying drive, and that
-                            ' is the letter shown in the prompt when no Branelio folder is
-                            ' found.
+                            ' After the loop, Drive_Name holds the first drive with a Branelio folder,
+                            ' or else the last qualifying drive, and that is the letter shown in the
+                            ' prompt when no Branelio folder is found.
                             Drive_Name = dr.Name
                             ' Keeps the root with its separator, e.g. "E:\" or "/media/u/KEY/",
                             ' because later paths append "Branelio" directly after it.
@@ -171,6 +173,9 @@ Partial Public Class Start
                             End If
 
                             If System.IO.Directory.Exists(Drive_Name & "Branelio") Then
+                                If Folder_Found = False Then
+                                    Folder_Drive = Drive_Name
+                                End If
                                 Folder_Found = True
                             End If
                         Catch ex As Exception
@@ -178,6 +183,9 @@ Partial Public Class Start
                     End If
                 End If
             Next
+            If Folder_Found = True Then
+                Drive_Name = Folder_Drive
+            End If
 
             'if no Drive is found
             If Partition_Found = False Then
