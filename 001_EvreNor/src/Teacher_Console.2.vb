@@ -48,6 +48,9 @@ Partial Public Class Teacher_Console
             End If
 
         ElseIf Provenance = 1 Then 'From Portable
+            If Busy = True Then
+                Exit Sub
+            End If
             Dim tmp As String
             Dim tmp2 As String
             Dim tmp3 As String
@@ -304,9 +307,9 @@ Partial Public Class Teacher_Console
             If TestNote <> vbNullString Then
                 LinesList = TestNote.Split(Chr(13))
                 For j = 0 To LinesList.Length - 1
-                    ' The mark is the second field of the first line containing "folder,". For
+                    ' The mark is the second field of the first line starting with "folder,". For
                     ' example, "Ex1, 12.5" gives R = "12.5".
-                    If InStr(LinesList(j).Trim, TheFolder & ",") > 0 Then
+                    If LinesList(j).Trim.StartsWith(TheFolder & ",", StringComparison.Ordinal) Then
                         tmp3 = LinesList(j).Trim.Split(",")
                         R = tmp3(1).Trim
                         ' IsNote records that at least one real mark exists, meaning one that is
@@ -356,10 +359,10 @@ Partial Public Class Teacher_Console
                 End If
                 ' "00" is left as it is, and a whole number gains ".0". For example, "12" becomes
                 ' "12.0" so it can match the form of test2.
-                If response <> "00" And InStr(response, ".") <= 0 Then
+                If response <> "00" And InStr(response, ".") <= 0 And InStr(response, "(") <= 0 Then
                     response = response & ".0"
                 End If
-                If response = "0" And IsNote Then
+                If response = "0.0" And IsNote Then
                     ShowRequest(GetText(538, 0, False), "&OK", "", "", False, 0)
                 ElseIf response <> vbNullString Then
                     ' These stored values all count as a total of 0.0 when compared with the
@@ -369,7 +372,7 @@ Partial Public Class Teacher_Console
                     End If
                     If test2 <> response Then
                         ' When the totals differ, the message shows the do.hen path.
-                        ShowRequest(saverep & language & "\" & CurrentYear & "\" & SelectedClass & "\" & Student & "\do.hen" & vbCrLf & GetText(538, 0, False), "", "", "", False, 0)
+                        ShowRequest(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & SelectedClass & "\" & Student & "\do.hen" & vbCrLf & GetText(538, 0, False), "", "", "", False, 0)
                     End If
                 End If
             Else
