@@ -228,8 +228,9 @@ Partial Public Class Teacher_Console
         Dim file As String
         If TaskNo = 1 Then
             ' After a renamed copy, the .jrd file inside the new folder is rewritten for its
-            ' target location: 2 for personal storage, 1 for USB.
-            If Name2 <> Nothing Then
+            ' target location: 2 for personal storage, 1 for USB. After a failed copy the lists
+            ' are only read again.
+            If Name2 <> Nothing And e.Error Is Nothing Then
                 file = saverep & language & "\" & teacher & "\" & Name2 & "\" & FileOut & ".jrd"
                 RewriteFile(file, 2)
             Else
@@ -238,7 +239,7 @@ Partial Public Class Teacher_Console
                 ListBox_Perso.Cursor = Cursors.Hand
             End If
         ElseIf TaskNo = 2 Then
-            If Name2 <> Nothing Then
+            If Name2 <> Nothing And e.Error Is Nothing Then
                 file = Drive_Name & "Branelio\" & teacher & "\" & language & "\preps\" & Name2 & "\" & FileOut & ".jrd"
                 RewriteFile(file, 1)
             Else
