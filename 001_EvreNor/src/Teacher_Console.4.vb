@@ -132,6 +132,7 @@ Partial Public Class Teacher_Console
                         Dim Zeyn As Boolean = False
 
                         Dim Line As String = Lines(PP).Trim
+                        If Line.IndexOf(",") < 0 Then Continue For
 
                         ' Each grade line must hold "label,result". A line without a comma has no
                         ' LL(1).
@@ -162,7 +163,7 @@ Partial Public Class Teacher_Console
                         ' letter, German and US conversions.
                         If GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then
                             Result = Result.Replace(".", TheSeparator)
-                            J = J + Result
+                            If Not Result = Nothing Then J = J + Result
 
                         ElseIf GradeSystem = 2 Then
                             J = J + LetterToNumber(Result.Trim("(", ")"))
@@ -374,12 +375,12 @@ Partial Public Class Teacher_Console
                 FinDeLigne = MyStudents(WWW).Trim
                 FinDeLigne = Path.GetFileName(FinDeLigne)
 
-                ' The shortened name is also the one used to build the file path below.
+                ' The shortened name is only shown. The file path below uses the full folder name.
                 If FinDeLigne.Length > 56 Then FinDeLigne = FinDeLigne.Substring(0, 54)
 
                 Dim zeyn As Boolean = False
 
-                Dim Tx As String = ReadThisFile(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & SelectedClass & "\" & FinDeLigne & "\do.hen", False)
+                Dim Tx As String = ReadThisFile(Drive_Name & "Branelio\" & teacher & "\" & language & "\" & CurrentYear & "\" & SelectedClass & "\" & Path.GetFileName(MyStudents(WWW).Trim) & "\do.hen", False)
 
                 Dim LL() As String
 
@@ -390,14 +391,14 @@ Partial Public Class Teacher_Console
                     Dim J As Double = 0
                     Dim AA As Integer = 0
 
-                    ' Blank lines are skipped and not counted. A result is added as it is in the
+                    ' Blank or comma-less lines are skipped and not counted. A result is added as it is in the
                     ' numeric systems, and as its grade's place in the others; a reset mark "(F)"
                     ' counts as its grade.
                     For c = 1 To LL.Length - 1
 
                         SVA = LL(c).Trim
 
-                        If Not SVA = Nothing Then
+                        If InStr(SVA, ",") > 0 Then
 
                             Dim CCC() As String = SVA.Split(",")
                             Dim TT As String = CCC(1).Trim("(", ")")
@@ -430,7 +431,9 @@ Partial Public Class Teacher_Console
                     ' and a NaN average, not an exception.
                     Moyenne = J / AA
 
-                    If GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then
+                    If AA = 0 Then
+                        zeyn = True
+                    ElseIf GradeSystem = 1 Or GradeSystem = 3 Or GradeSystem = 5 Then
                         If Moyenne < 10 Then
 
                             MoyText = "0" & Moyenne.ToString("N1")
