@@ -317,12 +317,11 @@ Partial Public Class Teacher_Console
                                 RawInfos = Control1.Text
                                 ' The first character of the total label is skipped. A
                                 ' two-character text yields one digit, and a longer one yields
-                                ' characters 2-3, so "x20" gives 20. Totals above 99 are cut to
-                                ' two digits.
+                                ' all the remaining characters, so "x20" gives 20.
                                 If RawInfos.Length = 2 Then      'Get Total mark for within the block...
                                     TotalMark = RawInfos.Substring(1, 1)
                                 Else
-                                    TotalMark = RawInfos.Substring(1, 2)
+                                    TotalMark = RawInfos.Substring(1)
                                 End If
                             End If
                         Next
@@ -383,8 +382,16 @@ Partial Public Class Teacher_Console
                                 ' With two characters, a sign replaces the sign and a digit
                                 ' replaces the digit. "4+" then "-" gives "4-", and "4+" then "5"
                                 ' gives "5+".
+                                If (FinalCharacter = "+"c And Label_Mark.Text(0) = "6"c) Or (FinalCharacter = "-"c And Label_Mark.Text(0) = "1"c) Then
+                                    Beep()
+                                    Exit Sub
+                                End If
                                 Label_Mark.Text = Label_Mark.Text(0) & FinalCharacter
                             Else
+                                If (FinalNumber = 6 And Label_Mark.Text(1) = "+"c) Or (FinalNumber = 1 And Label_Mark.Text(1) = "-"c) Then
+                                    Beep()
+                                    Exit Sub
+                                End If
                                 Label_Mark.Text = e.KeyChar & Label_Mark.Text(1)
                             End If
                         End If
