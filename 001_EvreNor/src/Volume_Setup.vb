@@ -99,6 +99,9 @@ Partial Public Class Volume_Setup
                 ' The window directly above the volume window is closed first, then the volume
                 ' window. Any exception from either close is ignored.
                 VolWindow.WindowAbove.SendClose()
+            Catch ex As Exception
+            End Try
+            Try
                 VolWindow.SendClose()
             Catch ex As Exception
             End Try
