@@ -93,11 +93,39 @@ Public Class MarkingTests
         Assert.Empty(Warnings)
     End Sub
 
+    ' An empty exercise folder of a student with no do.hen yet, reset to the lowest grade: do.hen
+    ' is written with it and the list shows it.
+    <Fact>
+    Public Sub EmptyExerciseResetWritesTheResetGrade()
+        GradeSystem = 2
+        Dim Exercise As String = "Ex 2 2026-03-02 10-00-00"
+        Directory.CreateDirectory(ClassFolder & "Bob Stone\" & Exercise)
+        Console.Show()
+        Console.ListBox_ClassList.Items.Add("Bob Stone")
+        Console.ListBox_ClassList.SelectedIndex = 0
+        Dim Viewer As Exercise_Viewer = Instance(Of Exercise_Viewer)()
+        Dim Listed As String = Nothing
+        WhenShown(Viewer, Sub()
+                              Cursor.Position = Viewer.ListView_Exercises.PointToScreen(Viewer.ListView_Exercises.Items(0).Bounds.Location + New Drawing.Size(5, 5))
+                              WhenShown(Dialogue, AddressOf Dialogue.Button1.PerformClick)
+                              Try
+                                  Run(Viewer, "ListView_Exercises_Click", Nothing, EventArgs.Empty)
+                                  Listed = Viewer.ListView_Exercises.Items(0).SubItems(1).Text
+                              Catch Ex As TargetInvocationException
+                              End Try
+                              Viewer.Close()
+                          End Sub)
+        Run(Console, "ShowExercises")
+        Assert.Equal("(F)", Listed)
+        Assert.EndsWith(vbCrLf & Exercise & ",(F)" & vbCrLf, File.ReadAllText(ClassFolder & "Bob Stone\do.hen"))
+    End Sub
+
     ' German grades are averaged by their place in the list, numbers or not: "2" and "3" give 2+.
+    ' A student with no grade yet is listed by name only.
     <Fact>
     Public Sub ClassReportGivesEachStudentsAverage()
         GradeSystem = 4
-        For Each Student In {"Alice Martin|Ex1,2|Ex2,3", "Bob|Ex1,1", "Carl"}
+        For Each Student In {"Alice Martin|Ex1,2|Ex2,3", "Bob|Ex1,1", "Carl", "Dan|"}
             Dim Parts() As String = Student.Split("|")
             Directory.CreateDirectory(ClassFolder & Parts(0))
             If Parts.Length > 1 Then File.WriteAllText(ClassFolder & Parts(0) & "\do.hen", "x" & vbCrLf & String.Join(vbCrLf, Parts.Skip(1)))
@@ -112,6 +140,7 @@ Public Class MarkingTests
         Assert.Contains("Alice Martin".PadRight(56, "."c) & "2+", Lines)
         Assert.Contains("Bob".PadRight(56, "."c) & "1", Lines)
         Assert.Contains("Carl".PadRight(56, "."c), Lines)
+        Assert.Contains("Dan".PadRight(56, "."c), Lines)
         Assert.Contains(GetText(489).PadRight(56, "."c) & "2-", Lines)
     End Sub
 
