@@ -708,7 +708,7 @@ Partial Public Class Exploitation
 #Region "Teacher's prompt"
 
     ''' <summary>
-    ''' The prompt of the item and phase shown, named as the run plays it (Images.5.vb:167).
+    ''' The prompt of the item and phase shown, named as the run plays it (Images.Timer_Counter_Tick).
     ''' </summary>
     Public Function PromptFile() As String
         Dim Phase As Byte = 1
