@@ -25,7 +25,6 @@ Public Class Exercise_Viewer
         Dim Counter As Integer
         Dim Counter2 As Integer
         Dim ListViewItemOld As ListViewItem.ListViewSubItem
-        Dim Param As String
         Dim HalfWidth As Integer
 
         P = ListView_Exercises.PointToClient(Cursor.Position)
@@ -126,69 +125,43 @@ Public Class Exercise_Viewer
                 If Result = Temp2 Then
                     'Change the exercise back to "00"
                     Work = ReadThisFile(O, False)
-                    If Work <> Nothing Then
-                        Teacher_Console.ListBox_Spare.Items.Clear()
-                        Probe = Work.Split(CChar(Chr(13)))
-                        For Counter = 1 To Probe.Length - 1
-                            Teacher_Console.ListBox_Spare.Items.Add(Probe(Counter).Trim)
-                        Next
-                        ListViewItemOld = Nothing
-                        If Temp2 <> "00" Then
-                            ' The reset line is appended after all existing lines. Earlier lines
-                            ' for the same exercise are copied unchanged.
-                            Teacher_Console.ListBox_Spare.Items.Add(TheText & ",(" & Temp2 & ")")
-                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "(" & Temp2 & ")")
-                        Else
-                            Teacher_Console.ListBox_Spare.Items.Add(TheText & ",00")
-                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "00")
-                        End If
-                        Item.SubItems(1) = ListViewItemOld
-                        ListView_Exercises.Update()
-
-                        Sb = New Text.StringBuilder
-                        Sb.Append(Probe(0).Trim & vbCrLf)
-                        For Counter2 = 0 To Teacher_Console.ListBox_Spare.Items.Count - 1
-                            ' Entries equal to Nothing, which includes empty strings, are skipped
-                            ' so blank lines from the split are not written back.
-                            If Not Teacher_Console.ListBox_Spare.Items(Counter2) = Nothing Then
-                                Sb.Append(Teacher_Console.ListBox_Spare.Items(Counter2) & vbCrLf)
-                            End If
-                        Next
-                        WriteThisFile(O, Sb.ToString, False)
-                        Teacher_Console.ListBox_Spare.Items.Clear()
-                    Else
+                    ' A missing or empty do.hen is read as its first line alone, the encrypted total 0.
+                    If Work = Nothing Then
                         If Teacher_Console.Student.Length > 4 Then
-                            Param = psEncrypt("0", "X1" & Teacher_Console.Student.Substring(0, 5))
+                            Work = psEncrypt("0", "X1" & Teacher_Console.Student.Substring(0, 5))
                         Else
-                            Param = psEncrypt("0", "nunuche")
+                            Work = psEncrypt("0", "nunuche")
                         End If
-                        ListViewItemOld = Nothing
-                        If GradeSystem = 2 Or GradeSystem = 4 Or GradeSystem > 5 Then
-                            If GradeSystem = 2 Or GradeSystem = 6 Then
-                                Temp2 = "F"
-                            ElseIf GradeSystem = 4 Then
-                                Temp2 = "6"
-                            ElseIf GradeSystem = 7 Then
-                                Temp2 = "E"
-                            End If
-                            Temp3 = Temp3.Replace("0", Temp2)
-                        Else
-                            Temp2 = "00"
-                            Temp3 = Temp3.Replace("0", Temp2)
-                        End If
-                        Sb = New Text.StringBuilder
-                        Sb.Append(Param & vbCrLf)
-                        If Temp2 <> "00" Then
-                            Sb.Append(TheText & ",(" & Temp2 & ")" & vbCrLf)
-                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "(" & Temp2 & ")")
-                        Else
-                            Sb.Append(TheText & ",00" & vbCrLf)
-                            ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "00")
-                        End If
-                        WriteThisFile(O, Sb.ToString, False)
-                        Item.SubItems(1) = ListViewItemOld
-                        ListView_Exercises.Update()
                     End If
+                    Teacher_Console.ListBox_Spare.Items.Clear()
+                    Probe = Work.Split(CChar(Chr(13)))
+                    For Counter = 1 To Probe.Length - 1
+                        Teacher_Console.ListBox_Spare.Items.Add(Probe(Counter).Trim)
+                    Next
+                    ListViewItemOld = Nothing
+                    If Temp2 <> "00" Then
+                        ' The reset line is appended after all existing lines. Earlier lines
+                        ' for the same exercise are copied unchanged.
+                        Teacher_Console.ListBox_Spare.Items.Add(TheText & ",(" & Temp2 & ")")
+                        ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "(" & Temp2 & ")")
+                    Else
+                        Teacher_Console.ListBox_Spare.Items.Add(TheText & ",00")
+                        ListViewItemOld = New ListViewItem.ListViewSubItem(Item, "00")
+                    End If
+                    Item.SubItems(1) = ListViewItemOld
+                    ListView_Exercises.Update()
+
+                    Sb = New Text.StringBuilder
+                    Sb.Append(Probe(0).Trim & vbCrLf)
+                    For Counter2 = 0 To Teacher_Console.ListBox_Spare.Items.Count - 1
+                        ' Entries equal to Nothing, which includes empty strings, are skipped
+                        ' so blank lines from the split are not written back.
+                        If Not Teacher_Console.ListBox_Spare.Items(Counter2) = Nothing Then
+                            Sb.Append(Teacher_Console.ListBox_Spare.Items(Counter2) & vbCrLf)
+                        End If
+                    Next
+                    WriteThisFile(O, Sb.ToString, False)
+                    Teacher_Console.ListBox_Spare.Items.Clear()
                     Exit Sub
                 End If
                 ' This is reached only when Result is neither Cancel nor the reset mark. It
