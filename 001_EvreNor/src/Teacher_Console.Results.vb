@@ -391,9 +391,9 @@ Partial Public Class Teacher_Console
                     Dim J As Double = 0
                     Dim AA As Integer = 0
 
-                    ' Blank or comma-less lines are skipped and not counted. A result is added as it is in the
-                    ' numeric systems, and as its grade's place in the others; a reset mark "(F)"
-                    ' counts as its grade.
+                    ' Blank or comma-less lines are skipped and not counted. A result is added as it
+                    ' is in the numeric systems, and as its grade's place in the others; a reset mark
+                    ' "(F)" counts as its grade.
                     For c = 1 To LL.Length - 1
 
                         SVA = LL(c).Trim

@@ -378,22 +378,21 @@ Partial Public Class Teacher_Console
                                 Label_Mark.Text = Label_Mark.Text & FinalCharacter
                             End If
                         ElseIf Label_Mark.Text.Length = 2 Then
+                            Dim NewMark As String
                             If FinalCharacter <> Nothing Then
                                 ' With two characters, a sign replaces the sign and a digit
                                 ' replaces the digit. "4+" then "-" gives "4-", and "4+" then "5"
                                 ' gives "5+".
-                                If (FinalCharacter = "+"c And Label_Mark.Text(0) = "6"c) Or (FinalCharacter = "-"c And Label_Mark.Text(0) = "1"c) Then
-                                    Beep()
-                                    Exit Sub
-                                End If
-                                Label_Mark.Text = Label_Mark.Text(0) & FinalCharacter
+                                NewMark = Label_Mark.Text(0) & FinalCharacter
                             Else
-                                If (FinalNumber = 6 And Label_Mark.Text(1) = "+"c) Or (FinalNumber = 1 And Label_Mark.Text(1) = "-"c) Then
-                                    Beep()
-                                    Exit Sub
-                                End If
-                                Label_Mark.Text = e.KeyChar & Label_Mark.Text(1)
+                                NewMark = e.KeyChar & Label_Mark.Text(1)
                             End If
+                            ' As above, "6+" and "1-" are refused.
+                            If NewMark = "6+" Or NewMark = "1-" Then
+                                Beep()
+                                Exit Sub
+                            End If
+                            Label_Mark.Text = NewMark
                         End If
                     Else
                         FinalActivity = e.KeyChar
