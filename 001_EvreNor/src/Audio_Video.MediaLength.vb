@@ -400,6 +400,10 @@ Partial Public Class Audio_Video
             Dim Reply As String = ShowRequest(GetText(217, 1, False), GetText(190, 0, False), GetText(180, 0, False), "", False, 0)
             If Reply = GetText(180, 0, False) Then
                 MediaLength = TotalLength - MSecs
+                ' The start is here, and an MSecs of 0 sends the end branch to the end of the media.
+                StartPos = MSecs
+                SettingMediaStart = False
+                MSecs = 0
 
                 Label_SetLength.Text = GetText(149, 0, False)
                 ' The label is switched first so that this re-entered click runs the end branch at

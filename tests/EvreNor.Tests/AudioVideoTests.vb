@@ -56,10 +56,8 @@ Public Class AudioVideoTests
         GetType(Audio_Video).GetMethod("Audio_Video_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(AV, {AV, New KeyEventArgs(Keys.ControlKey)})
     End Sub
 
-    ' A new exercise from a 10 s WAV (the part after the file dialog): copied, measured and saved;
-    ' then, while it plays, Ctrl opens a text zone at 2 s and Ctrl closes it at 4 s with a
-    ' recording task for the student; the media plays on.
-    Private Sub MakeExercise()
+    ' A new exercise from a 10 s WAV (the part after the file dialog): copied, measured and saved.
+    Private Sub NewExercise()
         FilesHome = saverep & "ENGLISH\T\Lesson\"
         Directory.CreateDirectory(FilesHome)
         NewFileName = Folder & "\Lesson.wav"
@@ -71,7 +69,12 @@ Public Class AudioVideoTests
         Reply(Dialogue.Button1, Dialogue.Button1)
         AV.BackgroundWorkerCopyFile.RunWorkerAsync()
         WaitFor(Function() File.Exists(FilesHome & "Lesson.jrd") AndAlso AV.Marker.Visible)
+    End Sub
 
+    ' Then, while it plays, Ctrl opens a text zone at 2 s and Ctrl closes it at 4 s with a
+    ' recording task for the student; the media plays on.
+    Private Sub MakeExercise()
+        NewExercise()
         AV.Button_Play.PerformClick()
         WaitFor(Function() AV.MSecs > 2000)
         Dim Actions As ShowActions = Instance(Of ShowActions)()
@@ -98,6 +101,18 @@ Public Class AudioVideoTests
         ' not in the program).
         AV.LoadFile(ReadThisFile(FilesHome & "Lesson.jrd"))
         Assert.Equal(Saved, Snapshot())
+    End Sub
+
+    ' The start is cut at 3 s (the marker is put there) and the exercise runs to the media's end.
+    <Fact>
+    Public Sub CuttingTheStartKeepsTheRestOfTheMedia()
+        NewExercise()
+        Reply(Dialogue.Button1, Dialogue.Button2)
+        AV.SetMediaLength()
+        AV.MSecs = 3000
+        AV.Button_ConfirmLength.PerformClick()
+        Dim Lines As String() = ReadThisFile(FilesHome & "Lesson.jrd").Split({vbCrLf, vbLf}, StringSplitOptions.None)
+        Assert.Equal({"7000", "3000", "10000"}, {Lines(14), Lines(21), Lines(22)})
     End Sub
 
     ' The triggers' rows, the object list and where each object stands.
