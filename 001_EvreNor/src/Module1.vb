@@ -788,7 +788,7 @@ exitdo:
             Return GetPrivateProfileInt(Section, Key, [Default], strFilename)
         End Function
         Public Function GetBoolean(ByVal Section As String, ByVal Key As String, ByVal [Default] As Boolean) As Boolean
-            Return GetPrivateProfileInt(Section, Key, CInt([Default]), strFilename) = 1
+            Return GetPrivateProfileInt(Section, Key, CInt([Default]), strFilename) <> 0
         End Function
         Public Sub WriteString(ByVal Section As String, ByVal Key As String, ByVal Value As String)
             WritePrivateProfileString(Section, Key, Value, strFilename)
@@ -799,7 +799,7 @@ exitdo:
             Flush()
         End Sub
         Public Sub WriteBoolean(ByVal Section As String, ByVal Key As String, ByVal Value As Boolean)
-            WriteString(Section, Key, CStr(CInt(Value)))
+            WriteString(Section, Key, If(Value, "1", "0"))
             Flush()
         End Sub
         Private Sub Flush()

@@ -39,6 +39,15 @@ Public Class Module1Tests
         Assert.Equal(Text, restoreCRLF(removeCRLF(Text)))
     End Sub
 
+    ' A setting written True reads back True, and an absent one gives its default.
+    <Fact>
+    Public Sub BooleanSettingReadsBackAsWritten()
+        Dim Ini As New IniFile(Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString & ".ini"))
+        Ini.WriteBoolean("Settings", "On", True)
+        Assert.True(Ini.GetBoolean("Settings", "On", False))
+        Assert.True(Ini.GetBoolean("Settings", "Absent", True))
+    End Sub
+
     <Fact>
     Public Sub EncryptedMarkReadsBackOnlyWithItsKey()
         Dim Code As String = psEncrypt("17")
